@@ -1,0 +1,72 @@
+Imports Microsoft.Win32
+Public Class RegistryEdit
+    Private pVal As String
+    Private KeyName As String
+    Private SubKeyName As String
+    Private HKEY As String
+
+    Public Sub New(ByVal RegistryKeyName As String, ByVal RegistrySubKeyName As String, ByVal UseHKEYUserOnly As Boolean)
+        If UseHKEYUserOnly Then HKEY = "HKEY_CURRENT_USER" Else HKEY = "HKEY_LOCAL_MACHINE"
+        KeyName = RegistryKeyName
+        SubKeyName = RegistrySubKeyName
+        GetRegistryValue()
+    End Sub
+
+    'Property to read or write the value directly in the registry
+    Property RegistryValue() As String
+        Get
+            GetRegistryValue()
+            Return pVal
+        End Get
+        Set(ByVal Value As String)
+            pVal = Value
+            SaveRegistryValue()
+        End Set
+    End Property
+
+    'Routine to save the value
+    Private Sub SaveRegistryValue()
+        Dim Key As RegistryKey
+
+        If HKEY = "HKEY_CURRENT_USER" Then
+            Key = Registry.CurrentUser.CreateSubKey(KeyName)
+            Key.SetValue(SubKeyName, pVal)
+        Else
+            Key = Registry.LocalMachine.CreateSubKey(KeyName)
+            Key.SetValue(SubKeyName, pVal)
+        End If
+
+    End Sub
+
+    'Routine to retrieve the value
+    Private Sub GetRegistryValue()
+        If HKEY = "HKEY_CURRENT_USER" Then
+            Dim Key As RegistryKey = Registry.CurrentUser
+
+            Try
+                Key = Key.OpenSubKey(KeyName)
+                Dim o As Object
+                o = Key.GetValue(SubKeyName)
+                pVal = o
+            Catch
+                pVal = ""
+            End Try
+
+        Else
+
+            Dim Key As RegistryKey = Registry.LocalMachine
+
+            Try
+                Key = Key.OpenSubKey(KeyName)
+                Dim o As Object
+                o = Key.GetValue(SubKeyName)
+                pVal = o
+            Catch
+                pVal = ""
+            End Try
+
+        End If
+
+    End Sub
+
+End Class
