@@ -23,6 +23,10 @@ Module Start
     Public TillDatarow As DataRow
     Public ObneVelExportFileLocation As String
 
+    Sub Main()
+        Application.Run(FrmMain)
+    End Sub
+
     Sub WriteRegoFile(ByVal oRegoKey As Double, ByVal oRegoNumber As Double, ByVal oRegoName As String, ByVal oDate As String)
         Dim REGOFILE As String = APPPATH & "\Rego.bin"
         Dim RegoString As String

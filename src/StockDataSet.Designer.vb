@@ -715,7 +715,7 @@ Partial Public Class StockDataSet
         Public Event DealsRowDeleted As DealsRowChangeEventHandler
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-        Public Sub AddDealsRow(ByVal row As DealsRow)
+        Public Overloads Sub AddDealsRow(ByVal row As DealsRow)
             Me.Rows.Add(row)
         End Sub
 
