@@ -69,7 +69,7 @@ Public Class FrmGo
         ' steps pick it up and reset the ObneVel price to RRP.
         If ChkRepair.Checked = True Then
             'Adjust pricing where samposplu.price < stock.rrp (AutoFix )
-            dobj1.RunSql("INSERT INTO PriceChange ( OrderCode, ChangeType, OldCtnQty, OldCtnCost, OldMinOrderQty, OldRRP, OldRRPMultiple, FreightFee, CtnQty, CtnCost, RRP, RRPMultiple )SELECT Stock.OrderCode, 'INC' AS Expr1, Stock.CartonQty, Stock.Cartoncost, Stock.MinOrderQty, Stock.RRP, Stock.RRPMultiple, Stock.FreightFeeValue, Stock.CartonQty, Stock.Cartoncost, Stock.RRP, Stock.RRPMultiple FROM Stock INNER JOIN ObnevelPlu ON Stock.OrderCode = ObnevelPlu.OrderCode WHERE (((ObnevelPlu.Price)<[stock].[rrp]));")
+            dobj1.RunSql("INSERT INTO PriceChange ( OrderCode, ChangeType, OldCtnQty, OldCtnCost, OldMinOrderQty, OldRRP, OldRRPMultiple, FreightFee, CtnQty, CtnCost, RRP, RRPMultiple )SELECT Stock.OrderCode, 'INC' AS Expr1, Stock.CartonQty, Stock.Cartoncost, Stock.MinOrderQty, Stock.RRP, Stock.RRPMultiple, Stock.FreightFeeValue, Stock.CartonQty, Stock.Cartoncost, Stock.RRP, Stock.RRPMultiple FROM Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode WHERE (((samposplu.Price)<[stock].[rrp]));")
         End If
 
         SQL2 = "INSERT INTO PrintJobs ( Type, OrderCode, Description, Price, Barcode, Exported, RecordDate ) "

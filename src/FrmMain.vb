@@ -443,7 +443,7 @@ Public Class FrmMain
         cn.RunSql("Delete * from samposplu")
         ' All match flags are reset here, and the updates below only ever set them to 1. A row
         ' matched by barcode or by order code keeps the flag.
-        cn.RunSql("Update Stock set insampos = 0, Pricematch = 0, CostMatch = 0")
+        cn.RunSql("Update Stock set InObnevel = 0, Pricematch = 0, CostMatch = 0")
         Dim sample As String
         Dim conn As OleDbConnection
         conn = New OleDbConnection(SQLCONN)
@@ -480,18 +480,18 @@ Public Class FrmMain
         Next
         conn.Close()
         conn.Dispose()
-        cn.RunSql("UPDATE Stock INNER JOIN ObnevelPlu ON Stock.PLU = ObnevelPlu.Barcode SET Stock.InObnevel = 1;")
+        cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.PLU = samposplu.Barcode SET Stock.InObnevel = 1;")
         ' Cost and unit carton cost are each floored, divided by ten and floored again, so only
         ' the block of ten has to agree. For example, Cost 1234 gives 123, and carton cost 14820
         ' over 12 gives 1235, which also gives 123, so they match; 1239 and 1240 give 123 and 124,
         ' so they do not.
-        cn.RunSql("UPDATE Stock INNER JOIN ObnevelPlu ON Stock.PLU = ObnevelPlu.Barcode SET Stock.CostMatch = 1 WHERE ((( int(Int([Cost])/10) )=int(Int([cartoncost]/[cartonqty])/10)));")
+        cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.PLU = samposplu.Barcode SET Stock.CostMatch = 1 WHERE ((( int(Int([Cost])/10) )=int(Int([cartoncost]/[cartonqty])/10)));")
         ' Price matches only when RRP equals the area 1 price exactly.
-        cn.RunSql("UPDATE Stock INNER JOIN ObnevelPlu ON Stock.PLU = ObnevelPlu.Barcode SET Stock.PriceMatch = 1 WHERE (((Stock.RRP)=[samposplu].[price]));")
+        cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.PLU = samposplu.Barcode SET Stock.PriceMatch = 1 WHERE (((Stock.RRP)=[samposplu].[price]));")
         ' A second pass matches by order code, for items whose barcode did not match.
-        cn.RunSql("UPDATE Stock INNER JOIN ObnevelPlu ON Stock.OrderCode = ObnevelPlu.OrderCode SET Stock.InObnevel = 1;")
-        cn.RunSql("UPDATE Stock INNER JOIN ObnevelPlu ON Stock.OrderCode = ObnevelPlu.OrderCode SET Stock.CostMatch = 1 WHERE ((( int(Int([Cost])/10) )=int(Int([cartoncost]/[cartonqty])/10)));")
-        cn.RunSql("UPDATE Stock INNER JOIN ObnevelPlu ON Stock.OrderCode = ObnevelPlu.OrderCode SET Stock.PriceMatch = 1 WHERE (((Stock.RRP)=[samposplu].[price]));")
+        cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode SET Stock.InObnevel = 1;")
+        cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode SET Stock.CostMatch = 1 WHERE ((( int(Int([Cost])/10) )=int(Int([cartoncost]/[cartonqty])/10)));")
+        cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode SET Stock.PriceMatch = 1 WHERE (((Stock.RRP)=[samposplu].[price]));")
         xs = Nothing
         cn = Nothing
         dtz = Nothing

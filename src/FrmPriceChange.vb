@@ -51,7 +51,7 @@ Partial Public Class FrmPriceChange
         ' Lets the wait label paint before the query blocks the UI thread.
         Application.DoEvents()
 
-        ' The two queries differ only in the extra insampos = 1 filter.
+        ' The two queries differ only in the extra InObnevel = 1 filter.
         If ObnevelOnly = True Then
 
             DsDeals = "SELECT PriceChange.ChangeType AS Type, [Stock].[Description] & ' ' & [Stock].[packsize] AS [Desc], PriceChange.OrderCode AS [Order Code] "
@@ -59,7 +59,7 @@ Partial Public Class FrmPriceChange
             DsDeals = DsDeals & " [Stock].[NoSpecial] As [No Special], [Stock].[NoPriceDecrease] AS [No Price Decrease],"
             DsDeals = DsDeals & " PriceChange.FreightFee AS [Freight Fee], PriceChange.OldFreightFee AS [Old Freight Fee], PriceChange.CtnQty AS [Ctn Qty], PriceChange.OldCtnQty AS [Old Ctn Qty], PriceChange.RRPMultiple As [RRP Mult], Stock.InObnevel AS [In obneVel], [Stock].[plu] AS [Barcode] "
             DsDeals = DsDeals & "FROM PriceChange INNER JOIN Stock ON PriceChange.OrderCode = Stock.OrderCode"
-            DsDeals = DsDeals & " WHERE ((PriceChange.DateEdited = #" & YankFormat(DateSelected.Text) & "#) AND (stock.insampos = 1)) "
+            DsDeals = DsDeals & " WHERE ((PriceChange.DateEdited = #" & YankFormat(DateSelected.Text) & "#) AND (stock.InObnevel = 1)) "
             DsDeals = DsDeals & "ORDER BY [Stock].[Description] & ' ' & [Stock].[packsize];"
 
         Else

@@ -26,7 +26,7 @@ Public Class FrmPromotions
         Application.DoEvents()
         Me.Cursor = Cursors.WaitCursor
         ' The two queries differ only in the WHERE clause. ObneVel-only matches the exact start
-        ' date and insampos = 1, the other takes every promotion starting on or after the date.
+        ' date and InObnevel = 1, the other takes every promotion starting on or after the date.
         If ObnevelOnly Then
             DsDeals = "SELECT Promotionrecord.PromotionSellstart AS [Promo Start], Promotionrecord.PromotionSellEnd AS"
             DsDeals = DsDeals & " [Promo End], Stock.OrderCode as [Order Code], Stock.NoSpecial as [No Special], [Stock].[Description] & ' '"
@@ -40,11 +40,11 @@ Public Class FrmPromotions
             ' over 12 units is 2.00 each, and a sell price of 3.00 gives (1.00*100)/2.00 = 50.
             DsDeals = DsDeals & " (([Promotionsellprice]-([promotioncartoncost]/[stock].[cartonqty]))*100)/"
             DsDeals = DsDeals & "([promotioncartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Promotionrecord.CoststartDate"
-            DsDeals = DsDeals & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.insampos as [In Obnevel] FROM (Stock INNER JOIN"
+            DsDeals = DsDeals & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
             DsDeals = DsDeals & " Promotionrecord ON Stock.OrderCode = Promotionrecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
             ' Jet reads dates between # signs month-first, so the selected date goes through
             ' YankFormat before being inserted.
-            DsDeals = DsDeals & " WHERE (Promotionrecord.PromotionSellstart = #" & YankFormat(CDate(DateSelected.Text)) & "# AND stock.insampos = 1) ORDER BY"
+            DsDeals = DsDeals & " WHERE (Promotionrecord.PromotionSellstart = #" & YankFormat(CDate(DateSelected.Text)) & "# AND stock.InObnevel = 1) ORDER BY"
             DsDeals = DsDeals & " Promotionrecord.PromotionSellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
         Else
             DsDeals = "SELECT Promotionrecord.PromotionSellstart AS [Promo Start], Promotionrecord.PromotionSellEnd AS"
@@ -56,7 +56,7 @@ Public Class FrmPromotions
             DsDeals = DsDeals & " (([stock].[RRP]-[promotionsellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
             DsDeals = DsDeals & " (([Promotionsellprice]-([promotioncartoncost]/[stock].[cartonqty]))*100)/"
             DsDeals = DsDeals & "([promotioncartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Promotionrecord.CoststartDate"
-            DsDeals = DsDeals & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.insampos as [In Obnevel] FROM (Stock INNER JOIN"
+            DsDeals = DsDeals & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
             DsDeals = DsDeals & " Promotionrecord ON Stock.OrderCode = Promotionrecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
             DsDeals = DsDeals & " WHERE Promotionrecord.PromotionSellstart >= #" & YankFormat(CDate(DateSelected.Text)) & "# ORDER BY"
             DsDeals = DsDeals & " Promotionrecord.PromotionSellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
@@ -153,7 +153,7 @@ exitp:
             Application.DoEvents()
             For i = 0 To lastrow
                 ' Rows without a barcode are matched on order code against Plu.SupplierCode, and a
-                ' match also sets In Obnevel to 1. Rows with a barcode rely on the Stock.insampos
+                ' match also sets In Obnevel to 1. Rows with a barcode rely on the Stock.InObnevel
                 ' flag from the query.
                 xbarcode = Numberate(CStr(Grid.Rows(i).Cells(15).Value))
                 If xbarcode = 0 Then

@@ -76,12 +76,12 @@ Public Class FrmSpecials
             ' so a sell price of 3 gives (3-2)*100/2 = 50 %.
             DsDeals += " (([Special2sellprice]-([Special2cartoncost]/[stock].[cartonqty]))*100)/"
             DsDeals += "([Special2cartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Special2record.CoststartDate"
-            DsDeals += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.insampos as [In Obnevel] FROM (Stock INNER JOIN"
+            DsDeals += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
             DsDeals += " Special2record ON Stock.OrderCode = Special2record.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
             ' The date goes between # delimiters, which is Jet's date literal syntax. This WHERE
             ' clause and the margin column alias are the only differences from the all-items
             ' query.
-            DsDeals += " WHERE (Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "# AND stock.insampos = 1) ORDER BY"
+            DsDeals += " WHERE (Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "# AND stock.InObnevel = 1) ORDER BY"
             DsDeals += " Special2record.Special2Sellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
         Else
             'all specials
@@ -94,7 +94,7 @@ Public Class FrmSpecials
             DsDeals += " (([stock].[RRP]-[Special2sellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
             DsDeals += " (([Special2sellprice]-([Special2cartoncost]/[stock].[cartonqty]))*100)/"
             DsDeals += "([Special2cartoncost]/[stock].[cartonqty]) AS [Special Margin %], Special2record.CoststartDate"
-            DsDeals += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.insampos as [In Obnevel] FROM (Stock INNER JOIN"
+            DsDeals += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
             DsDeals += " Special2record ON Stock.OrderCode = Special2record.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
             DsDeals += " WHERE ( Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "#) ORDER BY"
             DsDeals += " Special2record.Special2Sellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
@@ -235,7 +235,7 @@ Public Class FrmSpecials
 
             Else
 
-                ' Rows with a barcode rely on stock.insampos as returned by the query.
+                ' Rows with a barcode rely on stock.InObnevel as returned by the query.
                 If Grid.Rows(row).Cells(16).Value = 1 Then
 
                     Grid.Rows(row).DefaultCellStyle.BackColor = Color.SpringGreen

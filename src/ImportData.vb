@@ -162,7 +162,7 @@ Module ImportData
         OrderCode = Line.Substring(1, 7).Trim
         PLU = Numberate(Line.Substring(8, 13).Trim)
 
-        If ObneVel.DoesOrderCodeExist(OrderCode) Then Call AddPrintJob(OrderCode, ItemDesc(OrderCode), Acc.Dlookup("barcode", "samposplu", True, False, "[OrderCode] = '" & SqlText(OrderCode) & "'"), CDbl(Acc.Dlookup("Price", "ObnevelPlu", False, False, "[Ordercode] = '" & SqlText(OrderCode) & "'")), Now, "DELETED")
+        If ObneVel.DoesOrderCodeExist(OrderCode) Then Call AddPrintJob(OrderCode, ItemDesc(OrderCode), Acc.Dlookup("barcode", "samposplu", True, False, "[OrderCode] = '" & SqlText(OrderCode) & "'"), CDbl(Acc.Dlookup("Price", "samposplu", False, False, "[Ordercode] = '" & SqlText(OrderCode) & "'")), Now, "DELETED")
 
         SQL1 = "Delete * From Stock Where ( OrderCode = '" & SqlText(OrderCode) & "' AND PLU = " & PLU & ");"
 
@@ -346,7 +346,7 @@ Module ImportData
         Ordercode = Line.Substring(1, 7).Trim
         Message = Line.Substring(8, Line.Length - 8).Trim
 
-        SQL1 = "INSERT INTO PromotionItemMessageRecord (RecordIdentifier, OrderCode, Message) valueS "
+        SQL1 = "INSERT INTO PromotionItemMessageRecords (RecordIdentifier, OrderCode, Message) valueS "
         SQL1 &= "('" & RecordIdentifier & "','" & SqlText(Ordercode) & "','" & SqlText(Message) & "');"
         Return SQL1
     End Function

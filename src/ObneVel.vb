@@ -219,7 +219,7 @@ nextOne:
         If VsExt.Numberate(Barcode) > 0 Then
             ' we have a bar code then
             If AccessDB.Dlookup("Barcode", "Samposplu", False, False, "Barcode = " & Barcode) = 0 Then
-                SQL = "Insert into ObnevelPlu (Barcode, Cost, Price) Values (" & Barcode & "," & Cost & "," & Retail & ");"
+                SQL = "Insert into samposplu (Barcode, Cost, Price) Values (" & Barcode & "," & Cost & "," & Retail & ");"
                 AccessDB.RunSql(SQL)
             End If
         End If
