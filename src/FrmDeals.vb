@@ -111,10 +111,10 @@ Public Class FrmDeals
             If Females > 10 Then Application.DoEvents() : Females = 0
             ' A failed lookup on one row leaves it uncoloured and the loop carries on.
             Try
-                Barcode = VsExt.Numberate(Grid.Rows(CInt(Index)).Cells(4).Value)
+                Barcode = VsExt.Numberate(Grid.Rows(CInt(Index)).Cells(3).Value)
                 If Barcode = 0 Then
 
-                    Supp = Grid.Rows(CInt(Index)).Cells(0).Value
+                    Supp = Grid.Rows(CInt(Index)).Cells(2).Value
                     Result = DbObnevel.Dlookup("SupplierCode", "Plu", True, False, "SupplierCode = '" & Replace(Supp, "'", "''") & "'")
                     If Result <> "" Then
                         Grid.Rows(CInt(Index)).DefaultCellStyle.BackColor = Color.SpringGreen

@@ -70,6 +70,8 @@ Partial Class FrmMain
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImportHostFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.LowerShelfToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintJobsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem
@@ -547,7 +549,7 @@ Partial Class FrmMain
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportHostFileToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem3, Me.ToolStripSeparator2, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportHostFileToolStripMenuItem, Me.ToolStripMenuItem1, Me.LowerShelfToolStripMenuItem, Me.PrintJobsToolStripMenuItem, Me.ToolStripSeparator1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem3, Me.ToolStripSeparator2, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
@@ -563,6 +565,18 @@ Partial Class FrmMain
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(247, 22)
         Me.ToolStripMenuItem1.Text = "Check For Dept Errors"
+        '
+        'LowerShelfToolStripMenuItem
+        '
+        Me.LowerShelfToolStripMenuItem.Name = "LowerShelfToolStripMenuItem"
+        Me.LowerShelfToolStripMenuItem.Size = New System.Drawing.Size(247, 22)
+        Me.LowerShelfToolStripMenuItem.Text = "Lower Shelf Items"
+        '
+        'PrintJobsToolStripMenuItem
+        '
+        Me.PrintJobsToolStripMenuItem.Name = "PrintJobsToolStripMenuItem"
+        Me.PrintJobsToolStripMenuItem.Size = New System.Drawing.Size(247, 22)
+        Me.PrintJobsToolStripMenuItem.Text = "Print Jobs"
         '
         'ToolStripSeparator1
         '
@@ -735,6 +749,8 @@ Partial Class FrmMain
     Friend WithEvents Ls2 As System.Windows.Forms.Label
     Friend WithEvents Ls1 As System.Windows.Forms.Label
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LowerShelfToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintJobsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem

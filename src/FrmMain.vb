@@ -729,13 +729,21 @@ Public Class FrmMain
         FrmErrors.Show()
     End Sub
 
+    Private Sub LowerShelfToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LowerShelfToolStripMenuItem.Click
+        FrmLowershelf.Show()
+    End Sub
+
+    Private Sub PrintJobsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintJobsToolStripMenuItem.Click
+        FrmPrintJob.Show()
+    End Sub
+
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         SetGlobal(False, True)
     End Sub
 
     ''' <summary>
-    ''' PriceOrSpec True selects NoPriceDecrease, otherwise NoSpecial. FieldText is used both as the
-    ''' Stock column and as the System property name.
+    ''' PriceOrSpec True selects NoPriceDecrease, otherwise NoSpecial. FieldText is the Stock column;
+    ''' the System property is the same name, with an s for NoSpecials.
     ''' </summary>
     Private Sub SetGlobal(ByVal PriceOrSpec As Boolean, ByVal SetTo As Boolean)
         Dim FieldText As String, Setting As String
@@ -759,7 +767,7 @@ Public Class FrmMain
         If (MsgBox("Do you wish to also set ALL CURRENT " & FieldText & " for all products to " & Setting & "?", MsgBoxStyle.YesNo)) = MsgBoxResult.Yes Then
             db.RunSql("Update stock set " & FieldText & " = " & Setting)
         End If
-        db.RunSql("Update [system] Set [Value] = '" & Setting & "' WHERE [Property] = '" & FieldText & "'")
+        db.RunSql("Update [system] Set [Value] = '" & Setting & "' WHERE [Property] = '" & FieldText & If(PriceOrSpec, "", "s") & "'")
         If FieldText = "NoPriceDecrease" Then
             LblNoDec.Visible = SetTo
         Else

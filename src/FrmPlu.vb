@@ -121,16 +121,6 @@ Public Class FrmPlu
         Next
 
 
-        DTable = Con1.GetDataTable("Select SubDepartmentName FROM SubDepartmentRecord WHERE DepartmentCode = '" & SqlText(LDepartment) & "' ORDER BY SubDepartmentName")
-        ItemCount = DTable.Rows.Count
-        If ItemCount > 0 Then
-
-            For Each Row In DTable.Rows
-                TlSubDepartment.Items.Add(Row.Item("SubDepartmentName").ToString)
-
-            Next
-        End If
-
 
         If ObneVel = True Then
             ' Only barcodes longer than 6 digits are tried against Plu Barcode. Anything else, or

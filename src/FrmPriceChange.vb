@@ -524,7 +524,7 @@ Partial Public Class FrmPriceChange
                 Cost = Cost / 100
 
                 'UPDATE THE PRICE (unless it is a decrease on an item marked No Price Decrease)
-                If Not (Grid.Rows(SpGrid).Cells(8).Value = 1 And Grid.Rows(SpGrid).Cells(0).Value = "DEC") Then
+                If Not (Grid.Rows(SpGrid).Cells(8).Value = True And Grid.Rows(SpGrid).Cells(0).Value = "DEC") Then
 
                     SpPluId = SpCon.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Price, "'", "''") & "'")
                     If SpPluId = 0 Then SpPluId = SpCon.Dlookup("PluID", "Plu", False, False, "SupplierCode = '" & Replace(OrderCode, "'", "''") & "'")

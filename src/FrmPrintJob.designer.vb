@@ -83,7 +83,7 @@ Partial Class FrmPrintJob
         Me.LblDate.Name = "LblDate"
         Me.LblDate.Size = New System.Drawing.Size(121, 13)
         Me.LblDate.TabIndex = 15
-        Me.LblDate.Text = "Select Promo Start Date"
+        Me.LblDate.Text = "Select Date"
         '
         'Grid
         '

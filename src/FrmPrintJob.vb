@@ -19,7 +19,7 @@ Public Class FrmPrintJob
 
     End Sub
     Private Sub PopulateGrid(ByVal ObnevelOnly As Boolean)
-        ' With no promotion date picked, the grid is left as it is.
+        ' With no date picked, the grid is left as it is.
         If IsDate(DateSelected.Text) = False Then Exit Sub
 
         lblwait.Visible = True
@@ -67,23 +67,10 @@ Public Class FrmPrintJob
     End Sub
 
     Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
-        If Grid.SelectedRows.Count = 0 Then Exit Sub
-        LastOrderCode = CStr(Grid.CurrentRow.Cells(2).Value)
+        If Grid.SelectedCells.Count = 0 Then Exit Sub
+        LastOrderCode = CStr(Grid.CurrentRow.Cells(1).Value)
         FrmPlu.Show()
 
-    End Sub
-
-    Private Sub Grid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grid.ColumnHeaderMouseClick
-        Dim n As Long
-        Dim max As Long = Grid.Rows.Count
-
-        If max = 0 Then Exit Sub
-
-        For n = 0 To max - 1
-            If Numberate(Nz(Grid.Rows(n).Cells(16).Value)) = 1 Then
-                Grid.Rows(n).DefaultCellStyle.BackColor = Color.SpringGreen
-            End If
-        Next n
     End Sub
 
     Private Sub TimerLoad_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerLoad.Tick
@@ -96,8 +83,8 @@ Public Class FrmPrintJob
         Dim dr As DataRow 'set a datarow for the table
         Dim Count As Long
 
-        ds = Db.GetDataset("Select * from PromotionDates") 'gather the data from table
-        Count = Db.Dcount("PromotionDates", "")
+        ds = Db.GetDataset("SELECT PrintJobs.RecordDate FROM PrintJobs GROUP BY PrintJobs.RecordDate ORDER BY PrintJobs.RecordDate DESC") 'gather the data from table
+        Count = Db.Dcount("PrintJobs", "")
 
         ' When the table has no rows, the combo stays empty and nothing can be loaded.
         If Count > 0 Then 'if the data was returned then

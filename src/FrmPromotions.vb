@@ -338,6 +338,15 @@ exitp:
         Me.Cursor = Cursors.Default
     End Sub
     ''' <summary>
+    ''' Queues every row the way a right-click queues one: AddSpecial skips rows not in ObneVel or
+    ''' already gold.
+    ''' </summary>
+    Private Sub MnSpecials_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnSpecials.Click
+        For i As Long = 0 To Grid.Rows.Count - 1
+            AddSpecial(i)
+        Next
+    End Sub
+    ''' <summary>
     ''' Right-click entry point. Items already in ObneVel are passed to AddSpecial, and other items
     ''' are added to ObneVel under the target group.
     ''' </summary>

@@ -54,7 +54,7 @@ Public Class FrmWebUpdate
                 Count = Reader.Read(buffer, 0, 256)
             End While
 
-            getVerion = New [String](buffer)
+            getVerion = New [String](buffer).TrimEnd(ChrW(0))
 
 
 

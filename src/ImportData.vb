@@ -83,8 +83,8 @@ Module ImportData
         ShortCode = "$"
         NoOfRecords = Line.Substring(1, 5)
 
-        SQL1 = "Insert into HeaderTrailer (NoOfRecords) values ("
-        SQL1 &= "'" & SqlText(NoOfRecords) & "');"
+        Dim Acc As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
+        SQL1 = "Update HeaderTrailer Set NoOfRecords = '" & SqlText(NoOfRecords) & "' WHERE [ID] = " & Acc.DMax("ID", "HeaderTrailer")
 
         Return SQL1
     End Function

@@ -646,8 +646,8 @@ DirPathExit:
 
 
     ''' <summary>
-    ''' "C:\POS\data.txt" gives "data.txt". Input under 4 characters, ending in a backslash, or with
-    ''' no backslash gives "".
+    ''' "C:\POS\data.txt" gives "data.txt", as does "/pos/data.txt" where "/" separates folders. Input
+    ''' under 4 characters, ending in a backslash, or with no separator gives "".
     ''' </summary>
     Function DirFileOnly(ByVal PathWithFile As String) As String
 
@@ -668,7 +668,7 @@ DirPathExit:
         While Counter < WholeLength + 1 And FoundMark = False
             aString = Right$(PathWithFile, Counter)
 
-            If Left$(aString, 1) = "\" Then
+            If Left$(aString, 1) = "\" Or Left$(aString, 1) = IO.Path.DirectorySeparatorChar Then
                 DirFileOnly = Right$(PathWithFile, Counter - 1)
 
                 aString2 = Left$(PathWithFile, WholeLength - (Counter - 1))
