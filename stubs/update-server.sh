@@ -4,7 +4,7 @@
 #        bash stubs/update-server.sh stop
 #   start points pos-vendor.example at 127.0.0.1 in /etc/hosts (left there), fills
 #   $POS_VENDOR_SITE (default /tmp/pos-vendor-site) with updates/GI.TXT = VERSION (no newline),
-#   updates/GI.EXE = a copy of src/bin/Debug/net48/SSI.exe (or SSI.EXE) and GiChangeLog.htm (in
+#   updates/GI.EXE = a copy of src/bin/Debug/net48/SSI.EXE and GiChangeLog.htm (in
 #   updates/ and at the site root, where the program's Check For Updates window points), and
 #   serves it; the server's pid is kept in $POS_VENDOR_SITE.pid, its log in $POS_VENDOR_SITE.log.
 set -euo pipefail
@@ -35,12 +35,8 @@ case "${1:-}" in
 start)
     version=${2:-}
     if [ -z "$version" ]; then echo "usage: $0 start VERSION | $0 stop" >&2; exit 2; fi
-    exe=""
-    for name in SSI.EXE SSI.exe; do
-        f="$repo/src/bin/Debug/net48/$name"
-        if [ -f "$f" ] && { [ -z "$exe" ] || [ "$f" -nt "$exe" ]; }; then exe=$f; fi
-    done
-    [ -n "$exe" ] || { echo "update-server.sh: no SSI.exe in src/bin/Debug/net48: build first (dotnet build src/EvleVia.vbproj)" >&2; exit 1; }
+    exe="$repo/src/bin/Debug/net48/SSI.EXE"
+    [ -f "$exe" ] || { echo "update-server.sh: no SSI.EXE in src/bin/Debug/net48: build first (dotnet build src/EvleVia.vbproj)" >&2; exit 1; }
     [ -f "$pidfile" ] && stop
     if curl -s -o /dev/null --max-time 2 "http://127.0.0.1:80/"; then
         echo "update-server.sh: something else already answers on 127.0.0.1:80; stop it first" >&2
