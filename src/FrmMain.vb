@@ -30,8 +30,8 @@ Public Class FrmMain
             LastUsedPlu = 5000
             'set the initial load event through the timerLoad to make sure our app layout is drawn etc
             TimerLoad.Enabled = True
+            CheckBaseDepts()
         End If
-        CheckBaseDepts()
         Me.Cursor = Cursors.Default
         Me.Text = "ObneVel Supplier Interface                                                           Version: " + Application.ProductVersion
     End Sub

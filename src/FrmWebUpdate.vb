@@ -88,7 +88,7 @@ Public Class FrmWebUpdate
             getFile("http://pos-vendor.example/updates/GI.EXE", Start.APPPATH & "\GI.EXE")
             LblWait.Visible = False
             VsExt.WaitSmall()
-            Shell(START.APPPATH & "\GI.EXE", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(START.APPPATH, "GI.EXE"), AppWinStyle.NormalFocus)
             FrmMain.Close()
             Me.Close()
 
