@@ -103,6 +103,10 @@ Public Module Harness
                  For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
                      f.Dispose()
                  Next
+                 ' The main window outlives the tests: a load one test left pending (TimerLoad) or a
+                 ' window it left disabled is not carried into the next.
+                 MainForm.TimerLoad.Enabled = False
+                 MainForm.Enabled = True
              End Sub)
         If Folder IsNot Nothing Then IO.Directory.Delete(Folder, True)
         Messages.Clear()
@@ -159,6 +163,14 @@ Public Module Harness
 
     Public Function Scalar(ByVal table As DataTable) As Object
         Return If(table.Rows.Count = 0, Nothing, table.Rows(0)(0))
+    End Function
+
+    ''' <summary>
+    ''' Whether a control is set to show. Visible reads False for every control of the main window,
+    ''' which is never shown here, so Mono's own flag is read.
+    ''' </summary>
+    Public Function Shown(ByVal control As Control) As Boolean
+        Return CBool(GetType(Control).GetField("is_visible", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(control))
     End Function
 
     ''' <summary>The main window, the default instance every form refers to (never shown here).</summary>
