@@ -52,7 +52,7 @@ Public Class ScreenTests
     Private Shared Function Open(ByVal start As Action, ByVal name As String) As Form
         start()
         Dim f As Form = Application.OpenForms(name)
-        Harness.Pump(300)
+        Harness.Pump(500)
         Ctl(Of ComboBox)(f, "DateSelected").SelectedIndex = 0
         Ctl(Of Button)(f, "BtnLoad").PerformClick()
         Return f
