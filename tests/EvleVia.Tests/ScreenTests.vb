@@ -49,14 +49,21 @@ Public Class ScreenTests
     End Function
 
     ''' <summary>Opens a screen from the main window, lets its timer fill the date list, picks the newest date and loads.</summary>
-    Private Shared Function Open(ByVal start As Action, ByVal name As String) As Form
+    Private Shared Function Open(Of T As Form)(ByVal start As Action) As T
         start()
-        Dim f As Form = Application.OpenForms(name)
+        Dim f As T = CType(Application.OpenForms(GetType(T).Name), T)
         Harness.Pump(500)
         Ctl(Of ComboBox)(f, "DateSelected").SelectedIndex = 0
         Ctl(Of Button)(f, "BtnLoad").PerformClick()
         Return f
     End Function
+
+    ''' <summary>Both views of a screen: every row, then Show ObneVel items only.</summary>
+    Private Shared Sub AssertBothViews(ByVal f As Form)
+        Assert.Equal("A10001;A10002", Column(f, 2))
+        Ctl(Of Button)(f, "BtnView").PerformClick()
+        Assert.Equal("A10001", Column(f, 2))
+    End Sub
 
     Private Shared Function Column(ByVal f As Form, ByVal col As Integer) As String
         Return String.Join(";", Grid(f).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)))
@@ -123,7 +130,7 @@ Public Class ScreenTests
         ' A deal without a barcode is matched on its order code.
         Stock("INSERT INTO Deals (OrderCode, PLU, DealCartonCost, DealStartDate, DealEndDate) SELECT 'A10001', 0, 9.5, DealStartDate, DealEndDate FROM Deals LIMIT 1")
         Harness.OnUi(Sub()
-                         Dim f As Form = Open(Sub() Harness.Click(Harness.MainForm, "BtnDeals_Click"), "FrmDeals")
+                         Dim f As Form = Open(Of EvleVia.FrmDeals)(Sub() Harness.Click(Harness.MainForm, "BtnDeals_Click"))
                          Assert.Equal("A10001;A10002;A10001", Column(f, 2))
                          Assert.Equal("green;-;green", Colours(f))
                          Assert.Equal("A10002", OpenItem(f, 1).TlOrderCode.Text)
@@ -133,11 +140,9 @@ Public Class ScreenTests
     <Fact>
     Public Sub PromotionsToggleTheViewWriteNoSpecialAndExport()
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmPromotions = CType(Open(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"), "FrmPromotions"), EvleVia.FrmPromotions)
-                         Assert.Equal("A10001;A10002", Column(f, 2))
+                         Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
                          Assert.Equal("green;-", Colours(f))
-                         f.BtnView.PerformClick()
-                         Assert.Equal("A10001", Column(f, 2))
+                         AssertBothViews(f)
                          Assert.Equal("Show ALL items", f.BtnView.Text)
                          f.BtnView.PerformClick()
                          Raise(f, "OnCellContentClick", 1, 3)
@@ -152,7 +157,7 @@ Public Class ScreenTests
     <Fact>
     Public Sub QueueInObnevelSpecialsQueuesEveryPromotionInObneVel()
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmPromotions = CType(Open(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"), "FrmPromotions"), EvleVia.FrmPromotions)
+                         Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
                          f.MnSpecials.PerformClick()
                          Assert.Equal("green+gold;-", Colours(f))
                      End Sub)
@@ -163,7 +168,7 @@ Public Class ScreenTests
     <Fact>
     Public Sub RightClickAddsAnItemToTheBackOfficeUnderTheGroupChosen()
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmPromotions = CType(Open(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"), "FrmPromotions"), EvleVia.FrmPromotions)
+                         Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
                          Raise(f, "OnCellMouseClick", 1, 2, MouseButtons.Right)
                          Assert.Equal({"Please select target Group at bottom of screen"}, Harness.Messages)
                          f.ComboBox.Text = "GROCERY"
@@ -183,10 +188,8 @@ Public Class ScreenTests
     <Fact>
     Public Sub SpecialsToggleTheViewAndARightClickQueuesAnItemInObneVel()
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmSpecials = CType(Open(Sub() Harness.Click(Harness.MainForm, "BtnSpecials_Click"), "FrmSpecials"), EvleVia.FrmSpecials)
-                         Assert.Equal("A10001;A10002", Column(f, 2))
-                         f.BtnView.PerformClick()
-                         Assert.Equal("A10001", Column(f, 2))
+                         Dim f As EvleVia.FrmSpecials = Open(Of EvleVia.FrmSpecials)(Sub() Harness.Click(Harness.MainForm, "BtnSpecials_Click"))
+                         AssertBothViews(f)
                          Raise(f, "OnCellMouseClick", 0, 2, MouseButtons.Right)
                          Assert.Equal("green+gold", Colours(f))
                          Assert.Equal("A10001", OpenItem(f, 0).TlOrderCode.Text)
@@ -197,10 +200,8 @@ Public Class ScreenTests
     <Fact>
     Public Sub PriceChangesAlignCostsAndPricesAndWriteNoPriceDecrease()
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmPriceChange = CType(Open(Sub() Harness.Click(Harness.MainForm, "BtnPriceChange_Click"), "FrmPriceChange"), EvleVia.FrmPriceChange)
-                         Assert.Equal("A10001;A10002", Column(f, 2))
-                         f.BtnView.PerformClick()
-                         Assert.Equal("A10001", Column(f, 2))
+                         Dim f As EvleVia.FrmPriceChange = Open(Of EvleVia.FrmPriceChange)(Sub() Harness.Click(Harness.MainForm, "BtnPriceChange_Click"))
+                         AssertBothViews(f)
                          f.MnSpecials.PerformClick()
                          f.AlignAllPricesInObneVelToolStripMenuItem.PerformClick()
                          Raise(f, "OnCellContentClick", 0, 8)
@@ -215,7 +216,7 @@ Public Class ScreenTests
     Public Sub AlignAllPricesKeepsThePriceOfANoPriceDecreaseItemThatDecreases()
         Stock("UPDATE Stock SET NoPriceDecrease = 1; UPDATE PriceChange SET ChangeType = 'DEC', RRP = 3.0")
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmPriceChange = CType(Open(Sub() Harness.Click(Harness.MainForm, "BtnPriceChange_Click"), "FrmPriceChange"), EvleVia.FrmPriceChange)
+                         Dim f As EvleVia.FrmPriceChange = Open(Of EvleVia.FrmPriceChange)(Sub() Harness.Click(Harness.MainForm, "BtnPriceChange_Click"))
                          f.AlignAllPricesInObneVelToolStripMenuItem.PerformClick()
                      End Sub)
         Assert.Equal(3.5, Harness.Scalar(Harness.PosDb("SELECT Price1 FROM [Price List Areas]")))
@@ -240,11 +241,9 @@ Public Class ScreenTests
     <Fact>
     Public Sub LowerShelfItemsOpenFromTheFileMenu()
         Harness.OnUi(Sub()
-                         Dim f As EvleVia.FrmLowershelf = CType(Open(Sub() Harness.MainForm.LowerShelfToolStripMenuItem.PerformClick(), "FrmLowershelf"), EvleVia.FrmLowershelf)
-                         Assert.Equal("A10001;A10002", Column(f, 2))
+                         Dim f As EvleVia.FrmLowershelf = Open(Of EvleVia.FrmLowershelf)(Sub() Harness.MainForm.LowerShelfToolStripMenuItem.PerformClick())
                          Assert.Equal("green;-", Colours(f))
-                         f.BtnView.PerformClick()
-                         Assert.Equal("A10001", Column(f, 2))
+                         AssertBothViews(f)
                          Assert.Equal("A10001", OpenItem(f, 0).TlOrderCode.Text)
                      End Sub)
     End Sub
@@ -256,7 +255,7 @@ Public Class ScreenTests
                          go.Show()
                          go.BtnGo.PerformClick()
                          go.BtnClose.PerformClick()
-                         Dim f As EvleVia.FrmPrintJob = CType(Open(Sub() Harness.MainForm.PrintJobsToolStripMenuItem.PerformClick(), "FrmPrintJob"), EvleVia.FrmPrintJob)
+                         Dim f As EvleVia.FrmPrintJob = Open(Of EvleVia.FrmPrintJob)(Sub() Harness.MainForm.PrintJobsToolStripMenuItem.PerformClick())
                          Assert.Equal(CObj(Today), f.DateSelected.SelectedItem)
                          Assert.Equal("Price chg;Promotion;Special", Column(f, 0))
                          Raise(f, "OnColumnHeaderMouseClick", -1, 2)
