@@ -141,6 +141,11 @@ Public Module Harness
         EvleVia.Start.TillDataSet = New DataSet
     End Sub
 
+    ''' <summary>Makes the test folder the program's own: SSI.EXE beside the databases.</summary>
+    Public Sub InstallProgram()
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SSI.EXE"), IO.Path.Combine(Folder, "SSI.EXE"))
+    End Sub
+
     ''' <summary>Runs SQL straight on a SQLite file, for test data and checks.</summary>
     Public Sub RunSql(ByVal file As String, ByVal sql As String)
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file)

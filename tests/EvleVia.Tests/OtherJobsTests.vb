@@ -298,14 +298,6 @@ Public Class OtherJobsTests
         Run("xdotool", "mousemove --window " & window & " 10 10 click 1")
     End Sub
 
-    ''' <summary>The test folder as the program's: SSI.EXE and the dlls beside the databases.</summary>
-    Private Sub Install()
-        Dim here As String = AppDomain.CurrentDomain.BaseDirectory
-        For Each f As String In IO.Directory.GetFiles(here, "*.dll").Concat({IO.Path.Combine(here, "SSI.EXE")})
-            IO.File.Copy(f, IO.Path.Combine(Harness.Folder, IO.Path.GetFileName(f)))
-        Next
-    End Sub
-
     Private Function StartProgram(Optional ByVal clock As String = Nothing) As Process
         Dim info As New ProcessStartInfo("mono", "SSI.EXE") With {.WorkingDirectory = Harness.Folder, .UseShellExecute = False}
         If clock IsNot Nothing Then
@@ -326,7 +318,7 @@ Public Class OtherJobsTests
 
     <Fact>
     Public Sub CloseOnAnExpiredTrialEndsTheProgram()
-        Install()
+        Harness.InstallProgram()
         ' A first start 30 days ago writes the first-run marker with that day.
         Dim first As Process = StartProgram("-30d")
         Try
@@ -346,7 +338,7 @@ Public Class OtherJobsTests
 
     <Fact>
     Public Sub FileExitEndsTheProgram()
-        Install()
+        Harness.InstallProgram()
         Dim program As Process = StartProgram()
         Try
             Assert.True(WaitFor(Function() Window(program, "^CLOSE$") <> ""), "no trial window")
@@ -399,7 +391,7 @@ Public Class OtherJobsTests
 
     <Fact>
     Public Sub InstallUpdateRunsGiExeWhichCopiesItselfOverSsiExe()
-        Install()
+        Harness.InstallProgram()
         Dim ssi As String = IO.Path.Combine(Harness.Folder, "SSI.EXE"), gi As String = IO.Path.Combine(Harness.Folder, "GI.EXE")
         IO.File.SetLastWriteTime(ssi, New Date(2001, 1, 1))
         Dim updater As Process = Nothing

@@ -48,11 +48,7 @@ Public Class UpdateJobsTests
 
     <Fact>
     Public Sub StartUpgradesStockAndLoadsThePointOfSalePrices()
-        Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SSI.EXE")
-        For Each f As String In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll")
-            IO.File.Copy(f, IO.Path.Combine(Harness.Folder, IO.Path.GetFileName(f)))
-        Next
-        IO.File.Copy(exe, IO.Path.Combine(Harness.Folder, "SSI.EXE"))
+        Harness.InstallProgram()
         Harness.RunSql(IO.Path.Combine(Harness.Folder, "Stock.mde"),
             "INSERT INTO Stock (OrderCode, PLU, Department, [Sub-Dept], Cartoncost, CartonQty, RRP) VALUES ('A10001', 9300000000011, '010', '011', 240.0, 12, 3.5)")
         ' The stand-in's script points the registry at the back-office database, as README says.
