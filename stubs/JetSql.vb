@@ -1,7 +1,6 @@
 ' Part of the stand-in for the Microsoft Jet OLE DB provider: turns the Jet SQL the program sends
 ' into SQL that SQLite reads the same way, and gives SQLite the Jet functions Int, Str and Now.
 ' Dates are kept as ISO text (yyyy-MM-dd HH:mm:ss), so they sort, compare and read back as Date.
-Imports System.Text.RegularExpressions
 
 Namespace Global.System.Data.OleDb
 

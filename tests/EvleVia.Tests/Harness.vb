@@ -1,5 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
