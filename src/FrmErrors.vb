@@ -102,6 +102,7 @@ Public Class FrmErrors
             Exit Sub
         Else
             LastOrderCode = CStr(Grid.CurrentRow.Cells(0).Value)
+            FrmPlu.Close()
             FrmPlu.Show()
         End If
     End Sub

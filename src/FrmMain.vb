@@ -41,9 +41,6 @@ Public Class FrmMain
         'check versions and preform updates over time
 
         Dim sVersion As Long
-        ' Versions step forward in sequence. A fresh database goes from 0 to 1 to 2 in one call,
-        ' because sVersion is changed only in the first block. The step to 3.0 therefore runs on
-        ' the next start, when the stored value reads back as 2.
         sVersion = db.Dlookup("Value", "[System]", False, False, "[Property] = 'Version'")
         'ADD VERSION 1.0 IF NOT EXISTS
         If sVersion = 0 Then
@@ -55,6 +52,7 @@ Public Class FrmMain
         If sVersion = 1 Then
             db.RunSql("Update [system] Set [Value] = '2.0' WHERE [Property] = 'Version'")
             db.RunSql("Insert into [system] ([Property],[Value]) VALUES ('AlignGroups','N');")
+            sVersion = 2
         End If
         If sVersion = 2 Then
             db.RunSql("Update [system] Set [Value] = '3.0' WHERE [Property] = 'Version'")
@@ -90,7 +88,7 @@ Public Class FrmMain
         'default the locations of the file dialog
         OpenFileDialog1.Filter = "Gmc files (*.gmc)|*.gmc|All files (*.*)|*.*"
         OpenFileDialog1.InitialDirectory = MYDOCS
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         FILETOPROCESS = OpenFileDialog1.FileName
         ' The form stays disabled during the import so a second import cannot start.
         Me.Enabled = False
@@ -691,6 +689,7 @@ Public Class FrmMain
         Next X
         lblwait.Visible = False
         MsgBox("Update complete.. Please restart program.", MsgBoxStyle.Information)
+        Me.Enabled = True
         Me.Close()
     End Sub
 
@@ -715,7 +714,7 @@ Public Class FrmMain
         'default the locations of the file dialog
         OpenFileDialog1.Filter = "Gmc files (*.gmc)|*.gmc|All files (*.*)|*.*"
         OpenFileDialog1.InitialDirectory = MYDOCS
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         FILETOPROCESS = OpenFileDialog1.FileName
         Me.Enabled = False
         If FILETOPROCESS <> "" Then

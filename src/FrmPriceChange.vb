@@ -288,6 +288,7 @@ Partial Public Class FrmPriceChange
         If Grid.SelectedRows.Count = 0 Then Exit Sub
 
         LastOrderCode = Grid.CurrentRow.Cells(2).Value
+        My.Forms.FrmPlu.Close()
         My.Forms.FrmPlu.Show()
     End Sub
 
@@ -391,7 +392,7 @@ Partial Public Class FrmPriceChange
 
         SaveFileDialog1.Filter = "Csv files (*.CSV)|*.csv|All files (*.*)|*.*"
         SaveFileDialog1.FileName = MYDOCS & "\PriceChange.Csv"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         FileName = SaveFileDialog1.FileName
         Dim DefaultSaveFolder As String = SaveFileDialog1.InitialDirectory
@@ -557,6 +558,7 @@ Partial Public Class FrmPriceChange
             ' CellContentClick fires before the checkbox edit is committed, so the cell still
             ' holds the old value and Not gives the state the user just chose.
             Dim Checked As Boolean = Not Grid.CurrentCell.Value
+            Grid.CurrentCell.Value = Checked
             'Update the bool value
             If LineItem = 7 Then
                 FldName = "NoSpecial"

@@ -31,6 +31,7 @@ Public Class FrmPrintJob
         ' The date goes into the Jet SQL as a #-delimited literal, so the check above must reject
         ' anything CDate cannot convert.
         DsDeals &= " WHERE PrintJobs.RecordDate = #" & YankFormat(CDate(DateSelected.Text)) & "# "
+        If ObnevelOnly = True Then DsDeals &= " AND PrintJobs.OrderCode IN (SELECT Stock.OrderCode FROM Stock WHERE Stock.InObnevel = 1)"
         DsDeals &= " ORDER BY PrintJobs.RecordDate DESC , PrintJobs.Type, PrintJobs.Description "
         Grid.DataSource = GetData(DsDeals)
         ' Column indexes follow the SELECT order: Type, OrderCode, Description, Barcode, Price,
@@ -64,11 +65,22 @@ Public Class FrmPrintJob
 
     End Sub
     Private Sub ToggleShowObnevelOnly()
+        ' FlatStyle doubles as the toggle state. Standard means all items are showing.
+        If BtnView.FlatStyle = FlatStyle.Standard Then
+            PopulateGrid(True)
+            BtnView.Text = "Show ALL items"
+            BtnView.FlatStyle = FlatStyle.Flat
+        Else
+            PopulateGrid(False)
+            BtnView.Text = "Show ObneVel items only"
+            BtnView.FlatStyle = FlatStyle.Standard
+        End If
     End Sub
 
     Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         If Grid.SelectedCells.Count = 0 Then Exit Sub
         LastOrderCode = CStr(Grid.CurrentRow.Cells(1).Value)
+        FrmPlu.Close()
         FrmPlu.Show()
 
     End Sub

@@ -210,6 +210,7 @@ exitp:
         If Me.Grid.SelectedCells.Count = 0 Then Exit Sub
         ' LastOrderCode is set before FrmPlu is shown so it is available when that form opens.
         LastOrderCode = CStr(Grid.CurrentRow.Cells(2).Value)
+        My.Forms.FrmPlu.Close()
         My.Forms.FrmPlu.Show()
     End Sub
 
@@ -343,7 +344,7 @@ exitp:
     ''' </summary>
     Private Sub MnSpecials_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnSpecials.Click
         For i As Long = 0 To Grid.Rows.Count - 1
-            AddSpecial(i)
+            If Not Grid.Rows(i).Cells(3).Value Then AddSpecial(i)
         Next
     End Sub
     ''' <summary>

@@ -23,6 +23,42 @@ Public Class FrmSpecials
 
     End Sub
 
+    ''' <summary>The next grid row to print, carried from one page to the next.</summary>
+    Private PrintRow As Integer
+
+    Private Sub Pdoc1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Pdoc1.PrintPage
+        ' Each page holds the title and loaded date, the column headers, then as many rows as fit.
+        Dim y As Single = e.MarginBounds.Top
+        Dim Line As String = ""
+        PrintText(e, y, Me.Text & "  " & DateSelected.Text)
+        For Each Column As DataGridViewColumn In Grid.Columns
+            Line &= Column.HeaderText & "  "
+        Next
+        PrintText(e, y, Line)
+        Do While PrintRow < Grid.Rows.Count
+            Line = ""
+            For Each Cell As DataGridViewCell In Grid.Rows(PrintRow).Cells
+                Line &= CStr(Cell.FormattedValue) & "  "
+            Next
+            If Not PrintText(e, y, Line) Then Exit Do
+            PrintRow += 1
+        Loop
+        e.HasMorePages = PrintRow < Grid.Rows.Count
+        If Not e.HasMorePages Then PrintRow = 0
+    End Sub
+
+    ''' <summary>
+    ''' Draws the text at y, wrapped between the margins, and moves y below it. Returns False,
+    ''' drawing nothing, when it would pass the bottom margin.
+    ''' </summary>
+    Private Function PrintText(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef y As Single, ByVal Text As String) As Boolean
+        Dim Height As Single = e.Graphics.MeasureString(Text, Grid.Font, e.MarginBounds.Width).Height
+        If y + Height > e.MarginBounds.Bottom Then Return False
+        e.Graphics.DrawString(Text, Grid.Font, Brushes.Black, New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, Height))
+        y += Height
+        Return True
+    End Function
+
     Private Sub FrmSpecials_Resize(ByVal sender As Object, _
     ByVal e As System.EventArgs) Handles Me.Resize
 
@@ -304,6 +340,7 @@ Public Class FrmSpecials
 
         Start.LastOrderCode = Grid.CurrentRow.Cells(2).Value
 
+        FrmPlu.Close()
         FrmPlu.Show()
 
     End Sub

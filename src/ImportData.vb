@@ -511,7 +511,7 @@ Module ImportData
         StockSQL = "UPDATE Stock SET MinorderQty = " & NewCartonQty & ", CartonQty = " & CartonQty & ","
         StockSQL &= " CartonCost = " & CartonCost & ", RRPMultiple = '" & SqlText(RRPMultiple) & "', RRP = " & RRP & ","
         StockSQL &= " CostChangeTypeIndicator = '" & SqlText(CostChangeTypeIndicator) & "', SuggestedRetailPrice = " & SuggestedRetailPrice & ","
-        StockSQL &= " FreightFeevalue = " & FreightFeeValue & ", freightFeeFlag = '" & SqlText(FreightFeeFlag) & "', DateEdited = #" & DateEdited & "#"
+        StockSQL &= " FreightFeevalue = " & FreightFeeValue & ", freightFeeFlag = '" & SqlText(FreightFeeFlag) & "', DateEdited = #" & YankFormat(DateEdited) & "#"
         StockSQL = StockSQL & " WHERE (Stock.OrderCode = '" & SqlText(OrderCode) & "');"
 
         Return StockSQL
@@ -633,7 +633,7 @@ Module ImportData
         SQL &= " ServiceFeeFlag = '" & SqlText(ServiceFeeFlag) & "', PartCaseFeevalue = " & PartCaseFeevalue & ", PartCaseFeeFlag = '" & SqlText(PartCaseFeeFlag) & "',"
         SQL &= " NotForSaleFlag = '" & SqlText(NotForSaleFlag) & "', EnterQtyFlag = '" & SqlText(EnterQtyFlag) & "', EnterPriceFlag = '" & SqlText(EnterPriceFlag) & "',"
         SQL &= " RangeIndicator = '" & SqlText(RangeIndicator) & "', PrimaryPLU = '" & SqlText(PrimaryPLU) & "', SubSection = '" & SqlText(SubSection) & "',"
-        SQL &= " SupplierReference = '" & SqlText(SupplierReference) & "', PalletQty = " & PalletQty & ", DateEdited = #" & Now & "#"
+        SQL &= " SupplierReference = '" & SqlText(SupplierReference) & "', PalletQty = " & PalletQty & ", DateEdited = #" & YankFormat(Now) & "#"
         SQL = SQL & " WHERE (Stock.OrderCode = '" & SqlText(OrderCode) & "');"
         Return SQL
 
@@ -788,7 +788,7 @@ Module ImportData
         SQL = SQL2
         SQL2 = SQL & ",'" & SqlText(NotForSaleFlag) & "','" & SqlText(EnterQtyFlag) & "','" & SqlText(EnterPriceFlag) & "','" & SqlText(RangeIndicator) & "'"
         SQL = SQL2
-        SQL2 = SQL & ",'" & SqlText(PrimaryPLU) & "','" & SqlText(SubSection) & "','" & SqlText(SupplierReference) & "'," & PalletQty & ", #" & HostDate & "#, " & SNoPriceDecerease & "," & SNoSpecial & ");"
+        SQL2 = SQL & ",'" & SqlText(PrimaryPLU) & "','" & SqlText(SubSection) & "','" & SqlText(SupplierReference) & "'," & PalletQty & ", #" & YankFormat(HostDate) & "#, " & SNoPriceDecerease & "," & SNoSpecial & ");"
         PreProcessLine = "Delete * From Stock WHERE (OrderCode = '" & SqlText(OrderCode) & "');"
 
         Return SQL2

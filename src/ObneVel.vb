@@ -272,7 +272,7 @@ nextOne:
         End If
 
         Description = SamDB.Dlookup("LongDescription", "PLU", True, False, "PLUID = " & PluID)
-        Call Ext.AddPrintJob(OrderCode, Description, barcode, Price, StartDate, "User Spec")
+        If AppendToFile Then Call Ext.AddPrintJob(OrderCode, Description, barcode, Price, StartDate, "User Spec")
 
         dt = SamDB.GetDataTable("Select AreaId, Area From Area")
         RecordCount = dt.Rows.Count

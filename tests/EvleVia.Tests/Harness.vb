@@ -12,7 +12,7 @@ Public Module Harness
     Private WithEvents Closer As Timer
     ''' <summary>The text of every message box answered, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
-    ''' <summary>Button texts to press on the next message boxes (OK or Yes when empty), or a file name for the next file dialog.</summary>
+    ''' <summary>Button texts to press on the next message boxes (OK or Yes when empty), or a file name for the next file dialog (Cancel cancels it).</summary>
     Public ReadOnly Answers As New Queue(Of String)
     Public Folder As String
     Public ReadOnly RepoRoot As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
@@ -47,12 +47,13 @@ Public Module Harness
 
     Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
         For Each f As Form In Application.OpenForms
-            ' Mono's file dialog form: the next answer is the file name typed in, then Save/Open.
+            ' Mono's file dialog form: the next answer is the file name typed in, then Save/Open (or Cancel).
             If f.GetType().Name = "DialogForm" AndAlso Answers.Count > 0 Then
                 Dim dialog As Object = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
                 If TypeOf dialog Is FileDialog Then
-                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox).Text = Answers.Dequeue()
-                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                    Dim answer As String = Answers.Dequeue()
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox).Text = answer
+                    CType(GetType(FileDialog).GetField(If(answer = "Cancel", "cancelButton", "openSaveButton"), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
                     Exit For
                 End If
             End If

@@ -10,7 +10,6 @@ Public Class OtherJobsTests
         Stock = IO.Path.Combine(Harness.Folder, "Stock.mde")
         ' As on a start: the System rows of the current version.
         Harness.OnUi(Sub() Harness.CallPrivate(Main, "CheckVersion"))
-        Harness.OnUi(Sub() Harness.CallPrivate(Main, "CheckVersion"))
     End Sub
 
     Private Shared Function Main() As EvleVia.FrmMain
@@ -419,6 +418,10 @@ Public Class OtherJobsTests
             Assert.True(WaitFor(Function() Window(updater, "^SSI$") <> ""), "no message at the end")
             Assert.Equal(IO.File.ReadAllBytes(gi), IO.File.ReadAllBytes(ssi))
             Assert.True(IO.File.GetLastWriteTime(ssi) > New Date(2001, 1, 1))
+            ' OK on the message ends the copy.
+            ClickOn(Window(updater, "^SSI$"))
+            Run("xdotool", "key Return")
+            Assert.True(WaitFor(Function() CommandLine(updater.Id) = "", 30), "GI.EXE did not end")
         Finally
             UpdateServer("stop")
             If updater IsNot Nothing AndAlso Not updater.HasExited Then updater.Kill()

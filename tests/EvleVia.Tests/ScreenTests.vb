@@ -155,9 +155,13 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub QueueInObnevelSpecialsQueuesEveryPromotionInObneVel()
+    Public Sub QueueInObnevelSpecialsQueuesEveryPromotionInObneVelNotTickedNoSpecial()
         Harness.OnUi(Sub()
                          Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
+                         Raise(f, "OnCellContentClick", 0, 3)
+                         f.MnSpecials.PerformClick()
+                         Assert.Equal("green;-", Colours(f))
+                         Raise(f, "OnCellContentClick", 0, 3)
                          f.MnSpecials.PerformClick()
                          Assert.Equal("green+gold;-", Colours(f))
                      End Sub)
@@ -195,6 +199,27 @@ Public Class ScreenTests
                          Assert.Equal("A10001", OpenItem(f, 0).TlOrderCode.Text)
                      End Sub)
         Assert.Equal("1|1|" & CStr(Today) & "|" & CStr(Today.AddDays(7)) & "|2.19", Rows(Harness.PosDb("SELECT PLUID, AreaID, Datestart, DateFinish, SpecialPrice FROM Specials")))
+    End Sub
+
+    <Fact>
+    Public Sub SpecialsPrintOneRowAPageWhenAPageHoldsOneRow()
+        Harness.OnUi(Sub()
+                         Dim f As EvleVia.FrmSpecials = Open(Of EvleVia.FrmSpecials)(Sub() Harness.Click(Harness.MainForm, "BtnSpecials_Click"))
+                         Using page As New Drawing.Bitmap(100, 100), g As Drawing.Graphics = Drawing.Graphics.FromImage(page)
+                             ' Room for the title, the column headers and one row, each a line.
+                             Dim margins As New Drawing.Rectangle(0, 0, 5000, CInt(g.MeasureString("X", f.Grid.Font).Height * 3.5))
+                             ' A second print starts again from the first row.
+                             For Each print As Integer In {1, 2}
+                                 Dim pages As Integer = 0, e As Drawing.Printing.PrintPageEventArgs
+                                 Do
+                                     e = New Drawing.Printing.PrintPageEventArgs(g, margins, margins, Nothing)
+                                     Harness.CallPrivate(f, "Pdoc1_PrintPage", f.Pdoc1, e)
+                                     pages += 1
+                                 Loop While e.HasMorePages
+                                 Assert.Equal(2, pages)
+                             Next
+                         End Using
+                     End Sub)
     End Sub
 
     <Fact>
@@ -255,9 +280,15 @@ Public Class ScreenTests
                          go.Show()
                          go.BtnGo.PerformClick()
                          go.BtnClose.PerformClick()
+                         ' And one for an item no longer in ObneVel.
+                         Stock("INSERT INTO PrintJobs (OrderCode, Barcode, RecordDate, Description, Price, Type) SELECT 'A10002', '9300000000028', RecordDate, 'OAT BISCUIT', 2.69, 'User Spec' FROM PrintJobs LIMIT 1")
                          Dim f As EvleVia.FrmPrintJob = Open(Of EvleVia.FrmPrintJob)(Sub() Harness.MainForm.PrintJobsToolStripMenuItem.PerformClick())
                          Assert.Equal(CObj(Today), f.DateSelected.SelectedItem)
-                         Assert.Equal("Price chg;Promotion;Special", Column(f, 0))
+                         Assert.Equal("Price chg;Promotion;Special;User Spec", Column(f, 0))
+                         f.BtnView.PerformClick()
+                         Assert.Equal("Price chg;Promotion;Special|Show ALL items", Column(f, 0) & "|" & f.BtnView.Text)
+                         f.BtnView.PerformClick()
+                         Assert.Equal("Price chg;Promotion;Special;User Spec|Show ObneVel items only", Column(f, 0) & "|" & f.BtnView.Text)
                          Raise(f, "OnColumnHeaderMouseClick", -1, 2)
                          Assert.Equal("A10001", OpenItem(f, 0).TlOrderCode.Text)
                      End Sub)

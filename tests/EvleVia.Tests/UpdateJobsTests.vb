@@ -64,7 +64,7 @@ Public Class UpdateJobsTests
         Finally
             If Not program.HasExited Then program.Kill()
         End Try
-        Assert.Equal("2.0", Harness.Scalar(Harness.StockDb("SELECT Value FROM System WHERE Property = 'Version'")))
+        Assert.Equal("3.0", Harness.Scalar(Harness.StockDb("SELECT Value FROM System WHERE Property = 'Version'")))
         Assert.Equal("N", Harness.Scalar(Harness.StockDb("SELECT Value FROM System WHERE Property = 'AlignGroups'")))
         ' The item's department pair is unknown, so it moves to the base 999 department.
         Assert.Equal("999", Harness.Scalar(Harness.StockDb("SELECT [Sub-Dept] FROM Stock")))
@@ -74,10 +74,8 @@ Public Class UpdateJobsTests
     End Sub
 
     <Fact>
-    Public Sub CheckVersionStepsToThreeOnTheSecondStart()
-        For i As Integer = 1 To 2
-            Harness.OnUi(Sub() Harness.CallPrivate(Harness.MainForm, "CheckVersion"))
-        Next
+    Public Sub CheckVersionStepsToThreeOnTheFirstStart()
+        Harness.OnUi(Sub() Harness.CallPrivate(Harness.MainForm, "CheckVersion"))
         Dim system As DataTable = Harness.StockDb("SELECT Property, Value FROM System ORDER BY Property")
         Assert.Equal("AlignGroups=N;LastFile=;NoPriceDecrease=False;NoSpecials=False;Version=3.0",
                      String.Join(";", system.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1))))
@@ -118,15 +116,29 @@ Public Class UpdateJobsTests
     End Sub
 
     <Fact>
+    Public Sub CancelInTheImportDialogImportsNothing()
+        Harness.Answers.Enqueue(UpdateFile())
+        Harness.OnUi(Sub() Harness.Click(Harness.MainForm, "BtnImportfile_Click"))
+        Assert.Equal("2", Harness.OnUi(Function() Harness.MainForm.dStockItems.Text))
+        Harness.Answers.Enqueue("Cancel")
+        Harness.OnUi(Sub() Harness.MainForm.ImportHostFileToolStripMenuItem.PerformClick())
+        Assert.Empty(Harness.Messages)
+        Assert.Equal(1L, Harness.Scalar(Harness.StockDb("SELECT COUNT(*) FROM HeaderTrailer")))
+    End Sub
+
+    <Fact>
     Public Sub HashHeaderAndDollarTrailerMakeOneHeaderWithItsCount()
-        Dim file As String = Gmc.Write("#HDR" & Today.ToString("dd/MM/yyyy") & "     WEEK51",
+        ' A day that could also be read as a month.
+        Dim hostDate As New Date(2026, 12, 1)
+        Dim file As String = Gmc.Write("#HDR" & hostDate.ToString("dd/MM/yyyy") & "     WEEK51",
                                        Gmc.Item("A10003", "9300000000059", "999", "999", "TEA", 10, 20.0, 4.0),
                                        "$00003")
         Import(file)
         Dim header As DataRow = Harness.StockDb("SELECT HostDate, NoOfRecords FROM HeaderTrailer").Rows(0)
-        Assert.Equal({CObj(Today), "00003"}, {header(0), header(1)})
+        Assert.Equal({CObj(hostDate), "00003"}, {header(0), header(1)})
+        Assert.Equal(hostDate, Harness.Scalar(Harness.StockDb("SELECT DateCreated FROM Stock")))
         Assert.Equal(1L, Harness.Scalar(Harness.StockDb("SELECT COUNT(*) FROM HeaderTrailer")))
-        Assert.Equal(Today.ToString("dd/MM/yyyy"), Harness.OnUi(Function() Harness.MainForm.DtLastImport.Text))
+        Assert.Equal(hostDate.ToString("d"), Harness.OnUi(Function() Harness.MainForm.DtLastImport.Text))
         Assert.Equal("1", Harness.OnUi(Function() Harness.MainForm.dStockItems.Text))
     End Sub
 
@@ -169,6 +181,8 @@ Public Class UpdateJobsTests
         Assert.Contains("Shop,9300000000042,A10001,CHOC BISCUIT 500G,.,GROCERY,.,10,2.80,0.00,0.00,0.00,0.00, ,A10001", labels)
         Dim printJob() As String = IO.File.ReadAllLines(IO.Path.Combine(Harness.Folder, "docs", "PrintJob.CSV"))
         Assert.Contains("A10001,CHOC BISCUIT 500G, 9300000000042,$2.80," & Today.ToString("dd/MM/yyyy") & ",Price chg", printJob)
+        ' The header and the three print jobs: queueing the specials adds no 'User Spec' line.
+        Assert.Equal(4, printJob.Length)
         Assert.Equal(0L, Harness.Scalar(Harness.StockDb("SELECT COUNT(*) FROM HeaderTrailer WHERE Processed = 0")))
         Assert.Contains("PRINTJOB.CSV and LABELS.TXT successfully exported." & vbCr & vbCr & "3 Items Exported", Harness.Messages)
         Assert.True(Harness.OnUi(Function() Harness.MainForm.Enabled))
