@@ -54,7 +54,7 @@ Public Class FrmSpecials
     Private Function PrintText(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef y As Single, ByVal Text As String) As Boolean
         Dim Height As Single = e.Graphics.MeasureString(Text, Grid.Font, e.MarginBounds.Width).Height
         If y + Height > e.MarginBounds.Bottom Then Return False
-        e.Graphics.DrawString(Text, Grid.Font, Brushes.Black, New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, Height))
+        e.Graphics.DrawString(Text, Grid.Font, Brushes.Black, New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, e.MarginBounds.Bottom - y))
         y += Height
         Return True
     End Function

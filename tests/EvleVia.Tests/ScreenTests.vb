@@ -205,16 +205,20 @@ Public Class ScreenTests
     Public Sub SpecialsPrintOneRowAPageWhenAPageHoldsOneRow()
         Harness.OnUi(Sub()
                          Dim f As EvleVia.FrmSpecials = Open(Of EvleVia.FrmSpecials)(Sub() Harness.Click(Harness.MainForm, "BtnSpecials_Click"))
-                         Using page As New Drawing.Bitmap(100, 100), g As Drawing.Graphics = Drawing.Graphics.FromImage(page)
+                         Using page As New Drawing.Bitmap(400, 100), g As Drawing.Graphics = Drawing.Graphics.FromImage(page)
+                             Dim line As Single = g.MeasureString("X", f.Grid.Font).Height
                              ' Room for the title, the column headers and one row, each a line.
-                             Dim margins As New Drawing.Rectangle(0, 0, 5000, CInt(g.MeasureString("X", f.Grid.Font).Height * 3.5))
+                             Dim margins As New Drawing.Rectangle(0, 0, 5000, CInt(line * 3.5))
                              ' A second print starts again from the first row.
                              For Each print As Integer In {1, 2}
                                  Dim pages As Integer = 0, e As Drawing.Printing.PrintPageEventArgs
                                  Do
+                                     g.Clear(Drawing.Color.White)
                                      e = New Drawing.Printing.PrintPageEventArgs(g, margins, margins, Nothing)
                                      Harness.CallPrivate(f, "Pdoc1_PrintPage", f.Pdoc1, e)
                                      pages += 1
+                                     ' The row's text is on the third line.
+                                     Assert.True(Enumerable.Range(0, 400).Any(Function(x) page.GetPixel(x, CInt(line * 2.5)).R < 128), "no row drawn")
                                  Loop While e.HasMorePages
                                  Assert.Equal(2, pages)
                              Next
