@@ -39,7 +39,7 @@ Module Ext
 
         If iRowcount = -1 Then Exit Sub
 
-        Using log As IO.StreamWriter = New IO.StreamWriter(FileName, True)
+        Using log As IO.StreamWriter = New IO.StreamWriter(FileName, False)
 
             For i = 0 To iColcount
                 log.Write(Grid.Columns.Item(i).HeaderText & ",")
@@ -67,6 +67,8 @@ Module Ext
         Dim GetFile As Boolean
         Dim Logfile As Boolean
         TsUs = Start.MYDOCS & "\PrintJob.CSV"
+        ' Both files are comma separated, so a comma in the description becomes a space.
+        Description = VsExt.CleanString(Description)
         GetFile = VsExt.IsFile(TsUs)
 
         Logfile = VsExt.IsFile(start.ObneVelExportFileLocation)

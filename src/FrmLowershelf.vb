@@ -126,7 +126,7 @@ Public Class FrmLowershelf
                     Grid.Rows(I).Cells(10).Value = 1
                 End If
             Else
-                If Grid.Rows(I).Cells(10).Value = 1 Then Grid.Rows(I).DefaultCellStyle.BackColor = Color.SpringGreen
+                If Numberate(Nz(Grid.Rows(I).Cells(10).Value)) = 1 Then Grid.Rows(I).DefaultCellStyle.BackColor = Color.SpringGreen
             End If
         Next
 

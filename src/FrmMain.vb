@@ -186,7 +186,7 @@ Public Class FrmMain
                             If AddQuery.Length > 0 Then
                                 'if there is an additional query then load it and run it
                                 'move our import into a transaction to prevent corruption
-                                Dim x11 As OleDbTransaction
+                                Dim x11 As OleDbTransaction = Nothing
                                 Try
                                     x11 = conn.BeginTransaction
                                     Dim xt As New OleDbCommand(AddQuery, conn, x11)
@@ -196,12 +196,14 @@ Public Class FrmMain
                                     xt.Dispose()
                                     x11.Dispose()
                                 Catch ex As Exception
+                                    ' Disposing the transaction rolls it back, so the main query can start its own.
+                                    If x11 IsNot Nothing Then x11.Dispose()
                                     Me.Cursor = Cursors.Default
                                     Dim s As String
                                     s = ex.Message & " (" & ex.Source.ToString & ")"
                                     VsExt.Log("Query Error: " & s)
-                                    VsExt.Log(q)
-                                    MsgBox("error:" & q)
+                                    VsExt.Log(AddQuery)
+                                    MsgBox("error:" & AddQuery)
                                 End Try
                             End If
                             'load the stock items

@@ -44,6 +44,7 @@ Public Class FrmPlu
         TimerLoad.Enabled = False
         If LastOrderCode = "" Then
             Me.Close()
+            Exit Sub
         End If
 
         ' ObneVel is only ever assigned by this call. If it stays False, the till tab is hidden
@@ -191,8 +192,8 @@ Public Class FrmPlu
                     Else
                         ' Inactive areas still add one entry to each list, so ListAreas,
                         ' ListPrices and ListMargins stay row-aligned.
-                        ListPrices.Items.Add(vbNull)
-                        ListMargins.Items.Add(vbNull)
+                        ListPrices.Items.Add("")
+                        ListMargins.Items.Add("")
                     End If
                 Next
 

@@ -212,9 +212,9 @@ Partial Public Class FrmPriceChange
                 EveryTenthCount = 0
             End If
             PriceChange = False
-            Barcode = Grid.Rows(GridRow).Cells(15).Value
+            Barcode = Numberate(Nz(Grid.Rows(GridRow).Cells(15).Value))
 
-            If Grid.Rows(GridRow).Cells(14).Value = 1 Then
+            If Numberate(Nz(Grid.Rows(GridRow).Cells(14).Value)) = 1 Then
                 Grid.Rows(GridRow).DefaultCellStyle.BackColor = Color.SpringGreen
                 PriceChange = True
             Else
@@ -447,14 +447,14 @@ Partial Public Class FrmPriceChange
 
         ' Returns before any update when no row is marked as in the point-of-sale system.
         For Rowdex = 0 To GridRows
-            If Grid.Rows(Rowdex).Cells(14).Value = 1 Then SpItems += 1
+            If Numberate(Nz(Grid.Rows(Rowdex).Cells(14).Value)) = 1 Then SpItems += 1
         Next Rowdex
         If SpItems = 0 Then
             Exit Sub
         End If
 
         For SpGrid = 0 To GridRows
-            If Grid.Rows(SpGrid).Cells(14).Value = 1 Then
+            If Numberate(Nz(Grid.Rows(SpGrid).Cells(14).Value)) = 1 Then
                 OrderCode = Grid.Rows(SpGrid).Cells(2).Value
                 Price = Grid.Rows(SpGrid).Cells(15).Value
                 RRP = Grid.Rows(SpGrid).Cells(4).Value
@@ -508,11 +508,11 @@ Partial Public Class FrmPriceChange
         SpPluId = 0
         GridRows = Grid.Rows.Count - 1
         For Rowdex = 0 To GridRows
-            If Grid.Rows(Rowdex).Cells(14).Value = 1 Then SpItems += 1
+            If Numberate(Nz(Grid.Rows(Rowdex).Cells(14).Value)) = 1 Then SpItems += 1
         Next Rowdex
         If SpItems = 0 Then Exit Sub
         For SpGrid = 0 To GridRows
-            If Grid.Rows(SpGrid).Cells(14).Value = 1 Then
+            If Numberate(Nz(Grid.Rows(SpGrid).Cells(14).Value)) = 1 Then
 
                 OrderCode = Grid.Rows(SpGrid).Cells(2).Value
                 Price = Grid.Rows(SpGrid).Cells(15).Value
@@ -546,7 +546,7 @@ Partial Public Class FrmPriceChange
 
     Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
         'IF WE ARE ON A CHECKBOX COLUM.. CLICKED!
-        If Grid.SelectedCells(0).ColumnIndex = 7 Or Grid.SelectedCells(0).ColumnIndex = 8 Then
+        If e.RowIndex >= 0 And (e.ColumnIndex = 7 Or e.ColumnIndex = 8) Then
             Me.Cursor = Cursors.WaitCursor
             Dim USCon As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
 
@@ -586,7 +586,7 @@ Partial Public Class FrmPriceChange
         If Rowindex <> -1 Then
 
             'NOT ALREADY LOADED OR LOADED INTO OBNEVEL ALREADY
-            If Grid.Rows(Rowindex).Cells(14).Value = 1 Then Exit Sub
+            If Numberate(Nz(Grid.Rows(Rowindex).Cells(14).Value)) = 1 Then Exit Sub
 
             Me.Cursor = Cursors.WaitCursor
             Orderdcode = Grid.Rows(Rowindex).Cells(2).Value

@@ -137,12 +137,12 @@ Public Class FrmPrintJob
 
     Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
         'add-28-04-2005 allow change of setting
-        If Grid.SelectedCells(0).ColumnIndex <> 3 Then Exit Sub
+        If e.RowIndex < 0 Or e.ColumnIndex <> 3 Then Exit Sub
         Cursor = Cursors.WaitCursor
         Dim Db As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
         Dim index As Int32 = Grid.CurrentCell.ColumnIndex()
         Dim Row As Long = Grid.CurrentCell.RowIndex
-        Dim PluCode As String = Grid.Rows(Row).Cells(2).Value
+        Dim PluCode As String = Grid.Rows(Row).Cells(1).Value
         ' The stored flag becomes the inverse of the value shown in the cell.
         Dim value As Boolean = CBool(Not Grid.CurrentCell.Value)
         Dim What As String = "NoSpecial"

@@ -165,14 +165,18 @@ exitp:
                         Grid.Rows(i).Cells(16).Value = 1
                     End If
                 Else
-                    If Grid.Rows(i).Cells(16).Value = 1 Then
+                    If Numberate(Nz(Grid.Rows(i).Cells(16).Value)) = 1 Then
                         Grid.Rows(i).DefaultCellStyle.BackColor = Color.SpringGreen
                     End If
                 End If
-                If Grid.Rows(i).Cells(16).Value = 1 Then
-                    ' Finds the PLU by barcode, then marks the row queued when a Specials entry
-                    ' exists for that PLU.
-                    pluid = .Dlookup("pluid", "PLU barcode", False, False, "Barcode = '" & xbarcode & "'")
+                If Numberate(Nz(Grid.Rows(i).Cells(16).Value)) = 1 Then
+                    ' Finds the PLU as AddToSpecials does, by barcode or else by order code, then
+                    ' marks the row queued when a Specials entry exists for that PLU.
+                    If xbarcode.ToString.Length > 6 Then
+                        pluid = .Dlookup("pluid", "PLU barcode", False, False, "Barcode = '" & xbarcode & "'")
+                    Else
+                        pluid = .Dlookup("PluID", "PLU", False, False, "SupplierCode = '" & Replace(CStr(Grid.Rows(i).Cells(2).Value), "'", "''") & "'")
+                    End If
                     If .Dlookup("PLUid", "Specials", False, False, "PLUID = " & pluid) <> 0 Then
                         Grid.Rows(i).Cells(0).Style.BackColor = Color.Gold
                         Grid.Rows(i).Cells(1).Style.BackColor = Color.Gold
@@ -312,7 +316,7 @@ exitp:
     ''' price used is Promo RRP (column 9).
     ''' </summary>
     Private Sub AddSpecial(ByVal RowIndex As Long)
-        If Grid.Rows(RowIndex).Cells(16).Value <> 1 Then Exit Sub
+        If Numberate(Nz(Grid.Rows(RowIndex).Cells(16).Value)) <> 1 Then Exit Sub
         If Grid.Rows(RowIndex).Cells(0).Style.BackColor = Color.Gold Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Dim xcode As String
@@ -325,9 +329,8 @@ exitp:
         xstartdate = CDate(Grid.Rows(RowIndex).Cells(0).Value)
         xenddate = CDate(Grid.Rows(RowIndex).Cells(1).Value)
         xprice = CDbl(Grid.Rows(RowIndex).Cells(9).Value)
-        ' Now includes the time of day, so an end date of today at midnight is already earlier and
-        ' is rejected too.
-        If xenddate < Now Then
+        ' An end date is stored without a time, so a special that ends today is still added.
+        If xenddate < Today Then
             Me.Cursor = Cursors.Default
             MsgBox("The End Date for this special has already passed. Record will not be added", MsgBoxStyle.Information)
             Exit Sub
@@ -357,7 +360,7 @@ exitp:
             Me.Cursor = Cursors.Default
             GoTo exitp
         End If
-        If Grid.Rows(rowindex).Cells(16).Value = 1 Then
+        If Numberate(Nz(Grid.Rows(rowindex).Cells(16).Value)) = 1 Then
             AddSpecial(rowindex)
             GoTo exitp
         End If
@@ -388,9 +391,9 @@ exitp:
     End Sub
 
     Private Sub Grid_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
-        ' Only the No Special column reacts. The grid value is flipped first and then written to
+        ' Only a row's cell in the No Special column reacts, not its header. The grid value is flipped first and then written to
         ' Stock for that order code.
-        If Grid.SelectedCells(0).ColumnIndex = 3 Then
+        If e.RowIndex >= 0 And e.ColumnIndex = 3 Then
             Me.Cursor = Cursors.WaitCursor
             Dim dbc As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
             Dim ci As Integer

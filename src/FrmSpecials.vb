@@ -78,7 +78,7 @@ Public Class FrmSpecials
 
     Private Sub BtnLoad_Click(sender As System.Object, e As System.EventArgs) Handles BtnLoad.Click
 
-        PopulateGrid(False)
+        PopulateGrid(BtnView.FlatStyle = FlatStyle.Flat)
 
     End Sub
 
@@ -272,7 +272,7 @@ Public Class FrmSpecials
             Else
 
                 ' Rows with a barcode rely on stock.InObnevel as returned by the query.
-                If Grid.Rows(row).Cells(16).Value = 1 Then
+                If VsExt.Numberate(VsExt.Nz(Grid.Rows(row).Cells(16).Value)) = 1 Then
 
                     Grid.Rows(row).DefaultCellStyle.BackColor = Color.SpringGreen
                 End If
@@ -290,9 +290,14 @@ Public Class FrmSpecials
 
             barcode = VsExt.Numberate(Grid.Rows(row).Cells(15).Value)
 
-            If Grid.Rows(row).Cells(16).Value = 1 Then
+            If VsExt.Numberate(VsExt.Nz(Grid.Rows(row).Cells(16).Value)) = 1 Then
 
-                pluid = Dbadoconnexport.Dlookup("pluid", "PLU barcode", False, False, "Barcode = '" & barcode & "'")
+                ' The PLU is found as AddToSpecials finds it, by barcode or else by order code.
+                If barcode.ToString.Length > 6 Then
+                    pluid = Dbadoconnexport.Dlookup("pluid", "PLU barcode", False, False, "Barcode = '" & barcode & "'")
+                Else
+                    pluid = Dbadoconnexport.Dlookup("PluID", "PLU", False, False, "SupplierCode = '" & Replace(Grid.Rows(row).Cells(2).Value, "'", "''") & "'")
+                End If
 
                 If Dbadoconnexport.Dlookup("PLUid", "Specials", False, False, "PLUID = " & pluid) <> 0 Then
                     'marks this cell gold - in obnevel special queue
@@ -491,8 +496,8 @@ Public Class FrmSpecials
         'nospecial
         Dim Val As Boolean
 
-        ' Only clicks in the No special column toggle the flag.
-        If Not Grid.SelectedCells(0).ColumnIndex = 3 Then Exit Sub
+        ' Only clicks on a row's cell in the No special column toggle the flag.
+        If Not (e.RowIndex >= 0 And e.ColumnIndex = 3) Then Exit Sub
 
         Cursor = Cursors.WaitCursor
 
@@ -529,7 +534,7 @@ Public Class FrmSpecials
         ' Only rows flagged 1 in column 16 can be queued. The gold back colour on cell 0 is the
         ' only record that a special is already queued, so it must stay in step with the
         ' cross-check and this method.
-        If Grid.Rows(RowIndex).Cells(16).Value <> 1 Then Exit Sub
+        If VsExt.Numberate(VsExt.Nz(Grid.Rows(RowIndex).Cells(16).Value)) <> 1 Then Exit Sub
 
         'already queued in obneVel specials
         If Grid.Rows(RowIndex).Cells(0).Style.BackColor = Color.Gold Then Exit Sub
@@ -542,9 +547,8 @@ Public Class FrmSpecials
         Dim SpecialStop As Date = Grid.Rows(RowIndex).Cells(1).Value
         Dim SpecialR As Double = Grid.Rows(RowIndex).Cells(9).Value
 
-        ' Now includes the time of day. An end date stored without a time is midnight, so a
-        ' special that ends today is already refused.
-        If SpecialStop < Now Then
+        ' An end date is stored without a time, so a special that ends today is still added.
+        If SpecialStop < Today Then
             Cursor = Cursors.Default
             MsgBox("The End Date for this special has already passed. Record will not be added", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             Exit Sub
@@ -568,7 +572,7 @@ Public Class FrmSpecials
 
         ' Right-clicking a row that is already in the till queues its special instead. So the
         ' first right-click adds the item, and the next one queues the special.
-        If Grid.Rows(rowindex).Cells(16).Value = 1 Then
+        If VsExt.Numberate(VsExt.Nz(Grid.Rows(rowindex).Cells(16).Value)) = 1 Then
             AddSpecial(rowindex)
             Exit Sub
         End If

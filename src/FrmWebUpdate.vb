@@ -50,11 +50,11 @@ Public Class FrmWebUpdate
 
             Dim Count As Integer = Reader.Read(buffer, 0, 256)
             While Not Count = 0
-                Dim eInfo As String = New [String](buffer, 0, Count)
+                getVerion &= New [String](buffer, 0, Count)
                 Count = Reader.Read(buffer, 0, 256)
             End While
 
-            getVerion = New [String](buffer).TrimEnd(ChrW(0))
+            getVerion = getVerion.TrimEnd(ChrW(0))
 
 
 

@@ -503,7 +503,7 @@ Module ImportData
             PreProcessLine &= "OldRrpMultiple, OldFreightFee, CtnQty, CtnCost, RRP, RRPMultiple, FreightFee, dateEdited) VALUES ('" & ChangeType & "', "
             PreProcessLine &= "'" & SqlText(OrderCode) & "'," & OldMinOrderQty & "," & OldCartonCost & "," & OldMinOrderQty2 & "," & OldRRP & ", "
             PreProcessLine &= OldRRPMultipl & ", " & OldFreightfeeValue & "," & CartonQty & "," & CartonCost & "," & RRP & ", "
-            PreProcessLine &= RRPMultiple & "," & FreightFeeValue & ", #" & YankFormat(HostDate) & "#);"
+            PreProcessLine &= Numberate(RRPMultiple) & "," & FreightFeeValue & ", #" & YankFormat(HostDate) & "#);"
         Else
             PreProcessLine = ""
         End If
@@ -589,6 +589,8 @@ Module ImportData
         FreightFeeFlag = Fill(Line.Substring(108, 1).Trim, 1, "%", False)
 
         If Line.Length > 111 Then
+            ' The fields to the end of the record are read even when the line stops short of it.
+            Line = Fill(Line, 161, " ", False)
             LicenceFeevalue = Numberate(Line.Substring(109, 5).Trim) / 100
             LicenceFeeFlag = Fill(Line.Substring(114, 1).Trim, 1, "%", False)
             serviceFeevalue = Numberate(Line.Substring(115, 5).Trim) / 100
@@ -729,6 +731,8 @@ Module ImportData
         FreightFeeFlag = Fill(Line.Substring(131, 1).Trim, 1, "%", False)
 
         If Line.Length > 132 Then
+            ' The fields to the end of the record are read even when the line stops short of it.
+            Line = Fill(Line, 184, " ", False)
             LicenceFeevalue = Numberate(Line.Substring(132, 5).Trim) / 100
             LicenceFeeFlag = Fill(Line.Substring(137, 1).Trim, 1, "%", False)
             serviceFeevalue = Numberate(Line.Substring(138, 5).Trim) / 100

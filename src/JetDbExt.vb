@@ -105,8 +105,8 @@ Public Class JetDbExt
         If Len(Trim(searchstring)) > 0 Then
             sqlstring = sqlstring + " WHERE " & searchstring
         End If
+        Dim conn As OleDbConnection = New OleDbConnection(sqlconn)
         Try
-            Dim conn As OleDbConnection = New OleDbConnection(sqlconn)
             conn.Open()
             Dim adp As OleDbDataAdapter = New OleDbDataAdapter(sqlstring, conn)
             Dim ds As DataSet = New DataSet
@@ -121,6 +121,7 @@ Public Class JetDbExt
             adp.Dispose()
             conn.Dispose()
         Catch ex As Exception
+            conn.Dispose()
             MsgBox("dll JETDBEXT.DLL, function DCOUNT, ERROR: " & ex.Message, MsgBoxStyle.Critical, "ERROR")
         End Try
 
@@ -197,8 +198,8 @@ Public Class JetDbExt
             SqlString += " WHERE " & SearchSqlFragment
         End If
 
+        Dim conn As OleDbConnection = New OleDbConnection(sqlconn)
         Try
-            Dim conn As OleDbConnection = New OleDbConnection(sqlconn)
             conn.Open()
             Dim adp As OleDbDataAdapter = New OleDbDataAdapter(SqlString, conn)
             Dim ds As DataSet = New DataSet
@@ -220,6 +221,7 @@ Public Class JetDbExt
             conn.Dispose()
 
         Catch ex As Exception
+            conn.Dispose()
             MsgBox("dll JETDBEXT.DLL, function DLOOKUP, ERROR: " & ex.Message, MsgBoxStyle.Critical, "ERROR")
         End Try
 
@@ -263,6 +265,8 @@ Public Class JetDbExt
 
             Return ds
         Catch ex As Exception
+            adp.Dispose()
+            conn.Dispose()
             MsgBox("dll JETDBEXT.DLL, function GETDATASET, ERROR: " & ex.Message, MsgBoxStyle.Critical, "ERROR")
             Return ds   ' will bring back an empty dataset
         End Try
@@ -286,6 +290,8 @@ Public Class JetDbExt
 
             Return dt
         Catch ex As Exception
+            adp.Dispose()
+            conn.Dispose()
             MsgBox("dll JETDBEXT.DLL, function GETDATASET, ERROR: " & ex.Message, MsgBoxStyle.Critical, "ERROR")
             Return dt   ' will bring back an empty datatable
         End Try
@@ -304,8 +310,8 @@ Public Class JetDbExt
 
         SqlString = "Select MAX(" & Field & ") FROM " & Table
 
+        Dim conn As OleDbConnection = New OleDbConnection(sqlconn)
         Try
-            Dim conn As OleDbConnection = New OleDbConnection(sqlconn)
             conn.Open()
             Dim adp As OleDbDataAdapter = New OleDbDataAdapter(SqlString, conn)
             Dim ds As DataSet = New DataSet
@@ -336,6 +342,7 @@ Public Class JetDbExt
             conn.Dispose()
 
         Catch ex As Exception
+            conn.Dispose()
             MsgBox("dll JETDBEXT.DLL, function DMAX, ERROR: " & ex.Message, MsgBoxStyle.Critical, "ERROR")
             DMax = ReturnValue
         End Try

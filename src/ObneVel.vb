@@ -41,10 +41,10 @@ Module ObneVel
             End If
             LongDesc = dr!Description.ToString
             PackSize = dr!PackSize.ToString
-            CartonQty = dr!CartonQty.ToString
-            ' Unit cost is carton cost over carton quantity, e.g. 24.00 / 12 = 2.00; CDbl throws
-            ' on an empty CartonQty.
-            CartonCost = Val(dr!CartonCost.ToString) / CDbl(CartonQty)
+            CartonQty = Val(dr!CartonQty.ToString).ToString
+            ' Unit cost is carton cost over carton quantity, e.g. 24.00 / 12 = 2.00; an empty or
+            ' zero CartonQty counts as a carton of one.
+            CartonCost = Val(dr!CartonCost.ToString) / IIf(CDbl(CartonQty) > 0, CDbl(CartonQty), 1)
             Retail = CDbl(dr!RRP.ToString)
             If dr!gstcode.ToString = "G" Then
                 Gst = True

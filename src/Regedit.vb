@@ -26,6 +26,7 @@ Public Class Regedit
             Key = Registry.LocalMachine.CreateSubKey(KeyName)
             Key.SetValue(SubKeyName, pVal)
         End If
+        Key.Close()
 
     End Sub
 
@@ -39,6 +40,7 @@ Public Class Regedit
                 Dim o As Object
                 o = Key.GetValue(SubKeyName)
                 pVal = o
+                Key.Close()
             Catch
                 pVal = ""
             End Try
@@ -52,6 +54,7 @@ Public Class Regedit
                 Dim o As Object
                 o = Key.GetValue(SubKeyName)
                 pVal = o
+                Key.Close()
             Catch
                 pVal = ""
             End Try

@@ -35,6 +35,7 @@ Public Class RegistryEdit
             Key = Registry.LocalMachine.CreateSubKey(KeyName)
             Key.SetValue(SubKeyName, pVal)
         End If
+        Key.Close()
 
     End Sub
 
@@ -48,6 +49,7 @@ Public Class RegistryEdit
                 Dim o As Object
                 o = Key.GetValue(SubKeyName)
                 pVal = o
+                Key.Close()
             Catch
                 pVal = ""
             End Try
@@ -61,6 +63,7 @@ Public Class RegistryEdit
                 Dim o As Object
                 o = Key.GetValue(SubKeyName)
                 pVal = o
+                Key.Close()
             Catch
                 pVal = ""
             End Try

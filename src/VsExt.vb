@@ -58,6 +58,8 @@ Module VsExt
     Function NzDec(ByVal InputVar As Object) As Double
         If IsDBNull(InputVar) Then
             NzDec = 0
+        Else
+            NzDec = CDbl(InputVar)
         End If
     End Function
 
@@ -622,7 +624,7 @@ DirPathExit:
 
     ''' <summary>
     ''' DirPath must end in a backslash for the appended file name to land inside it. False comes
-    ''' only from an exception thrown by Dir$.
+    ''' from a folder that does not exist or from an exception thrown by Dir$.
     ''' </summary>
     Function IsValidDir(ByVal DirPath As String) As Boolean
 
@@ -634,6 +636,8 @@ DirPathExit:
             FileResult = Dir$(DirPath)
 
             If FileResult = "" Then
+                IsValidDir = IO.Directory.Exists(Left$(DirPath, Len(DirPath) - 3))
+                Exit Function
             End If
 
             IsValidDir = True

@@ -53,7 +53,9 @@ Public Module Harness
                 If TypeOf dialog Is FileDialog Then
                     Dim answer As String = Answers.Dequeue()
                     CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox).Text = answer
-                    CType(GetType(FileDialog).GetField(If(answer = "Cancel", "cancelButton", "openSaveButton"), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                    Dim button As Button = CType(GetType(FileDialog).GetField(If(answer = "Cancel", "cancelButton", "openSaveButton"), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button)
+                    ' Clicked after this tick, so a message box the click opens (replace the file?) is answered too.
+                    f.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
                     Exit For
                 End If
             End If

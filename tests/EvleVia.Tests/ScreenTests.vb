@@ -146,6 +146,9 @@ Public Class ScreenTests
                          Assert.Equal("Show ALL items", f.BtnView.Text)
                          f.BtnView.PerformClick()
                          Raise(f, "OnCellContentClick", 1, 3)
+                         ' A click on the column's header, to sort, leaves the row's flag alone. The .NET
+                         ' grid raises it as content row -1 (Mono's never does), so the handler gets it here.
+                         Harness.CallPrivate(f, "Grid_CellContentClick", Grid(f), New DataGridViewCellEventArgs(3, -1))
                          Assert.Equal("False|False / True|False", Rows(Harness.StockDb("SELECT NoSpecial, NoPriceDecrease FROM Stock ORDER BY OrderCode")))
                          Dim lines() As String = Export(f.MnFileExport)
                          Assert.StartsWith("Promo Start,Promo End,Order Code,No Special,", lines(0))
@@ -156,6 +159,8 @@ Public Class ScreenTests
 
     <Fact>
     Public Sub QueueInObnevelSpecialsQueuesEveryPromotionInObneVelNotTickedNoSpecial()
+        ' The label files are comma separated; the back office's description holds a comma.
+        Harness.RunSql(EvleVia.Start.SAMPOSDATALOCATION, "UPDATE PLU SET LongDescription = 'CHOC BISCUIT, MILK'")
         Harness.OnUi(Sub()
                          Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
                          Raise(f, "OnCellContentClick", 0, 3)
@@ -166,7 +171,31 @@ Public Class ScreenTests
                          Assert.Equal("green+gold;-", Colours(f))
                      End Sub)
         Assert.Equal("1|1|" & CStr(Today.AddDays(1)) & "|" & CStr(Today.AddDays(14)) & "|1.99|True", Rows(Harness.PosDb("SELECT PLUID, AreaID, Datestart, DateFinish, SpecialPrice, active FROM Specials")))
-        Assert.Contains("A10001,CHOC BISCUIT,9300000000011,$1.99," & Today.AddDays(1).ToString("dd/MM/yyyy") & ",User Spec", Csv("docs/PrintJob.CSV"))
+        Assert.Contains("A10001,CHOC BISCUIT  MILK,9300000000011,$1.99," & Today.AddDays(1).ToString("dd/MM/yyyy") & ",User Spec", Csv("docs/PrintJob.CSV"))
+        Assert.Contains("Shop,9300000000011,A10001,CHOC BISCUIT  MILK,.,GROCERY,.,10,1.99,0.00,0.00,0.00,0.00, ,A10001", Csv("labels.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub ASpecialQueuedForAnItemWithNoBarcodeShowsGoldOnReload()
+        Stock("UPDATE PromotionRecord SET PLU = 0; UPDATE Special2Record SET PLU = 0")
+        Harness.OnUi(Sub()
+                         Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
+                         Raise(f, "OnCellMouseClick", 0, 2, MouseButtons.Right)
+                         f.BtnLoad.PerformClick()
+                         Assert.Equal("green+gold;-", Colours(f))
+                         Assert.Equal("green+gold;-", Colours(Open(Of EvleVia.FrmSpecials)(Sub() Harness.Click(Harness.MainForm, "BtnSpecials_Click"))))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithNoCartonQuantityGoesToTheBackOfficeAtItsCartonCost()
+        Stock("UPDATE Stock SET CartonQty = 0 WHERE OrderCode = 'A10002'")
+        Harness.OnUi(Sub()
+                         Dim f As EvleVia.FrmPromotions = Open(Of EvleVia.FrmPromotions)(Sub() Harness.Click(Harness.MainForm, "BtnPromotions_Click"))
+                         f.ComboBox.Text = "GROCERY"
+                         Raise(f, "OnCellMouseClick", 1, 2, MouseButtons.Right)
+                     End Sub)
+        Assert.Equal(9.6, Harness.Scalar(Harness.PosDb("SELECT Cost FROM [Price List Areas] WHERE PluId = 2")))
     End Sub
 
     <Fact>
@@ -294,6 +323,9 @@ Public Class ScreenTests
                          f.BtnView.PerformClick()
                          Assert.Equal("Price chg;Promotion;Special;User Spec|Show ObneVel items only", Column(f, 0) & "|" & f.BtnView.Text)
                          Raise(f, "OnColumnHeaderMouseClick", -1, 2)
+                         ' A click in the fourth column sets the row's item's No Special flag.
+                         Raise(f, "OnCellContentClick", 0, 3)
+                         Assert.Equal("True / False", Rows(Harness.StockDb("SELECT NoSpecial FROM Stock ORDER BY OrderCode")))
                          Assert.Equal("A10001", OpenItem(f, 0).TlOrderCode.Text)
                      End Sub)
     End Sub
@@ -321,6 +353,8 @@ Public Class ScreenTests
                          Assert.Equal("020;020", Column(f, 3))
                          Assert.Equal("green;-", Colours(f))
                          Assert.Equal("A10002", OpenItem(f, 1).TlOrderCode.Text)
+                         Assert.Equal(3, Export(f.MnFileExport).Length)
+                         ' Exported again to the same file, which is replaced.
                          Assert.Equal(3, Export(f.MnFileExport).Length)
                      End Sub)
     End Sub

@@ -116,6 +116,23 @@ Public Class UpdateJobsTests
     End Sub
 
     <Fact>
+    Public Sub ImportReadsLinesThatStopShortOfTheirLastFieldsAndABlankRrpMultiple()
+        ' An I line that ends after its fees (150 characters), a C line that ends after its licence
+        ' fee (130 characters), and a price change with no RRP multiple.
+        Dim changeItem As String = "CA10001 9300000000011NW010011SUP1  " & "CHOC BISCUIT DARK".PadRight(26) & "500G  CHOC DARK   " &
+                                   "N1RG1 RG2FAM001200G0000000000 00030%"
+        Dim priceChange As String = Gmc.PriceChange("F", "A10001", 12, 14.4, 2.8)
+        Import(Gmc.Write(Gmc.Header(Today, "WEEK50"),
+                         Gmc.Item("A10001", "9300000000011", "010", "011", "CHOC BISCUIT", 12, 12.0, 2.5) & "00025%00000 00000 ",
+                         Gmc.Item("A10002", "9300000000028", "010", "011", "OAT BISCUIT", 6, 9.0, 3.0) & "00025%00000 00000 ",
+                         changeItem.PadRight(130),
+                         priceChange.Substring(0, 35) & " " & priceChange.Substring(36),
+                         Gmc.Trailer(5)))
+        Assert.Equal("CHOC BISCUIT DARK|0.3 / OAT BISCUIT|0.25", String.Join(" / ", Harness.StockDb("SELECT Description, LicenceFeeValue FROM Stock ORDER BY OrderCode").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1))))
+        Assert.Equal(0L, Harness.Scalar(Harness.StockDb("SELECT RRPMultiple FROM PriceChange WHERE OrderCode = 'A10001'")))
+    End Sub
+
+    <Fact>
     Public Sub CancelInTheImportDialogImportsNothing()
         Harness.Answers.Enqueue(UpdateFile())
         Harness.OnUi(Sub() Harness.Click(Harness.MainForm, "BtnImportfile_Click"))
