@@ -391,8 +391,8 @@ exitp:
     End Sub
 
     Private Sub Grid_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
-        ' Only a row's cell in the No Special column reacts, not its header. The grid value is flipped first and then written to
-        ' Stock for that order code.
+        ' Only a row's cell in the No Special column reacts, not its header. The grid value is
+        ' flipped first and then written to Stock for that order code.
         If e.RowIndex >= 0 And e.ColumnIndex = 3 Then
             Me.Cursor = Cursors.WaitCursor
             Dim dbc As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
