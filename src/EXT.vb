@@ -5,7 +5,6 @@ Module Ext
     Public Function ReadRegistryKey(ByVal Location As String, ByVal Key As String) As String
         Dim REG As RegistryEdit
         Dim sTmp As String = ""
-        Dim regreadsttings As String = ""
         REG = New RegistryEdit(Location, Key, False)
         sTmp = REG.RegistryValue
         REG = Nothing
@@ -31,9 +30,8 @@ Module Ext
 
         Dim iColcount As Long
         Dim iRowcount As Long
-        Dim slign As Long = 0
+        Dim iRow As Long = 0
         Dim i As Integer = 0
-        Dim cString As String = ""
         iRowcount = Grid.Rows.Count - 1
         iColcount = Grid.Columns.Count - 1
 
@@ -46,9 +44,9 @@ Module Ext
             Next
 
             log.WriteLine()
-            For slign = 0 To iRowcount
+            For iRow = 0 To iRowcount
                 For i = 0 To iColcount
-                    log.Write(Grid.Rows(CInt(slign)).Cells(i).Value & " ,")
+                    log.Write(Grid.Rows(CInt(iRow)).Cells(i).Value & " ,")
                 Next
                 log.WriteLine("")
 
@@ -60,25 +58,24 @@ Module Ext
 
     Public Sub AddPrintJob(ByVal OrderCode As String, ByVal Description As String, ByVal Barcode As String, ByVal Price As Double, ByVal RecordDate As DateTime, ByVal Type As String)
 
-        Dim nCount As Long = 0
+        Dim TaxRate As Long = 0
         Dim StrRec As String
-        Dim StrLogDate As String = ""
-        Dim TsUs As String
-        Dim GetFile As Boolean
-        Dim Logfile As Boolean
-        TsUs = Start.MYDOCS & "\PrintJob.CSV"
+        Dim PrintJobFile As String
+        Dim PrintJobFileExists As Boolean
+        Dim LabelsFileExists As Boolean
+        PrintJobFile = Start.MYDOCS & "\PrintJob.CSV"
         ' Both files are comma separated, so a comma in the description becomes a space.
         Description = VsExt.CleanString(Description)
-        GetFile = VsExt.IsFile(TsUs)
+        PrintJobFileExists = VsExt.IsFile(PrintJobFile)
 
-        Logfile = VsExt.IsFile(start.ObneVelExportFileLocation)
+        LabelsFileExists = VsExt.IsFile(Start.ObneVelExportFileLocation)
 
         'Create Print File
         Try
-            Using log As IO.StreamWriter = New IO.StreamWriter(tsus, getfile)
+            Using log As IO.StreamWriter = New IO.StreamWriter(PrintJobFile, PrintJobFileExists)
 
                 'Check If File Exists, if not add the Header 
-                If Not GetFile Then
+                If Not PrintJobFileExists Then
                     StrRec = "OrderCode, Description, Barcode, Price, RecordDate, Type"
                     log.Write(StrRec)
                     log.WriteLine()
@@ -86,7 +83,7 @@ Module Ext
                 StrRec = OrderCode & ","
                 StrRec = StrRec & Description & ","
                 StrRec = StrRec & Barcode & ","
-                StrRec = StrRec & Format(Price, "$##0.00").ToString & "," & Format(RecordDate, "dd/MM/yyyy").ToString
+                StrRec = StrRec & Format(Price, "$##0.00") & "," & Format(RecordDate, "dd/MM/yyyy")
                 StrRec = StrRec & "," & Type
                 log.Write(StrRec)
                 log.WriteLine()
@@ -96,25 +93,25 @@ Module Ext
             End Using
 
         Catch ex As Exception
-            VsExt.Log("EXT.ADDPRINTJOB (PrintJob.CSV) ERROR: trying to access " & TsUs & "ERR MSG: " & ex.Message)
+            VsExt.Log("EXT.ADDPRINTJOB (PrintJob.CSV) ERROR: trying to access " & PrintJobFile & "ERR MSG: " & ex.Message)
         End Try
 
 
         'Add to Obnevel Captuer File found in Register root
         Try
 
-            Using log As IO.StreamWriter = New IO.StreamWriter(start.ObneVelExportFileLocation, Logfile)
+            Using log As IO.StreamWriter = New IO.StreamWriter(Start.ObneVelExportFileLocation, LabelsFileExists)
 
                 'Check If File Exists, if not add the Header 
-                If Not Logfile Then
+                If Not LabelsFileExists Then
                     StrRec = "ECR_STn,BARCODE,PLU,DESCRIPTION,UNIT,GROUP,FAMILY,TAX_RATE,PRICE1,PRICE2,PRICE3,PRICE4,PRICE5,PICTURE_LINK,SUPP_CODE"
                     log.Write(StrRec)
                     log.WriteLine()
                 End If
                 If ItemGstCode(OrderCode) = "G" Then
-                    nCount = 10
+                    TaxRate = 10
                 Else
-                    nCount = 0
+                    TaxRate = 0
                 End If
                 StrRec = ("Shop,")
                 StrRec = StrRec & Barcode.Trim() & ","
@@ -123,8 +120,8 @@ Module Ext
                 StrRec = StrRec & ".,"
                 StrRec = StrRec & ItemGroup(OrderCode) & ","
                 StrRec = StrRec & ".,"
-                StrRec = StrRec & nCount.ToString & ","
-                StrRec = StrRec & Format(Price, "###0.00").ToString()
+                StrRec = StrRec & TaxRate.ToString & ","
+                StrRec = StrRec & Format(Price, "###0.00")
                 StrRec = StrRec & ",0.00,0.00,0.00,0.00, ,"
                 StrRec = StrRec & OrderCode
                 log.Write(StrRec)
@@ -136,7 +133,7 @@ Module Ext
 
 
         Catch ex As Exception
-            VsExt.Log("EXT.ADDPRINTJOB (ObneVel file) ERROR: trying to access " & TsUs & "ERR MSG: " & ex.Message)
+            VsExt.Log("EXT.ADDPRINTJOB (ObneVel file) ERROR: trying to access " & PrintJobFile & "ERR MSG: " & ex.Message)
         End Try
 
 
@@ -146,18 +143,11 @@ Module Ext
 
         Dim sGroup As String
 
-        Dim db, dbu, dbpass, dbmode As String
-
-        db = Start.DATABASE
-        dbu = "Admin"
-        dbpass = ""
-        dbmode = "Mode=READ"
-
-        Dim db2 As New JetDbExt(db, dbu, dbpass, dbmode, True, False)
+        Dim db2 As New JetDbExt(Start.DATABASE, "Admin", "", "Mode=READ", True, False)
 
         sGroup = db2.Dlookup("Department", "Stock", True, False, "OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
 
-        sGroup = VsExt.CleanString(Db2.Dlookup("DepartmentName", "Departmentrecord", True, False, "[DepartmentCode] = '" & Replace(sGroup, "'", "''") & "'"), False)
+        sGroup = VsExt.CleanString(db2.Dlookup("DepartmentName", "Departmentrecord", True, False, "[DepartmentCode] = '" & Replace(sGroup, "'", "''") & "'"), False)
 
         Return sGroup
 
@@ -165,41 +155,17 @@ Module Ext
 
     Public Function ItemGstCode(ByVal OrderCode As String) As String
 
-        Dim itemgroup As String
+        Dim db2 As New JetDbExt(Start.DATABASE, "Admin", "", "Mode=READ", True, False)
 
-        Dim db, dbu, dbpass, dbmode As String
-
-        db = Start.DATABASE
-        dbu = "Admin"
-        dbpass = ""
-        dbmode = "Mode=READ"
-
-        Dim db2 As New JetDbExt(db, dbu, dbpass, dbmode, True, False)
-
-        itemgroup = db2.Dlookup("GstCode", "Stock", True, False, "OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
-
-
-        Return itemgroup
+        Return db2.Dlookup("GstCode", "Stock", True, False, "OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
 
     End Function
 
     Public Function ItemDesc(ByVal OrderCode As String) As String
 
-        Dim itemgroup As String
+        Dim db2 As New JetDbExt(Start.DATABASE, "Admin", "", "Mode=READ", True, False)
 
-        Dim db, dbu, dbpass, dbmode As String
-
-        db = Start.DATABASE
-        dbu = "Admin"
-        dbpass = ""
-        dbmode = "Mode=READ"
-
-        Dim db2 As New JetDbExt(db, dbu, dbpass, dbmode, True, False)
-
-        itemgroup = db2.Dlookup("Description", "Stock", True, False, "OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
-
-
-        Return itemgroup
+        Return db2.Dlookup("Description", "Stock", True, False, "OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
 
     End Function
 

@@ -2,7 +2,7 @@ Imports Microsoft.Win32
 Public Class Regedit
     Private pVal As String
     Private KeyName As String
-    Private SubKeyName As String
+    Private ValueName As String
     Private HKEY As String
 
     'Property to set or get the state
@@ -21,10 +21,10 @@ Public Class Regedit
 
         If HKEY = "HKEY_CURRENT_USER" Then
             Key = Registry.CurrentUser.CreateSubKey(KeyName)
-            Key.SetValue(SubKeyName, pVal)
+            Key.SetValue(ValueName, pVal)
         Else
             Key = Registry.LocalMachine.CreateSubKey(KeyName)
-            Key.SetValue(SubKeyName, pVal)
+            Key.SetValue(ValueName, pVal)
         End If
         Key.Close()
 
@@ -37,9 +37,7 @@ Public Class Regedit
 
             Try
                 Key = Key.OpenSubKey(KeyName)
-                Dim o As Object
-                o = Key.GetValue(SubKeyName)
-                pVal = o
+                pVal = Key.GetValue(ValueName)
                 Key.Close()
             Catch
                 pVal = ""
@@ -51,9 +49,7 @@ Public Class Regedit
 
             Try
                 Key = Key.OpenSubKey(KeyName)
-                Dim o As Object
-                o = Key.GetValue(SubKeyName)
-                pVal = o
+                pVal = Key.GetValue(ValueName)
                 Key.Close()
             Catch
                 pVal = ""
@@ -65,10 +61,10 @@ Public Class Regedit
 
 
     'ce constructeur faut l'initialiser
-    Public Sub New(ByVal RegistryKeyName As String, ByVal RegistrySubKeyName As String, ByVal UseHKEYUserOnly As Boolean)
+    Public Sub New(ByVal RegistryKeyName As String, ByVal RegistryValueName As String, ByVal UseHKEYUserOnly As Boolean)
         If UseHKEYUserOnly Then HKEY = "HKEY_CURRENT_USER" Else HKEY = "HKEY_LOCAL_MACHINE"
         KeyName = RegistryKeyName
-        SubKeyName = RegistrySubKeyName
+        ValueName = RegistryValueName
         GetStateInfo()
     End Sub
 

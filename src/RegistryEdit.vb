@@ -2,13 +2,13 @@ Imports Microsoft.Win32
 Public Class RegistryEdit
     Private pVal As String
     Private KeyName As String
-    Private SubKeyName As String
+    Private ValueName As String
     Private HKEY As String
 
-    Public Sub New(ByVal RegistryKeyName As String, ByVal RegistrySubKeyName As String, ByVal UseHKEYUserOnly As Boolean)
+    Public Sub New(ByVal RegistryKeyName As String, ByVal RegistryValueName As String, ByVal UseHKEYUserOnly As Boolean)
         If UseHKEYUserOnly Then HKEY = "HKEY_CURRENT_USER" Else HKEY = "HKEY_LOCAL_MACHINE"
         KeyName = RegistryKeyName
-        SubKeyName = RegistrySubKeyName
+        ValueName = RegistryValueName
         GetRegistryValue()
     End Sub
 
@@ -30,10 +30,10 @@ Public Class RegistryEdit
 
         If HKEY = "HKEY_CURRENT_USER" Then
             Key = Registry.CurrentUser.CreateSubKey(KeyName)
-            Key.SetValue(SubKeyName, pVal)
+            Key.SetValue(ValueName, pVal)
         Else
             Key = Registry.LocalMachine.CreateSubKey(KeyName)
-            Key.SetValue(SubKeyName, pVal)
+            Key.SetValue(ValueName, pVal)
         End If
         Key.Close()
 
@@ -46,9 +46,7 @@ Public Class RegistryEdit
 
             Try
                 Key = Key.OpenSubKey(KeyName)
-                Dim o As Object
-                o = Key.GetValue(SubKeyName)
-                pVal = o
+                pVal = Key.GetValue(ValueName)
                 Key.Close()
             Catch
                 pVal = ""
@@ -60,9 +58,7 @@ Public Class RegistryEdit
 
             Try
                 Key = Key.OpenSubKey(KeyName)
-                Dim o As Object
-                o = Key.GetValue(SubKeyName)
-                pVal = o
+                pVal = Key.GetValue(ValueName)
                 Key.Close()
             Catch
                 pVal = ""
