@@ -13,9 +13,6 @@ Public Class JetDbExt
     Public sqlconn As String
 
 
-    Private q As String
-
-
     ' Constructors
     ' ------------
     '/// <summary>
@@ -147,7 +144,7 @@ Public Class JetDbExt
             ' Execute it
             Dim mCommand As New OleDbCommand(sQCommand, mConnection, mTrans)
             mCommand.CommandTimeout = 500
-            Dim retLong As Long = mCommand.ExecuteNonQuery()
+            mCommand.ExecuteNonQuery()
             mTrans.Commit()
 
             ' cleanup

@@ -7,13 +7,11 @@ Module ObneVel
  
         Dim Dept As Long
         Dim LongDesc As String
-        Dim Pkg As String
         Dim PackQty As Long = 1
         Dim Gst As Boolean
         Dim CartonQty As String = ""
         Dim CartonCost As Double
 
-        Dim nextPlu As Long = 0
         Dim PackSize As String = ""
         Dim ShortDescription As String = ""
 
@@ -22,7 +20,7 @@ Module ObneVel
 
         Dept = SamPOSDB.Dlookup("DeptID", "Dept", True, False, "Dept = '" & SqlText(GroupDesc) & "'")
 
-        Dim dt As New DataTable : dt = Nothing
+        Dim dt As DataTable
         Dim dr As DataRow = Nothing
 
         Dim sql As String
@@ -67,14 +65,11 @@ Module ObneVel
     Public Function AddPLU(ByVal BarCode As String, ByVal Dept As Long, ByVal LongDesc As String, ByVal ShortDesc As String, ByVal Unit As String, ByVal Cost As Double, ByVal retail As Double, ByVal GST As Boolean, ByVal OrderCode As String, ByVal Family As Long, ByVal PackQty As Long, Optional ByVal Pkg As String = "CTN") As Boolean
         ' NOTE THAT THE Barcode IS A STRING VAIRABLE
         Dim SamDB As New JetDbExt(SAMPOSDATALOCATION, "Admin", "<password>", "Mode=Share Deny None", AddPLU, False)
-        Dim Today As Date = Now
         ' The PLU number comes from the order code, not from the barcode.
         Dim plu As Long = VsExt.Numberate(OrderCode)
         Dim AddToAreas As String
         Dim MainCommandString As String
         Dim PluId As Long = 0
-        Dim tillplu As Long = 0
-        Dim Deltill As Boolean = False
         Dim AddtoTill As String
 
 
@@ -109,7 +104,7 @@ Module ObneVel
         ' The PLU number may already exist under another barcode. In that case only the barcode
         ' link is added and the full insert is skipped.
         PluId = SamDB.Dlookup("PluID", "plu", False, False, "[Plu] = " & plu)
-        If PluId = 0 Then GoTo plunotfound
+        If PluId = 0 Then GoTo Plunotfound
         If PluId <> 0 Then
             ' Plu already being used
             If BarCode.Length > 6 Then
@@ -232,14 +227,10 @@ nextOne:
         Dim SamDB As New JetDbExt(SAMPOSDATALOCATION, "Admin", "<password>", "Mode=Share Deny None", Connected, True)
         Dim AreaNo As Long
 
-        Dim RecordCount As Long
-        Dim count As Integer
-        Dim linesInFile As Long
         Dim sql As String
         Dim Description As String
 
         Dim ThisRow As DataRow
-        Dim Key As Long
         Dim dt As DataTable
         Dim PluID As Long
         Dim Specialsgroup As String
@@ -248,11 +239,8 @@ nextOne:
 
         ' lets find the plu from the barcode
         ' NOTE:   THIS MAY CHANGE IF WE GO TO ORDERCODE
-        RecordCount = 0
-        count = 1
         ' This group name is stamped only on new specials; updated ones keep their old group.
         Specialsgroup = "Added " & Now
-        linesInFile = 0
         dt = Nothing
         ThisRow = Nothing
 
@@ -275,7 +263,6 @@ nextOne:
         If AppendToFile Then Call Ext.AddPrintJob(OrderCode, Description, barcode, Price, StartDate, "User Spec")
 
         dt = SamDB.GetDataTable("Select AreaId, Area From Area")
-        RecordCount = dt.Rows.Count
         ' Specials cover every row in the Area table, with one update or insert per area.
         For Each ThisRow In dt.Rows
             AreaNo = ThisRow("AreaID").ToString
@@ -307,10 +294,7 @@ nextOne:
         ' NO TO the idea below
         'In saying that, we could do a "Zap departments" then an update in the supplier via the 
         'tool, then this routine call to re-populate
-        Dim DeptCount As Long = 0
         Dim DeptName As String = ""
-        Dim i As Long = 0
-        Dim FinishedOK As Boolean = False
         Dim LoopCount As Long = 0
         Dim Connected As Boolean
 
@@ -345,8 +329,6 @@ nextOne:
         Dim Tilltable As DataTable = Nothing
         Dim TillRecord As Double = 0
         Dim TilldataRow As DataRow = Nothing
-        Dim ACount As Long = 0
-        Dim TillNo As Double
         TillCount = SamDB.Dcount("Till", "")
         Tilltable = SamDB.GetDataTable("Select [TillId],[Number] From [Till]")
 

@@ -31,14 +31,12 @@ Module VsExt
     ''' </summary>
     Sub Wait()
 
-        Dim Thrd As New System.Threading.Thread(AddressOf Wait)
         System.Threading.Thread.Sleep(2000)
 
     End Sub
 
     Sub WaitSmall()
 
-        Dim Thrd As New System.Threading.Thread(AddressOf WaitSmall)
         System.Threading.Thread.Sleep(100)
 
     End Sub
@@ -154,8 +152,6 @@ Module VsExt
     Sub Log(ByVal LogEntry As String)
 
         Dim LogFile As String
-
-        LogEntry = LogEntry
 
         LogFile = Application.StartupPath + "\" + _
                   Application.ProductName + " Log.txt"
@@ -508,9 +504,7 @@ ChompExit:
         Dim aCounter As Long
         Dim SuppliedStringLen As Long
         Dim FinalName As String
-        Dim BreakPointReached As Boolean
 
-        BreakPointReached = False
         FinalName = ""
 
         SuppliedStringLen = Len(SuppliedString)
@@ -580,10 +574,8 @@ ChompExit:
     ''' </summary>
     Function DirPathOnly(ByVal PathWithFile As String) As String
 
-        Dim SuppliedLength As Long
         Dim Counter As Long
         Dim WholeLength As Long
-        Dim NameLength As Long
         Dim aString As String
         Dim FoundMark As Boolean
 
@@ -658,7 +650,6 @@ DirPathExit:
         Dim WholeLength As Long
         Dim Counter As Long
         Dim aString As String
-        Dim aString2 As String
         Dim FoundMark As Boolean
 
         Counter = 1
@@ -675,7 +666,6 @@ DirPathExit:
             If Left$(aString, 1) = "\" Or Left$(aString, 1) = IO.Path.DirectorySeparatorChar Then
                 DirFileOnly = Right$(PathWithFile, Counter - 1)
 
-                aString2 = Left$(PathWithFile, WholeLength - (Counter - 1))
                 FoundMark = True
 
             End If
