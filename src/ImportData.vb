@@ -9,11 +9,11 @@ Module ImportData
 
         Select Case ShortCode
             Case "*"
-                SQL2 = HeaderTrialer(Line, Abort, Why)
+                SQL2 = HeaderTrailer(Line, Abort, Why)
             Case "#"
                 SQL2 = Header(Line)
             Case "$"
-                SQL2 = Trialer(Line)
+                SQL2 = Trailer(Line)
             Case "D" 'Plu Record
                 SQL2 = DeletePluRecord(Line)
             Case "H"
@@ -64,9 +64,7 @@ Module ImportData
         Dim SQL1 As String
         Dim NoOfRecords As String = ""
 
-        Dim ShortCode As String = ""
         Dim HostF As String = ""
-        ShortCode = "#"
         HostDate = Line.Substring(4, 10)
         HostF = Line.Substring(19, Line.Length - 19)
 
@@ -76,11 +74,9 @@ Module ImportData
         Return SQL1
     End Function
 
-    Private Function Trialer(ByVal Line As String) As String
+    Private Function Trailer(ByVal Line As String) As String
         Dim SQL1 As String
         Dim NoOfRecords As String = ""
-        Dim ShortCode As String = ""
-        ShortCode = "$"
         NoOfRecords = Line.Substring(1, 5)
 
         Dim Acc As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
@@ -89,17 +85,15 @@ Module ImportData
         Return SQL1
     End Function
 
-    Private Function HeaderTrialer(ByVal Line As String, Optional ByRef Abort As Boolean = False, Optional ByRef Why As String = "") As String
+    Private Function HeaderTrailer(ByVal Line As String, Optional ByRef Abort As Boolean = False, Optional ByRef Why As String = "") As String
 
         Dim SQL1 As String
         Dim Host_Time As String = ""
         Dim HostF As String = ""
         Dim ID As Long
         Dim NoOfRecords As String = ""
-        Dim ShortCode As String = ""
         ID = 0
 
-        ShortCode = "*"
 
         If Line.Length > 9 Then
             HostDate = Line.Substring(8, 6)
@@ -136,9 +130,7 @@ Module ImportData
         Dim PLU As Double
         Dim OrderCode As String
         Dim OldPLU As Double
-        Dim RecordIdentifier As String
 
-        RecordIdentifier = "H"
         OrderCode = Line.Substring(1, 7).Trim
         OldPLU = Numberate(Line.Substring(8, 13).Trim)
         PLU = Numberate(Line.Substring(21, 13).Trim)
@@ -156,8 +148,6 @@ Module ImportData
         Dim SQL1 As String
         Dim OrderCode As String
         Dim PLU As Double
-        Dim RecordIdentifier As String
-        RecordIdentifier = "D"
 
         OrderCode = Line.Substring(1, 7).Trim
         PLU = Numberate(Line.Substring(8, 13).Trim)
@@ -172,9 +162,7 @@ Module ImportData
     Private Function DeleteDepartmentRecord(ByVal Line As String) As String
         Dim SQL1 As String
         Dim DepartmentCode As String
-        Dim RecordIdentifier As String
 
-        RecordIdentifier = "V"
         DepartmentCode = Line.Substring(1, 3).Trim
 
         SQL1 = "Delete * From DepartmentRecord Where DepartmentCode = '" & SqlText(DepartmentCode) & "'"
@@ -186,9 +174,7 @@ Module ImportData
         Dim SQL1 As String
         Dim DepartmentCode As String
         Dim DepartmentName As String
-        Dim RecordIdentifier As String
 
-        RecordIdentifier = "U"
         DepartmentCode = Line.Substring(1, 3).Trim
         DepartmentName = Line.Substring(4, 12).Trim
 
@@ -203,8 +189,6 @@ Module ImportData
         Dim DepartmentCode As String
         Dim SubDepartmentCode As String
 
-        Dim RecordIdentifier As String
-        RecordIdentifier = "B"
 
         DepartmentCode = Line.Substring(1, 3).Trim
         SubDepartmentCode = Line.Substring(4, 3).Trim
@@ -218,9 +202,7 @@ Module ImportData
         Dim DepartmentCode As String
         Dim SubDepartmentCode As String
         Dim SubDepartmentName As String
-        Dim RecordIdentifier As String
 
-        RecordIdentifier = "A"
         DepartmentCode = Line.Substring(1, 3).Trim
         SubDepartmentCode = Line.Substring(4, 3).Trim
         SubDepartmentName = Line.Substring(7, 40).Trim
@@ -234,8 +216,6 @@ Module ImportData
     Private Function DeleteSupplierRecord(ByVal Line As String) As String
         Dim SQL1 As String
         Dim SupplierCode As String
-        Dim RecordIdentifier As String
-        RecordIdentifier = "T"
 
         SupplierCode = Line.Substring(1, Line.Length - 1).Trim
         SQL1 = "Delete * From SupplierRecord Where SupplierCode = '" & SqlText(SupplierCode) & "'"
@@ -246,9 +226,7 @@ Module ImportData
         Dim SQL1 As String
         Dim SupplierCode As String
         Dim SupplierName As String
-        Dim RecordIdentifier As String
 
-        RecordIdentifier = "S"
         SupplierCode = Line.Substring(1, 6).Trim
         SupplierName = CleanString(Line.Substring(7, Line.Length - 7).Trim, False)
 
@@ -418,22 +396,20 @@ Module ImportData
         Dim ChangeType As String
         Dim CartonCost As Double
         Dim CartonQty As Double
-        Dim NewCartonQty As Double
+        Dim NewMinOrderQty As Double
         Dim DateEdited As Date
         Dim RRP As Double
         Dim OrderCode As String
         Dim CostChangeTypeIndicator As String
-        Dim OldMinOrderQty As Long
-        Dim OldRRPMultipl As String
+        Dim OldCartonQty As Long
+        Dim OldRRPMultiple As String
         Dim OldRRP As Double
         Dim OldCartonCost As Double
-        Dim OldFreightfeeValue As Double
+        Dim OldFreightFeeValue As Double
         Dim FreightFeeValue As Double
         Dim FreightFeeFlag As String
-        Dim OldMinOrderQty2 As Long
-        Dim RecordIdentifier As String
+        Dim OldMinOrderQty As Long
 
-        Dim MinorderQty As Double
         Dim RRPMultiple As String
         Dim SuggestedRetailPrice As Double
         Dim StockSQL As String
@@ -445,28 +421,28 @@ Module ImportData
 
         ChangeType = IncOrDec
         OrderCode = Line.Substring(1, 7).Trim
-        OldRRPMultipl = ""
+        OldRRPMultiple = ""
 
         Count = Acc.Dcount("PriceChange", "((OrderCode = '" & SqlText(OrderCode) & "') AND (DateEdited = #" & YankFormat(HostDate) & "#))")
 
         If Count = 0 Then
             Table = Acc.GetDataTable("Select CartonQty, CartonCost, MinOrderQty, RRP, rrpMultiple, FreightFeeValue FROM Stock WHERE OrderCode = '" & SqlText(OrderCode) & "';")
             For Each Row In Table.Rows
-                OldMinOrderQty = Row("CartonQty").ToString
+                OldCartonQty = Row("CartonQty").ToString
                 OldCartonCost = Row("CartonCost").ToString
                 OldRRP = Row("RRP").ToString
-                OldRRPMultipl = Row("rrpmultiple").ToString
-                OldFreightfeeValue = Row("FreightFeeValue").ToString
+                OldRRPMultiple = Row("rrpmultiple").ToString
+                OldFreightFeeValue = Row("FreightFeeValue").ToString
             Next
         Else
 
             Table = Acc.GetDataTable("Select OldCtnQty AS CartonQty, OldCtnCost AS CartonCost, OldRRP AS RRP, OldRrpMultiple AS rrpMultiple, OldFreightFee AS FreightFeeValue FROM PriceChange WHERE ((OrderCode = '" & SqlText(OrderCode) & "') AND (DateEdited = #" & YankFormat(HostDate) & "#));")
             For Each Row In Table.Rows
-                OldMinOrderQty = Row("CartonQty").ToString
+                OldCartonQty = Row("CartonQty").ToString
                 OldCartonCost = Row("CartonCost").ToString
                 OldRRP = Row("RRP").ToString
-                OldRRPMultipl = Row("rrpmultiple").ToString
-                OldFreightfeeValue = Row("FreightFeeValue").ToString
+                OldRRPMultiple = Row("rrpmultiple").ToString
+                OldFreightFeeValue = Row("FreightFeeValue").ToString
             Next
 
 
@@ -475,18 +451,16 @@ Module ImportData
         End If
 
         For Each Row In Table.Rows
-            OldMinOrderQty2 = Row("MinOrderQty").ToString
+            OldMinOrderQty = Row("MinOrderQty").ToString
         Next
 
-        OldRRPMultipl = Numberate(OldRRPMultipl).ToString
+        OldRRPMultiple = Numberate(OldRRPMultiple).ToString
 
         Acc = Nothing
         Table = Nothing
         Row = Nothing
 
-        RecordIdentifier = "F"
-        MinorderQty = Numberate(Line.Substring(8, 13).Trim)
-        NewCartonQty = Numberate(Line.Substring(21, 4).Trim)
+        NewMinOrderQty = Numberate(Line.Substring(21, 4).Trim)
         CartonQty = Numberate(Line.Substring(25, 4).Trim)
         CartonCost = Numberate(Line.Substring(29, 6).Trim) / 100
         RRPMultiple = Line.Substring(35, 1)
@@ -501,14 +475,14 @@ Module ImportData
         If Count = 0 Then
             PreProcessLine = "Insert into Pricechange (Changetype, OrderCode, OldCtnQty, OldCtnCost, OldMinOrderQty, OldRRP, "
             PreProcessLine &= "OldRrpMultiple, OldFreightFee, CtnQty, CtnCost, RRP, RRPMultiple, FreightFee, dateEdited) VALUES ('" & ChangeType & "', "
-            PreProcessLine &= "'" & SqlText(OrderCode) & "'," & OldMinOrderQty & "," & OldCartonCost & "," & OldMinOrderQty2 & "," & OldRRP & ", "
-            PreProcessLine &= OldRRPMultipl & ", " & OldFreightfeeValue & "," & CartonQty & "," & CartonCost & "," & RRP & ", "
+            PreProcessLine &= "'" & SqlText(OrderCode) & "'," & OldCartonQty & "," & OldCartonCost & "," & OldMinOrderQty & "," & OldRRP & ", "
+            PreProcessLine &= OldRRPMultiple & ", " & OldFreightFeeValue & "," & CartonQty & "," & CartonCost & "," & RRP & ", "
             PreProcessLine &= Numberate(RRPMultiple) & "," & FreightFeeValue & ", #" & YankFormat(HostDate) & "#);"
         Else
             PreProcessLine = ""
         End If
 
-        StockSQL = "UPDATE Stock SET MinorderQty = " & NewCartonQty & ", CartonQty = " & CartonQty & ","
+        StockSQL = "UPDATE Stock SET MinorderQty = " & NewMinOrderQty & ", CartonQty = " & CartonQty & ","
         StockSQL &= " CartonCost = " & CartonCost & ", RRPMultiple = '" & SqlText(RRPMultiple) & "', RRP = " & RRP & ","
         StockSQL &= " CostChangeTypeIndicator = '" & SqlText(CostChangeTypeIndicator) & "', SuggestedRetailPrice = " & SuggestedRetailPrice & ","
         StockSQL &= " FreightFeevalue = " & FreightFeeValue & ", freightFeeFlag = '" & SqlText(FreightFeeFlag) & "', DateEdited = #" & YankFormat(DateEdited) & "#"
@@ -541,9 +515,9 @@ Module ImportData
 
         Dim WSTExclusiveCartonCost As Double
         Dim GSTCode As String
-        Dim GSTvalue As Double
-        Dim FreightFeevalue As Double
-        Dim freightFeeFlag As String
+        Dim GSTValue As Double
+        Dim FreightFeeValue As Double
+        Dim FreightFeeFlag As String
         Dim LicenceFeevalue As Double
         Dim LicenceFeeFlag As String
         Dim serviceFeevalue As Double
@@ -560,9 +534,7 @@ Module ImportData
         Dim PalletQty As Double
 
         Dim SQL As String
-        Dim DateEdited As Date
 
-        Dim DateCreated As Date
 
         RecordIdentifier = "C"
         OrderCode = Line.Substring(1, 7).Trim
@@ -621,8 +593,6 @@ Module ImportData
             SupplierReference = ""
             PalletQty = 0
         End If
-        DateEdited = Now
-        DateCreated = Now
 
         SQL = "UPDATE Stock SET PLU = " & PLU & ", ItemType = '" & SqlText(ItemType) & "', WSTCode = '" & SqlText(WSTCode) & "',"
         SQL &= " Department = '" & SqlText(Department) & "',[Sub-Dept] = '" & SqlText(SubDepartment) & "', Supplier = '" & SqlText(Supplier) & "',"
@@ -630,7 +600,7 @@ Module ImportData
         SQL &= " smalllabel = '" & SqlText(SmallLabel) & "', NumberOfLabels = " & NumberOfLabels & ", ScaleItem = '" & SqlText(WeighFlag) & "',"
         SQL &= " ReportGroup1 = '" & SqlText(ReportGroup1) & "', ReportGroup2 = '" & SqlText(ReportGroup2) & "', Family = '" & SqlText(Family) & "',"
         SQL &= " WstExclusiveCartonCost = " & WSTExclusiveCartonCost & ", GSTCode = '" & SqlText(GSTCode) & "', Gstvalue = " & GSTValue & ","
-        SQL &= " FreightFeevalue = " & FreightFeeValue & ", freightFeeFlag = '" & SqlText(freightFeeFlag) & "', LicenceFeevalue = " & LicenceFeevalue & ","
+        SQL &= " FreightFeevalue = " & FreightFeeValue & ", freightFeeFlag = '" & SqlText(FreightFeeFlag) & "', LicenceFeevalue = " & LicenceFeevalue & ","
         SQL &= " LicenceFeeFlag = '" & SqlText(LicenceFeeFlag) & "', serviceFeevalue = " & serviceFeevalue & ", RecordIdentifier = '" & RecordIdentifier & "',"
         SQL &= " ServiceFeeFlag = '" & SqlText(ServiceFeeFlag) & "', PartCaseFeevalue = " & PartCaseFeevalue & ", PartCaseFeeFlag = '" & SqlText(PartCaseFeeFlag) & "',"
         SQL &= " NotForSaleFlag = '" & SqlText(NotForSaleFlag) & "', EnterQtyFlag = '" & SqlText(EnterQtyFlag) & "', EnterPriceFlag = '" & SqlText(EnterPriceFlag) & "',"
@@ -671,9 +641,9 @@ Module ImportData
 
         Dim SuggestedRetailPrice As String
         Dim GSTCode As String
-        Dim GSTvalue As Double
-        Dim FreightFeevalue As Double
-        Dim freightFeeFlag As String
+        Dim GSTValue As Double
+        Dim FreightFeeValue As Double
+        Dim FreightFeeFlag As String
         Dim LicenceFeevalue As Double
         Dim LicenceFeeFlag As String
         Dim serviceFeevalue As Double
@@ -689,14 +659,11 @@ Module ImportData
         Dim SupplierReference As String
         Dim PalletQty As Double
 
-        Dim SQL As String
         Dim SQL2 As String
-        Dim DateEdited As Date
-        Dim DateCreated As Date
-        Dim SNoPriceDecerease As String
+        Dim SNoPriceDecrease As String
         Dim SNoSpecial As String
 
-        If NoDecOn Then SNoPriceDecerease = "true" Else SNoPriceDecerease = "False"
+        If NoDecOn Then SNoPriceDecrease = "true" Else SNoPriceDecrease = "False"
         If NoSpecOn Then SNoSpecial = "true" Else SNoSpecial = "False"
 
         Line = Fill(Line, 132, " ", False)
@@ -714,7 +681,7 @@ Module ImportData
         ShortDesc = CleanString(Line.Substring(67, 12).Trim, False)
         MinOrderQty = Numberate(Line.Substring(79, 4).Trim)
         CartonQty = Numberate(Line.Substring(83, 4).Trim)
-        Cartoncost = Numberate(Line.Substring(87, 6).Trim) / 100
+        CartonCost = Numberate(Line.Substring(87, 6).Trim) / 100
         RRPMultiple = Line.Substring(93, 1).Trim
         RRP = Numberate(Line.Substring(94, 6).Trim) / 100
         SmallLabel = Line.Substring(100, 1)
@@ -763,8 +730,6 @@ Module ImportData
             SupplierReference = ""
             PalletQty = 0
         End If
-        DateEdited = Now
-        DateCreated = Now
 
         SQL2 = "INSERT INTO Stock (RecordIdentifier, OrderCode, PLU, ItemType, WSTCode, Department, [Sub-Dept], Supplier,"
         SQL2 &= "Description, PackSize, ShortDesc, MinOrderQty, CartonQty, Cartoncost, RRPMultiple, RRP, SmallLabel,"
@@ -773,26 +738,16 @@ Module ImportData
         SQL2 &= " ServiceFeeFlag, PartCaseFeevalue, PartCaseFeeFlag, NotforSaleFlag, EnterQtyFlag, EnterPriceFlag, "
         SQL2 &= "RangeIndicator, PrimaryPLU, SubSection, SupplierReference, PalletQty, DateCreated, NoPriceDecrease, NoSpecial) valueS "
 
-        SQL = SQL2
-        SQL2 = SQL & "('" & RecordIdentifier & "','" & SqlText(OrderCode) & "'," & PLU & ",'" & SqlText(ItemType) & "','" & SqlText(WSTCode) & "'"
-        SQL = SQL2
-        SQL2 = SQL & ",'" & SqlText(Department) & "','" & SqlText(SubDepartment) & "','" & SqlText(Supplier) & "','" & Description & "'"
-        SQL = SQL2
-        SQL2 = SQL & ",'" & PackSize & "','" & ShortDesc & "'," & MinOrderQty & "," & CartonQty & "," & Cartoncost
-        SQL = SQL2
-        SQL2 = SQL & ",'" & SqlText(RRPMultiple) & "'," & RRP & ",'" & SqlText(SmallLabel) & "'"
-        SQL = SQL2
-        SQL2 = SQL & "," & NumberOfLabels & ",'" & SqlText(WeighFlag) & "','" & SqlText(ReportGroup1) & "','" & SqlText(ReportGroup2) & "'"
-        SQL = SQL2
-        SQL2 = SQL & ",'" & SqlText(Family) & "','" & SqlText(PLUActive) & "'," & SuggestedRetailPrice & ",'" & SqlText(GSTCode) & "'," & GSTvalue & ","
-        SQL = SQL2
-        SQL2 = SQL & FreightFeevalue & ",'" & SqlText(freightFeeFlag) & "'," & LicenceFeevalue & ",'" & SqlText(LicenceFeeFlag) & "'"
-        SQL = SQL2
-        SQL2 = SQL & "," & serviceFeevalue & ",'" & SqlText(ServiceFeeFlag) & "'," & PartCaseFeevalue & ",'" & SqlText(PartCaseFeeFlag) & "'"
-        SQL = SQL2
-        SQL2 = SQL & ",'" & SqlText(NotForSaleFlag) & "','" & SqlText(EnterQtyFlag) & "','" & SqlText(EnterPriceFlag) & "','" & SqlText(RangeIndicator) & "'"
-        SQL = SQL2
-        SQL2 = SQL & ",'" & SqlText(PrimaryPLU) & "','" & SqlText(SubSection) & "','" & SqlText(SupplierReference) & "'," & PalletQty & ", #" & YankFormat(HostDate) & "#, " & SNoPriceDecerease & "," & SNoSpecial & ");"
+        SQL2 &= "('" & RecordIdentifier & "','" & SqlText(OrderCode) & "'," & PLU & ",'" & SqlText(ItemType) & "','" & SqlText(WSTCode) & "'"
+        SQL2 &= ",'" & SqlText(Department) & "','" & SqlText(SubDepartment) & "','" & SqlText(Supplier) & "','" & Description & "'"
+        SQL2 &= ",'" & PackSize & "','" & ShortDesc & "'," & MinOrderQty & "," & CartonQty & "," & CartonCost
+        SQL2 &= ",'" & SqlText(RRPMultiple) & "'," & RRP & ",'" & SqlText(SmallLabel) & "'"
+        SQL2 &= "," & NumberOfLabels & ",'" & SqlText(WeighFlag) & "','" & SqlText(ReportGroup1) & "','" & SqlText(ReportGroup2) & "'"
+        SQL2 &= ",'" & SqlText(Family) & "','" & SqlText(PLUActive) & "'," & SuggestedRetailPrice & ",'" & SqlText(GSTCode) & "'," & GSTValue & ","
+        SQL2 &= FreightFeeValue & ",'" & SqlText(FreightFeeFlag) & "'," & LicenceFeevalue & ",'" & SqlText(LicenceFeeFlag) & "'"
+        SQL2 &= "," & serviceFeevalue & ",'" & SqlText(ServiceFeeFlag) & "'," & PartCaseFeevalue & ",'" & SqlText(PartCaseFeeFlag) & "'"
+        SQL2 &= ",'" & SqlText(NotForSaleFlag) & "','" & SqlText(EnterQtyFlag) & "','" & SqlText(EnterPriceFlag) & "','" & SqlText(RangeIndicator) & "'"
+        SQL2 &= ",'" & SqlText(PrimaryPLU) & "','" & SqlText(SubSection) & "','" & SqlText(SupplierReference) & "'," & PalletQty & ", #" & YankFormat(HostDate) & "#, " & SNoPriceDecrease & "," & SNoSpecial & ");"
         PreProcessLine = "Delete * From Stock WHERE (OrderCode = '" & SqlText(OrderCode) & "');"
 
         Return SQL2
