@@ -1,5 +1,6 @@
 ''' <summary>
-''' Jobs 14 to 21. What ends the program (File > Exit, CLOSE on an expired trial) and the copy
+''' Clearing and deleting data, the global flags, aligning groups, registration, updates, help and
+''' exit. What ends the program (File > Exit, CLOSE on an expired trial) and the copy
 ''' started as GI.EXE run as real SSI.EXE processes, driven with xdotool.
 ''' </summary>
 Public Class OtherJobsTests
@@ -36,7 +37,7 @@ Public Class OtherJobsTests
         Return Db("SELECT Value FROM System WHERE Property = '" & name & "'")
     End Function
 
-    ' ---- Job 14: clear old data ----
+    ' ---- Clear old data ----
 
     Private ReadOnly Dated As String() = {"Deals.DealStartDate", "PriceChange.DateEdited", "LowerShelfRecord.SellstartDate",
         "PromotionRecord.PromotionSellStart", "Special2Record.Special2SellStart", "PrintJobs.RecordDate"}
@@ -90,7 +91,7 @@ Public Class OtherJobsTests
         Assert.Equal(all, Remaining())
     End Sub
 
-    ' ---- Job 15: delete data and stock ----
+    ' ---- Delete data and stock ----
 
     Private ReadOnly Tables As String() = {"Deals", "DepartmentRecord", "HeaderTrailer", "LowerShelfRecord", "PromotionHeaderMessage",
         "PromotionItemMessageRecords", "PromotionRecord", "Special2Record", "Stock", "SubDepartmentRecord", "SupplierRecord",
@@ -134,7 +135,7 @@ Public Class OtherJobsTests
             Main.ChkGrp.Checked Or Main.LbLastFileProcessed.Text <> ""))
     End Sub
 
-    ' ---- Job 16: global No Specials / No Price Decrease ----
+    ' ---- Global No Specials / No Price Decrease ----
 
     ''' <summary>REFRESH STATS, then whether the No Specials and No Price Decrease "GLOBAL ON" labels show.</summary>
     Private Function LabelsAfterRefresh() As String
@@ -163,7 +164,7 @@ Public Class OtherJobsTests
         Assert.Equal("False,True", LabelsAfterRefresh())
     End Sub
 
-    ' ---- Job 17: align groups ----
+    ' ---- Align groups ----
 
     ''' <summary>A click on the Align Groups box: it toggles, then its Click handler runs.</summary>
     Private Function ClickAlignGroups() As Boolean
@@ -216,7 +217,7 @@ Public Class OtherJobsTests
         Assert.Equal("Y", Sys("AlignGroups"))
     End Sub
 
-    ' ---- Job 18: registration ----
+    ' ---- Registration ----
 
     <Fact>
     Public Sub FirstStartShowsTheTrialAndRefusesAWrongCode()
@@ -351,7 +352,7 @@ Public Class OtherJobsTests
         End Try
     End Sub
 
-    ' ---- Job 19: check for updates and the self-update ----
+    ' ---- Check for updates and the self-update ----
 
     ''' <summary>The program's version, which the window shows as current.</summary>
     Private ReadOnly Current As String = GetType(EvleVia.FrmMain).Assembly.GetCustomAttributes(False) _
@@ -436,7 +437,7 @@ Public Class OtherJobsTests
         End Try
     End Function
 
-    ' ---- Job 20: help ----
+    ' ---- Help ----
 
     <Fact>
     Public Sub HelpRunsShelpBatBesideTheProgram()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 5 to 13: the review screens, opened from the main window on an imported update, with
+''' The review screens, opened from the main window on an imported update, with
 ''' item A10001 already sold by the back office and A10002 not.
 ''' </summary>
 Public Class ScreenTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1 to 4: start, import a host update file, refresh the point-of-sale matches, process the
+''' Start, import a host update file, refresh the point-of-sale matches, process the
 ''' update.
 ''' </summary>
 Public Class UpdateJobsTests
