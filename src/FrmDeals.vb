@@ -5,10 +5,9 @@ Public Class FrmDeals
 
     Private Sub Deals_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Db As New JetDbExt(Start.DATABASE, "Admin", "", "Mode=read", True, True)
-        Dim Ds As New DataSet
+        Dim Ds As DataSet
         Dim Dr As DataRow = Nothing
         Dim Count As Int64
-        Ds = Nothing
         Ds = Db.GetDataset("Select * from DealsDates")
         Count = Db.Dcount("DealsDates", "")
         If Count > 0 Then
@@ -81,34 +80,32 @@ Public Class FrmDeals
     End Sub
     Private Shared Function GetData(ByVal selectCommand As String) As DataTable
         Dim Db As New JetDbExt(Start.DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
-        Dim dt As DataTable
-        dt = Db.GetDataTable(selectCommand)
-        Return dt
+        Return Db.GetDataTable(selectCommand)
 
     End Function
     Private Sub ObnevelCrossCheck()
 
-        Dim Found As Boolean
-        Dim DbObnevel As New JetDbExt(Start.SAMPOSDATALOCATION, "Admin", "DB_PASSWORD_PLACEHOLDER", "Mode=Read", Found, True)
+        Dim ConnOk As Boolean
+        Dim DbObnevel As New JetDbExt(Start.SAMPOSDATALOCATION, "Admin", "DB_PASSWORD_PLACEHOLDER", "Mode=Read", ConnOk, True)
         ' Without the till database no rows are highlighted.
-        If Not Found Then Exit Sub
-        Dim RowCount As Long = 0
+        If Not ConnOk Then Exit Sub
+        Dim LastRow As Long = 0
         Dim Supp As String
         Dim Barcode As Double
-        Dim Females As Integer
+        Dim RowsSinceDoEvents As Integer
         Dim Index As Int64 = 0
         Dim Result As Object
         Supp = ""
         Barcode = 0
-        Females = 0
-        RowCount = Grid.RowCount() - 1             'Header row taken off
-        ' The bound is inclusive, so the last index is RowCount - 1; an empty grid gives -1 and
-        ' the loop does not run.
-        For Index = 0 To RowCount
-            Females += 1
+        RowsSinceDoEvents = 0
+        LastRow = Grid.RowCount() - 1             'Header row taken off
+        ' The bound is inclusive, so the last index is Grid.RowCount - 1; an empty grid gives -1
+        ' and the loop does not run.
+        For Index = 0 To LastRow
+            RowsSinceDoEvents += 1
             ' The counter resets after passing 10, so the UI gets pumped on every 11th row during
             ' the lookups.
-            If Females > 10 Then Application.DoEvents() : Females = 0
+            If RowsSinceDoEvents > 10 Then Application.DoEvents() : RowsSinceDoEvents = 0
             ' A failed lookup on one row leaves it uncoloured and the loop carries on.
             Try
                 Barcode = VsExt.Numberate(Grid.Rows(CInt(Index)).Cells(3).Value)

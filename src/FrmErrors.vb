@@ -1,11 +1,6 @@
 Public Class FrmErrors
 
     Dim DsDeals As String
-    Dim GroupList(1, 500) As String
-    Dim ObneVelConnOK As Boolean
-    Dim TargetGroupDesc As String
-    Dim GroupCount As Long
-    Dim Family As Long
 
     Private Sub FrmErrors_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Grid.Left = 0
@@ -20,7 +15,7 @@ Public Class FrmErrors
     End Sub
 
     Private Sub PopulateGrid(ByVal ObnevelOnly As Boolean)
-        Dim V As DataTable
+        Dim Discrepancies As DataTable
         Dim PluCount As Long
         Me.Cursor = Cursors.WaitCursor
         Dim MaxCol As Integer = 4
@@ -29,15 +24,15 @@ Public Class FrmErrors
         Application.DoEvents()
 
         DsDeals = "SELECT * From Discrepancies"
-        V = GetData(DsDeals)
+        Discrepancies = GetData(DsDeals)
 
-        For Each dr As DataRow In V.Rows
+        For Each dr As DataRow In Discrepancies.Rows
             ' Rows whose sub-department's department equals the item's own department are dropped,
             ' so only discrepancies reach the grid.
             If Nz(dr(3).ToString) = Nz(dr(4).ToString) Then dr.Delete()
         Next dr
 
-        Grid.DataSource = V
+        Grid.DataSource = Discrepancies
         Grid.Columns(0).Width = 50
         Grid.Columns(1).Width = 180
         Grid.Columns(2).Width = 180
@@ -76,12 +71,7 @@ Public Class FrmErrors
     ''' </summary>
     Private Shared Function GetData(ByVal selectCommand As String) As DataTable
 
-        Dim DbFile As String = Start.DATABASE
-        Dim User As String = "Admin"
-        Dim Pwd As String = ""
-        Dim Conn As String = "Mode=Share Deny None"
-
-        Dim db As New JetDbExt(DbFile, User, Pwd, Conn, True, True)
+        Dim db As New JetDbExt(Start.DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
 
         GetData = db.GetDataTable(selectCommand)
     End Function
@@ -115,7 +105,7 @@ Public Class FrmErrors
         PopulateGrid(False)
     End Sub
 
-    Private Sub MnFileExport_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnFileExport.Click
+    Private Sub MnFileExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnFileExport.Click
 
         If Grid.Rows.Count = 0 Then
             Exit Sub

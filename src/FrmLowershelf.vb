@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 ''' <summary>
 ''' Lists lower-shelf items selling from a chosen start date, and highlights rows whose item is
 ''' found in the till's Plu table.
@@ -6,7 +5,7 @@ Imports System.Data.OleDb
 Public Class FrmLowershelf
   Dim DsDeals As String
  
-    Private Sub FrmDeals_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FrmLowershelf_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Grid.Left = 0
         Grid.Height = Me.Height - (Grid.Top + 7)
         Grid.Width = Me.Width - (Grid.Left + 5)
@@ -90,36 +89,32 @@ Public Class FrmLowershelf
         Dim db As JetDbExt
         db = New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
 
-        Dim dt As DataTable
-        dt = db.GetDataTable(selectCommand)
-        Return dt
+        Return db.GetDataTable(selectCommand)
 
     End Function
     Private Sub ObnevelCrossCheck()
         Dim db As JetDbExt
-        Dim Moon As Boolean
-        ' If Moon is False after the constructor, the grid is left uncoloured.
-        db = New JetDbExt(SAMPOSDATALOCATION, "Admin", "YOUR_DB_PASSWORD", "Mode=Read", Moon, True)
-        If Moon = False Then Exit Sub
+        Dim ConnOk As Boolean
+        ' If ConnOk is False after the constructor, the grid is left uncoloured.
+        db = New JetDbExt(SAMPOSDATALOCATION, "Admin", "YOUR_DB_PASSWORD", "Mode=Read", ConnOk, True)
+        If ConnOk = False Then Exit Sub
         Dim max As Long = 0
-        Dim Recno As String
-        Dim Std As Double
-        Dim State As Integer
+        Dim OrderCode As String
+        Dim Barcode As Double
         Dim I As Long = 0
-        Recno = ""
-        Std = 0
-        State = 0
+        OrderCode = ""
+        Barcode = 0
         max = Grid.RowCount - 1
         Application.DoEvents()
         For I = 0 To max
             ' Column 9 is Barcode. Rows where Numberate gives 0 are looked up by order code; other
             ' rows keep whatever In Obnevel already holds.
-            Std = Numberate(Grid.Rows(I).Cells(9).Value)
-            If Std = 0 Then
-                Recno = Grid.Rows(I).Cells(2).Value
+            Barcode = Numberate(Grid.Rows(I).Cells(9).Value)
+            If Barcode = 0 Then
+                OrderCode = Grid.Rows(I).Cells(2).Value
                 ' The order code is matched against SupplierCode. Apostrophes are doubled so an
                 ' order code containing one does not break the criteria string.
-                If db.Dlookup("SupplierCode", "Plu", True, False, "SupplierCode = '" & Replace(Recno, "'", "''") & "'") <> "" Then
+                If db.Dlookup("SupplierCode", "Plu", True, False, "SupplierCode = '" & Replace(OrderCode, "'", "''") & "'") <> "" Then
                     Grid.Rows(I).DefaultCellStyle.BackColor = Color.SpringGreen
                     ' The 1 is stored in the In Obnevel column so the colouring can be reapplied
                     ' after a header click.
@@ -165,7 +160,6 @@ Public Class FrmLowershelf
         Dim rowcount As Long
         Dim I As Long = 0
         rowcount = Grid.Rows.Count
-        I = 0
         If rowcount = 0 Then Exit Sub
         For I = 0 To rowcount - 1
             If Numberate(Nz(Grid.Rows(I).Cells(10).Value)) = 1 Then Grid.Rows(I).DefaultCellStyle.BackColor = Color.SpringGreen
@@ -176,14 +170,13 @@ Public Class FrmLowershelf
         Timerload.Enabled = False
         Dim db As JetDbExt
         db = New JetDbExt(DATABASE, "Admin", "", "Mode=read", True, True)
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim r As DataRow = Nothing
-        ds = Nothing
         ' Distinct start dates, newest first. The list is filled only when the LowershelfDates
         ' count is positive.
         ds = db.GetDataset("SELECT LowerShelfRecord.SellstartDate FROM(LowerShelfRecord) GROUP BY LowerShelfRecord.SellstartDate ORDER BY LowerShelfRecord.SellstartDate DESC;")
-        Dim lng As Long = db.Dcount("LowershelfDates", "")
-        If lng > 0 Then
+        Dim DateCount As Long = db.Dcount("LowershelfDates", "")
+        If DateCount > 0 Then
             For Each r In ds.Tables(0).Rows
                 DateSelected.Items.Add(r(0))
             Next

@@ -6,7 +6,6 @@ Partial Public Class FrmPriceChange
     ''' </summary>
     Private GroupList(1, 500) As String
     Private ObneVelConnOK As Boolean
-    Private TargetGroupDesc As String
     Private GroupCount As Long
     Private Family As Long
 
@@ -15,7 +14,7 @@ Partial Public Class FrmPriceChange
     ''' Keeps the grid filling the form with the group combo just below it. The minimum size is
     ''' applied last, and setting it raises Resize again.
     ''' </summary>
-    Private Sub FrmDeals_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub FrmPriceChange_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Grid.Left = 0
         Grid.Height = Me.Height - (Grid.Top + 55)
         Grid.Width = Me.Width - (Grid.Left + 14)
@@ -157,9 +156,7 @@ Partial Public Class FrmPriceChange
 
     Private Shared Function GetData(ByVal selectCommand As String) As DataTable
         Dim JetCon As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
-        Dim DT As DataTable
-        DT = JetCon.GetDataTable(selectCommand)
-        Return DT
+        Return JetCon.GetDataTable(selectCommand)
     End Function
 
 
@@ -178,7 +175,7 @@ Partial Public Class FrmPriceChange
         Dim BarCodeToFind As Double
         Dim ObneVelCost As Double
         Dim OrderFileCost As Double
-        Dim PriceChange As Boolean
+        Dim InObnevel As Boolean
         Dim Barcode As Double
         Dim ObneVelPrice As Double
         Dim USXpsCon As New JetDbExt(DATABASE, "Admin", "", "Mode=Read", True, True)
@@ -190,7 +187,7 @@ Partial Public Class FrmPriceChange
         BarCodeToFind = 0
         ObneVelCost = 0
         ObneVelPrice = 0
-        PriceChange = False
+        InObnevel = False
         Barcode = 0
         OrderFileCost = 0
 
@@ -211,12 +208,12 @@ Partial Public Class FrmPriceChange
                 Pbar.Value += 10
                 EveryTenthCount = 0
             End If
-            PriceChange = False
+            InObnevel = False
             Barcode = Numberate(Nz(Grid.Rows(GridRow).Cells(15).Value))
 
             If Numberate(Nz(Grid.Rows(GridRow).Cells(14).Value)) = 1 Then
                 Grid.Rows(GridRow).DefaultCellStyle.BackColor = Color.SpringGreen
-                PriceChange = True
+                InObnevel = True
             Else
                 'FIND OBNEVEL PLU VIA A BARCODE FROM ITEM
                 BarCodeToFind = Numberate(Grid.Rows(GridRow).Cells(15).Value)
@@ -228,13 +225,13 @@ Partial Public Class FrmPriceChange
                     If XpsCon.Dlookup("SupplierCode", "Plu", True, False, "SupplierCode = '" & Replace(OrderCode, "'", "''") & "'") <> "" Then
                         Grid.Rows(GridRow).DefaultCellStyle.BackColor = Color.SpringGreen
                         Grid.Rows(GridRow).Cells(14).Value = 1
-                        PriceChange = True
+                        InObnevel = True
                     End If
 
                 End If
             End If
 
-            If PriceChange = True Then
+            If InObnevel = True Then
 
                 ' Rows with no barcode skip this check, so a row matched by order code alone turns
                 ' green but its cost and price are never compared. The compared cost and price
@@ -314,24 +311,21 @@ Partial Public Class FrmPriceChange
         Dim Dates As DataRow
         Dim GroupDS As DataSet
         Dim GroupRow As DataRow
-        Dim FindDate As Long
+        Dim DateCount As Long
         Dim JetCon As JetDbExt
         Dim SpCon As JetDbExt
-        Dim GroupsCount As Integer
+        Dim GroupIndex As Integer
 
         ' The timer is enabled in the designer, so this runs once after the form opens. Disabling
         ' it first stops a second run.
         TimerLoad.Enabled = False
 
         JetCon = New JetDbExt(DATABASE, "Admin", "", "Mode=read", True, True)
-        DsDates = New DataSet
-        Dates = Nothing
-        DsDates = Nothing
         ' Dates are listed newest first.
         DsDates = JetCon.GetDataset("SELECT PriceChange.DateEdited FROM(PriceChange) GROUP BY PriceChange.DateEdited ORDER BY PriceChange.DateEdited DESC;")
 
-        FindDate = DsDates.Tables(0).Rows.Count
-        If FindDate > 0 Then
+        DateCount = DsDates.Tables(0).Rows.Count
+        If DateCount > 0 Then
             For Each Dates In DsDates.Tables(0).Rows
                 DateSelected.Items.Add(Dates.Item(0))
             Next
@@ -351,11 +345,10 @@ Partial Public Class FrmPriceChange
             Exit Sub
         End If
 
-        GroupDS = New DataSet
         GroupDS = SpCon.GetDataset("Select DeptId,Dept from [Dept] Order By Dept")
 
         GroupCount = GroupDS.Tables(0).Rows.Count
-        GroupsCount = 0
+        GroupIndex = 0
         If GroupCount = 0 Then
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -364,9 +357,9 @@ Partial Public Class FrmPriceChange
         For Each GroupRow In GroupDS.Tables(0).Rows
             ' The counter is raised before storing, so groups fill columns 1 to GroupCount of
             ' GroupList.
-            GroupsCount += 1
-            GroupList(0, GroupsCount) = GroupRow.Item(0).ToString
-            GroupList(1, GroupsCount) = GroupRow.Item(1).ToString
+            GroupIndex += 1
+            GroupList(0, GroupIndex) = GroupRow.Item(0).ToString
+            GroupList(1, GroupIndex) = GroupRow.Item(1).ToString
             ComboBox.Items.Add(GroupRow.Item(1).ToString)
         Next
         JetCon = Nothing
@@ -381,7 +374,7 @@ Partial Public Class FrmPriceChange
     End Function
 
 
-    Private Sub MnFileExport_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnFileExport.Click
+    Private Sub MnFileExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnFileExport.Click
         '=========================================================
         'EXPORT THE FILES TO Csv FILE
         '=========================================================
@@ -422,7 +415,7 @@ Partial Public Class FrmPriceChange
     Private Sub MnSpecials_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnSpecials.Click
         If Grid.Rows.Count = 0 Then Exit Sub
         Dim OrderCode As String
-        Dim Price As String
+        Dim Barcode As String
         Dim Cost As Double
         Dim RRP As Double
         Dim CtnQty As Long
@@ -431,7 +424,7 @@ Partial Public Class FrmPriceChange
         Dim UsCon As JetDbExt
         Dim GridRows As Long
         Dim SpPluId As Long
-        Dim SpGrid As Long
+        Dim GridRow As Long
         Dim SpItems As Long
         Dim Rowdex As Long
         Dim SpConnOk As Boolean
@@ -453,32 +446,32 @@ Partial Public Class FrmPriceChange
             Exit Sub
         End If
 
-        For SpGrid = 0 To GridRows
-            If Numberate(Nz(Grid.Rows(SpGrid).Cells(14).Value)) = 1 Then
-                OrderCode = Grid.Rows(SpGrid).Cells(2).Value
-                Price = Grid.Rows(SpGrid).Cells(15).Value
-                RRP = Grid.Rows(SpGrid).Cells(4).Value
-                CtnCost = Grid.Rows(SpGrid).Cells(3).Value
-                CtnQty = Grid.Rows(SpGrid).Cells(11).Value
+        For GridRow = 0 To GridRows
+            If Numberate(Nz(Grid.Rows(GridRow).Cells(14).Value)) = 1 Then
+                OrderCode = Grid.Rows(GridRow).Cells(2).Value
+                Barcode = Grid.Rows(GridRow).Cells(15).Value
+                RRP = Grid.Rows(GridRow).Cells(4).Value
+                CtnCost = Grid.Rows(GridRow).Cells(3).Value
+                CtnQty = Grid.Rows(GridRow).Cells(11).Value
 
                 Cost = CtnCost / CtnQty
                 Cost = Int(Cost * 100)
                 Cost = Cost / 100
 
                 ' The PLU is found by barcode first, and by supplier code only when that lookup
-                ' gives 0. Price holds the barcode from column 15, not a price.
-                SpPluId = SpCon.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Price, "'", "''") & "'")
+                ' gives 0.
+                SpPluId = SpCon.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Barcode, "'", "''") & "'")
                 If SpPluId = 0 Then SpPluId = SpCon.Dlookup("PluID", "Plu", False, False, "SupplierCode = '" & Replace(OrderCode, "'", "''") & "'")
                 ' Each row writes the point-of-sale cost, stamps PLU.WhenModified, then copies the
                 ' cost into the local samposplu table and sets Stock.Costmatch, so both databases
                 ' agree afterwards. Costs are written even for items flagged No Price Decrease.
                 SpCon.RunSql("Update [Price List Areas] set Cost = " & Cost & " Where PLUID = " & SpPluId)
-                Grid.Rows(SpGrid).Cells(3).Style.BackColor = Color.Gold
+                Grid.Rows(GridRow).Cells(3).Style.BackColor = Color.Gold
                 SpCon.RunSql("update [PLU] set WhenModified = now() where PLUID = " & SpPluId)
-                UsCon.RunSql("Update samposplu set cost = " & Cost & " WHERE barcode = " & Price)
+                UsCon.RunSql("Update samposplu set cost = " & Cost & " WHERE barcode = " & Barcode)
                 UsCon.RunSql("Update Stock set Costmatch = 1 Where OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
             End If
-        Next SpGrid
+        Next GridRow
         SpCon = Nothing
         UsCon = Nothing
     End Sub
@@ -486,7 +479,7 @@ Partial Public Class FrmPriceChange
     Private Sub AlignAllPricesInObneVelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlignAllPricesInObneVelToolStripMenuItem.Click
         If Grid.Rows.Count = 0 Then Exit Sub
         Dim OrderCode As String
-        Dim Price As String
+        Dim Barcode As String
         Dim Cost As Double
         Dim RRP As Double
         Dim CtnQty As Long
@@ -495,7 +488,7 @@ Partial Public Class FrmPriceChange
         Dim UsCon As JetDbExt
         Dim GridRows As Long
         Dim SpPluId As Long
-        Dim SpGrid As Long
+        Dim GridRow As Long
         Dim SpItems As Long
         Dim Rowdex As Long
         Dim SpConnOk As Boolean
@@ -511,35 +504,35 @@ Partial Public Class FrmPriceChange
             If Numberate(Nz(Grid.Rows(Rowdex).Cells(14).Value)) = 1 Then SpItems += 1
         Next Rowdex
         If SpItems = 0 Then Exit Sub
-        For SpGrid = 0 To GridRows
-            If Numberate(Nz(Grid.Rows(SpGrid).Cells(14).Value)) = 1 Then
+        For GridRow = 0 To GridRows
+            If Numberate(Nz(Grid.Rows(GridRow).Cells(14).Value)) = 1 Then
 
-                OrderCode = Grid.Rows(SpGrid).Cells(2).Value
-                Price = Grid.Rows(SpGrid).Cells(15).Value
-                RRP = Grid.Rows(SpGrid).Cells(4).Value
-                CtnCost = Grid.Rows(SpGrid).Cells(3).Value
-                CtnQty = Grid.Rows(SpGrid).Cells(11).Value
+                OrderCode = Grid.Rows(GridRow).Cells(2).Value
+                Barcode = Grid.Rows(GridRow).Cells(15).Value
+                RRP = Grid.Rows(GridRow).Cells(4).Value
+                CtnCost = Grid.Rows(GridRow).Cells(3).Value
+                CtnQty = Grid.Rows(GridRow).Cells(11).Value
 
                 Cost = CtnCost / CtnQty
                 Cost = Int(Cost * 100)
                 Cost = Cost / 100
 
                 'UPDATE THE PRICE (unless it is a decrease on an item marked No Price Decrease)
-                If Not (Grid.Rows(SpGrid).Cells(8).Value = True And Grid.Rows(SpGrid).Cells(0).Value = "DEC") Then
+                If Not (Grid.Rows(GridRow).Cells(8).Value = True And Grid.Rows(GridRow).Cells(0).Value = "DEC") Then
 
-                    SpPluId = SpCon.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Price, "'", "''") & "'")
+                    SpPluId = SpCon.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Barcode, "'", "''") & "'")
                     If SpPluId = 0 Then SpPluId = SpCon.Dlookup("PluID", "Plu", False, False, "SupplierCode = '" & Replace(OrderCode, "'", "''") & "'")
 
                     ' Writes RRP as Price1, then copies it to samposplu and sets Stock.Pricematch.
                     SpCon.RunSql("Update [Price List Areas] set Price1 = " & RRP & " Where PLUID = " & SpPluId)
                     SpCon.RunSql("update [PLU] set WhenModified = now() where PLUID = " & SpPluId)
-                    Grid.Rows(SpGrid).Cells(4).Style.BackColor = Color.Gold
+                    Grid.Rows(GridRow).Cells(4).Style.BackColor = Color.Gold
 
-                    UsCon.RunSql("Update samposplu set Price = " & RRP & " WHERE barcode = " & Price)
+                    UsCon.RunSql("Update samposplu set Price = " & RRP & " WHERE barcode = " & Barcode)
                     UsCon.RunSql("Update Stock set Pricematch = 1 Where OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
                 End If
             End If
-        Next SpGrid
+        Next GridRow
         SpCon = Nothing
         UsCon = Nothing
     End Sub
@@ -551,7 +544,7 @@ Partial Public Class FrmPriceChange
             Dim USCon As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
 
 
-            Dim LineItem As Integer = Grid.CurrentCell.ColumnIndex
+            Dim ColumnIndex As Integer = Grid.CurrentCell.ColumnIndex
             Dim FldName As String
             Dim GridRow As Long = Grid.CurrentCell.RowIndex
             Dim FindOrderCode As String = Grid.Rows(GridRow).Cells(2).Value
@@ -560,7 +553,7 @@ Partial Public Class FrmPriceChange
             Dim Checked As Boolean = Not Grid.CurrentCell.Value
             Grid.CurrentCell.Value = Checked
             'Update the bool value
-            If LineItem = 7 Then
+            If ColumnIndex = 7 Then
                 FldName = "NoSpecial"
             Else
                 FldName = "NoPricedecrease"
@@ -582,18 +575,18 @@ Partial Public Class FrmPriceChange
     End Sub
 
     Private Sub AddItem(ByVal Rowindex As Long)
-        Dim Orderdcode As String
+        Dim OrderCode As String
         If Rowindex <> -1 Then
 
             'NOT ALREADY LOADED OR LOADED INTO OBNEVEL ALREADY
             If Numberate(Nz(Grid.Rows(Rowindex).Cells(14).Value)) = 1 Then Exit Sub
 
             Me.Cursor = Cursors.WaitCursor
-            Orderdcode = Grid.Rows(Rowindex).Cells(2).Value
+            OrderCode = Grid.Rows(Rowindex).Cells(2).Value
 
             ' With GROUPSALIGNED set, the target group comes from ItemGroup and replaces any
             ' choice in the combo.
-            If GROUPSALIGNED Then ComboBox.Text = ItemGroup(Orderdcode)
+            If GROUPSALIGNED Then ComboBox.Text = ItemGroup(OrderCode)
 
             If ComboBox.Text.Length = 0 Then
                 ' The combo shows red only while the modal message is open.
@@ -615,7 +608,7 @@ Partial Public Class FrmPriceChange
 
             ' The row was marked as added before this call, and every mark is undone if it returns
             ' False.
-            If AddPluViaOrderCode(Orderdcode, ComboBox.Text, "0") = False Then
+            If AddPluViaOrderCode(OrderCode, ComboBox.Text, "0") = False Then
                 Grid.Rows(Rowindex).DefaultCellStyle.BackColor = Color.Empty
                 Grid.Rows(Rowindex).Cells(14).Value = 0
                 Grid.Rows(Rowindex).Cells(3).Style.BackColor = Color.Empty

@@ -2,7 +2,7 @@ Public Class FrmPrintJob
 
     Dim DsDeals As String
 
-    Private Sub FrmDeals_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FrmPrintJob_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         With Grid
             .Left = 0
             .Height = Me.Height - (Grid.Top + 7)
@@ -91,7 +91,7 @@ Public Class FrmPrintJob
         TimerLoad.Enabled = False
         Cursor = Cursors.WaitCursor
         Dim Db As New JetDbExt(DATABASE, "Admin", "", "Mode=read", True, True)
-        Dim ds As New DataSet 'set the dataset for the table
+        Dim ds As DataSet 'set the dataset for the table
         Dim dr As DataRow 'set a datarow for the table
         Dim Count As Long
 
@@ -140,15 +140,14 @@ Public Class FrmPrintJob
         If e.RowIndex < 0 Or e.ColumnIndex <> 3 Then Exit Sub
         Cursor = Cursors.WaitCursor
         Dim Db As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
-        Dim index As Int32 = Grid.CurrentCell.ColumnIndex()
         Dim Row As Long = Grid.CurrentCell.RowIndex
-        Dim PluCode As String = Grid.Rows(Row).Cells(1).Value
+        Dim OrderCode As String = Grid.Rows(Row).Cells(1).Value
         ' The stored flag becomes the inverse of the value shown in the cell.
         Dim value As Boolean = CBool(Not Grid.CurrentCell.Value)
-        Dim What As String = "NoSpecial"
+        Dim FieldName As String = "NoSpecial"
         ' Doubling single quotes keeps a code containing an apostrophe inside the SQL string
         ' literal.
-        Db.RunSql("Update Stock Set [" & What & "] = " & value & " Where [OrderCode] = '" & Replace(PluCode, "'", "''") & "';")
+        Db.RunSql("Update Stock Set [" & FieldName & "] = " & value & " Where [OrderCode] = '" & Replace(OrderCode, "'", "''") & "';")
         Db = Nothing
         Cursor = Cursors.Default
 

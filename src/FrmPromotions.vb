@@ -10,8 +10,6 @@ Public Class FrmPromotions
     ''' never used and at most 500 departments fit.
     ''' </summary>
     Dim GroupList(1, 500) As String
-    Dim ObneVelConnOK As Boolean
-    Dim TargetGroupDesc As String
     Dim Family As Long
     Private Sub BtnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLoad.Click
         ' Reuses the current state of the view toggle, so reloading keeps whichever filter is
@@ -127,10 +125,8 @@ exitp:
     End Sub
     Private Shared Function GetData(ByVal selectCommand As String) As DataTable
         Dim da As JetDbExt
-        Dim dt As DataTable
         da = New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
-        dt = da.GetDataTable(selectCommand)
-        GetData = dt
+        Return da.GetDataTable(selectCommand)
     End Function
     Private Sub ObnevelCrossCheck()
         'If row in Obnevel colour row
@@ -145,10 +141,8 @@ exitp:
             Dim xbarcode As Double
             Dim pluid As Long
             Dim i As Long
-            Dim j As Integer
             xcode = ""
             xbarcode = 0
-            j = 0
             lastrow = Grid.RowCount - 1
             Application.DoEvents()
             For i = 0 To lastrow
@@ -220,11 +214,10 @@ exitp:
 
     Private Sub Grid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grid.ColumnHeaderMouseClick
         Dim i As Long
-        Dim lastrow As Long
-        lastrow = Grid.Rows.Count
-        i = 0
-        If lastrow = 0 Then Exit Sub
-        For i = 0 To lastrow - 1
+        Dim RowCount As Long
+        RowCount = Grid.Rows.Count
+        If RowCount = 0 Then Exit Sub
+        For i = 0 To RowCount - 1
             ' Sorting reorders the rows, so green is re-applied from In Obnevel. Gold date cells
             ' are not re-applied here.
             If Numberate(Nz(Grid.Rows(i).Cells(16).Value)) = 1 Then
@@ -240,7 +233,7 @@ exitp:
         TimerLoad.Enabled = False
         Me.Cursor = Cursors.WaitCursor
         Dim dbc As New JetDbExt(DATABASE, "Admin", "", "Mode=read", True, True)
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim dr As DataRow
         Dim cds As DataSet
         Dim cdr As DataRow
@@ -256,7 +249,6 @@ exitp:
             lblwait.Visible = False
             Exit Sub
         End If
-        cds = New DataSet
         cds = db.GetDataset("Select DeptId,Dept from [Dept] Order By Dept")
         GroupCount = cds.Tables(0).Rows.Count
         i = 0
@@ -272,8 +264,6 @@ exitp:
             ' The group ComboBox lists names in the same order as GroupList.
             ComboBox.Items.Add(cdr(1).ToString())
         Next
-        dr = Nothing
-        ds = Nothing
         ds = dbc.GetDataset("Select * from PromotionDates")
         n = dbc.Dcount("PromotionDates", "")
         If n > 0 Then
@@ -301,7 +291,6 @@ exitp:
         If Grid.Rows.Count = 0 Then Exit Sub
         Dim path As String
         Dim dir As String
-        path = ""
         SaveFileDialog1.Filter = "Csv files (*.CSV)|*.csv|All files (*.*)|*.*"
         SaveFileDialog1.FileName = MYDOCS & "\Promotions.Csv"
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
@@ -396,12 +385,10 @@ exitp:
         If e.RowIndex >= 0 And e.ColumnIndex = 3 Then
             Me.Cursor = Cursors.WaitCursor
             Dim dbc As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
-            Dim ci As Integer
             Dim cv As Boolean
             Dim fn As String
             Dim ri As Long
             Dim stk As String
-            ci = Grid.CurrentCell.ColumnIndex
             ri = Grid.CurrentCell.RowIndex
             stk = CStr(Grid.Rows(ri).Cells(2).Value)
             cv = Not Grid.CurrentCell.Value

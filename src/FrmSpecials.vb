@@ -9,7 +9,6 @@ Public Class FrmSpecials
     Private GroupList(1, 500) As String
 
     Private ObneVelConnOK As Boolean
-    Private TargetGroupDesc As String
     Private Family As Long
 
     Private Sub FrmSpecials_DoubleClick(sender As Object, e As System.EventArgs) Handles Me.DoubleClick
@@ -217,14 +216,11 @@ Public Class FrmSpecials
     Private Shared Function GetData(ByVal selectCommand As String) As DataTable
         '----------------------------------------------------------------------
         Dim adoHandler As JetDbExt
-        Dim dataTable As DataTable
 
         adoHandler = New JetDbExt(Start.DATABASE, "Admin", "", _
                                   "Mode=Share Deny None", True, True)
 
-        dataTable = adoHandler.GetDataTable(selectCommand)
-
-        Return dataTable
+        Return adoHandler.GetDataTable(selectCommand)
     End Function
 
     Private Sub ObnevelCrossCheck()
@@ -241,10 +237,8 @@ Public Class FrmSpecials
         Dim row As Long = 0
         Dim Ord As String = ""
         Dim barcode As Double = 0
-        Dim NotFound As Integer = 0
         Dim pluid As Long = 0
 
-        row = 0
         RowTot = Grid.RowCount - 1
         Application.DoEvents()
 
@@ -284,8 +278,6 @@ Public Class FrmSpecials
 
         ' This second pass reads the In Obnevel flags that the first pass may have just set, so the
         ' two loops must stay in this order.
-        row = 0
-
         For row = 0 To RowTot
 
             barcode = VsExt.Numberate(Grid.Rows(row).Cells(15).Value)
@@ -363,7 +355,6 @@ Public Class FrmSpecials
         Dim TotalRows As Long
 
         TotalRows = Grid.Rows.Count
-        row = 0
 
         If TotalRows = 0 Then Exit Sub
 
@@ -392,10 +383,6 @@ Public Class FrmSpecials
         'only pos db needs to be open - from here - for READ operations
         Dim Dbadoconn = New JetDbExt(Start.DATABASE, "Admin", "", _
                                  "Mode=read", True, True)
-
-        Dsdates = New DataSet
-        aRow = Nothing
-        Dsdates = Nothing
 
         Dsdates = Dbadoconn.GetDataset("SELECT Special2Record.Special2Sellstart FROM" & _
                                        "(Special2Record) GROUP BY Special2Record.Special2Sellstart " & _
@@ -433,8 +420,6 @@ Public Class FrmSpecials
         Dim aRowDept As DataRow
 
 
-        Dsdept = New DataSet
-
         Dsdept = Dbadoconnexport.GetDataset _
         ("Select DeptId,Dept from [Dept] Order By Dept")
 
@@ -450,8 +435,8 @@ Public Class FrmSpecials
             ' Count is raised before storing, so groups fill GroupList from index 1 and slot 0
             ' stays empty.
             Count += 1
-            GroupList(0, Count) = CType(aRowDept(0).ToString(), String) 'groupcode
-            GroupList(1, Count) = CType(aRowDept(1).ToString(), String) 'groupdesc
+            GroupList(0, Count) = aRowDept(0).ToString() 'groupcode
+            GroupList(1, Count) = aRowDept(1).ToString() 'groupdesc
 
             ComboBox.Items.Add(aRowDept(1).ToString())
 
@@ -504,23 +489,21 @@ Public Class FrmSpecials
         Dim Dbadoconn = New JetDbExt(Start.DATABASE, "Admin", _
                                      "", "Mode=Share Deny None", True, False)
 
-        Dim j As Integer
-        j = Grid.CurrentCell.ColumnIndex
-        Dim x As Long = Grid.CurrentCell.RowIndex
-        Dim OC As String = Grid.Rows(x).Cells(2).Value
+        Dim RowIndex As Long = Grid.CurrentCell.RowIndex
+        Dim OC As String = Grid.Rows(RowIndex).Cells(2).Value
 
         Val = Not Grid.CurrentCell.Value
         Grid.CurrentCell.Value = Val
 
         '==========================
 
-        Dim StrSql As String
+        Dim FieldName As String
 
-        StrSql = "NoSpecial"
+        FieldName = "NoSpecial"
         ' A VB Boolean becomes True or False in the text, which Jet reads as boolean literals.
         ' Doubling quotes keeps an order code that contains an apostrophe inside the string
         ' literal.
-        Dbadoconn.RunSql("Update Stock Set [" & StrSql & "] = " & Val & _
+        Dbadoconn.RunSql("Update Stock Set [" & FieldName & "] = " & Val & _
                          " Where [OrderCode] = '" & Replace(OC, "'", "''") & "';")
 
         Dbadoconn = Nothing
@@ -545,7 +528,7 @@ Public Class FrmSpecials
         Dim Barcode As String = Grid.Rows(RowIndex).Cells(15).Value
         Dim SpecialStart As Date = Grid.Rows(RowIndex).Cells(0).Value
         Dim SpecialStop As Date = Grid.Rows(RowIndex).Cells(1).Value
-        Dim SpecialR As Double = Grid.Rows(RowIndex).Cells(9).Value
+        Dim SpecialPrice As Double = Grid.Rows(RowIndex).Cells(9).Value
 
         ' An end date is stored without a time, so a special that ends today is still added.
         If SpecialStop < Today Then
@@ -554,7 +537,7 @@ Public Class FrmSpecials
             Exit Sub
         End If
 
-        ObneVel.AddToSpecials(OrderCode, Barcode, SpecialStart, SpecialStop, SpecialR, True)
+        ObneVel.AddToSpecials(OrderCode, Barcode, SpecialStart, SpecialStop, SpecialPrice, True)
         ' Gold marks the row as queued, so a repeated right-click returns early.
         Grid.Rows(RowIndex).Cells(0).Style.BackColor = Color.Gold
         Grid.Rows(RowIndex).Cells(1).Style.BackColor = Color.Gold
