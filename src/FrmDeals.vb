@@ -1,6 +1,6 @@
 Public Class FrmDeals
 
-    Private DsDeals As String
+    Private GridSql As String
 
 
     Private Sub Deals_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -41,12 +41,12 @@ Public Class FrmDeals
 
         ' The column order in this SELECT fixes the indexes used below: 0 Issued, 1 Desc, 2 Order
         ' Code, 3 Barcode, 4 Ctn Qty, 5 Deal Ctn Cost, 6 Std Ctn Cost, 7 Start, 8 Finish.
-        DsDeals = "SELECT Deals.DateCreated AS [Issued], [Description] & ' ' & [stock].[packsize] AS [Desc], Deals.OrderCode AS [Order Code], Deals.[PLU] AS Barcode, " _
+        GridSql = "SELECT Deals.DateCreated AS [Issued], [Description] & ' ' & [stock].[packsize] AS [Desc], Deals.OrderCode AS [Order Code], Deals.[PLU] AS Barcode, " _
         & "Stock.CartonQty AS [Ctn Qty], Deals.DealCartonCost AS [Deal Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost] ," _
         & " Deals.DealStartDate AS [Start], Deals.DealEndDate AS [Finish] "
 
         ' LEFT JOIN keeps deals whose order code has no Stock row, leaving the Stock columns null.
-        DsDeals = DsDeals & "FROM Deals LEFT JOIN Stock ON Deals.OrderCode = Stock.OrderCode " _
+        GridSql = GridSql & "FROM Deals LEFT JOIN Stock ON Deals.OrderCode = Stock.OrderCode " _
         & "Where Deals.DealStartDate = #" & VsExt.YankFormat(CDate(DateSelected.Text)) & "# " _
         & "ORDER BY Deals.DateCreated;"
 
@@ -56,7 +56,7 @@ Public Class FrmDeals
     Private Sub PopulateGrid()
         If Not IsDate(DateSelected.Text) Then Exit Sub
 
-        Grid.DataSource = GetData(DsDeals)
+        Grid.DataSource = GetData(GridSql)
         Grid.Columns(0).Width = 75
         Grid.Columns(1).Width = 184
         Grid.Columns(2).Width = 45

@@ -1,6 +1,6 @@
 Public Class FrmErrors
 
-    Dim DsDeals As String
+    Dim GridSql As String
 
     Private Sub FrmErrors_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Grid.Left = 0
@@ -23,8 +23,8 @@ Public Class FrmErrors
         ' Lets the loading label paint before the query blocks the UI thread.
         Application.DoEvents()
 
-        DsDeals = "SELECT * From Discrepancies"
-        Discrepancies = GetData(DsDeals)
+        GridSql = "SELECT * From Discrepancies"
+        Discrepancies = GetData(GridSql)
 
         For Each dr As DataRow In Discrepancies.Rows
             ' Rows whose sub-department's department equals the item's own department are dropped,

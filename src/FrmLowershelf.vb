@@ -3,7 +3,7 @@
 ''' found in the till's Plu table.
 ''' </summary>
 Public Class FrmLowershelf
-  Dim DsDeals As String
+  Dim GridSql As String
  
     Private Sub FrmLowershelf_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Grid.Left = 0
@@ -31,29 +31,29 @@ Public Class FrmLowershelf
         ' code addresses the columns by index.
         If ObnevelOnly = True Then
 
-            DsDeals = "SELECT LowerShelfRecord.SellstartDate AS [Start], LowerShelfRecord.SellEndDate AS"
-            DsDeals &= " [End], Stock.OrderCode as [Order Code], Stock.NoSpecial as [No Special], [Stock].[Description] & ' '"
-            DsDeals &= " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty]"
-            DsDeals &= " , Stock.Cartoncost AS [Std Ctn Cost],"
-            DsDeals &= " LowerShelfRecord.LowerShelfPriceSell AS [Price Sell], Stock.RRP AS [Std RRP],"
-            DsDeals &= " Stock.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
-            DsDeals &= " LowerShelfRecord ON Stock.OrderCode = LowerShelfRecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
-            DsDeals &= " WHERE (LowershelfRecord.SellstartDate >= #" & YankFormat(DateSelected.Text) & "# AND stock.InObnevel = 1) ORDER BY"
-            DsDeals &= " LowerShelfRecord.SellstartDate, SubDepartmentRecord.SubDepartmentName, stock.Description"
+            GridSql = "SELECT LowerShelfRecord.SellstartDate AS [Start], LowerShelfRecord.SellEndDate AS"
+            GridSql &= " [End], Stock.OrderCode as [Order Code], Stock.NoSpecial as [No Special], [Stock].[Description] & ' '"
+            GridSql &= " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty]"
+            GridSql &= " , Stock.Cartoncost AS [Std Ctn Cost],"
+            GridSql &= " LowerShelfRecord.LowerShelfPriceSell AS [Price Sell], Stock.RRP AS [Std RRP],"
+            GridSql &= " Stock.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
+            GridSql &= " LowerShelfRecord ON Stock.OrderCode = LowerShelfRecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
+            GridSql &= " WHERE (LowershelfRecord.SellstartDate >= #" & YankFormat(DateSelected.Text) & "# AND stock.InObnevel = 1) ORDER BY"
+            GridSql &= " LowerShelfRecord.SellstartDate, SubDepartmentRecord.SubDepartmentName, stock.Description"
         Else
-            DsDeals = "SELECT LowerShelfRecord.SellstartDate AS [Start], LowerShelfRecord.SellEndDate AS"
-            DsDeals &= " [End], Stock.OrderCode as [Order Code], Stock.NoSpecial AS [No Speccial], [Stock].[Description] & ' '"
-            DsDeals &= " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty]"
-            DsDeals &= " , Stock.Cartoncost AS [Std Ctn Cost],"
-            DsDeals &= " LowerShelfRecord.LowerShelfPriceSell AS [Price Sell], Stock.RRP AS [Std RRP],"
-            DsDeals &= " Stock.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
-            DsDeals &= " LowerShelfRecord ON Stock.OrderCode = LowerShelfRecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
-            DsDeals &= " WHERE (LowershelfRecord.SellstartDate >= #" & YankFormat(DateSelected.Text) & "#) ORDER BY"
-            DsDeals &= " LowerShelfRecord.SellstartDate, SubDepartmentRecord.SubDepartmentName, stock.Description"
+            GridSql = "SELECT LowerShelfRecord.SellstartDate AS [Start], LowerShelfRecord.SellEndDate AS"
+            GridSql &= " [End], Stock.OrderCode as [Order Code], Stock.NoSpecial AS [No Speccial], [Stock].[Description] & ' '"
+            GridSql &= " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty]"
+            GridSql &= " , Stock.Cartoncost AS [Std Ctn Cost],"
+            GridSql &= " LowerShelfRecord.LowerShelfPriceSell AS [Price Sell], Stock.RRP AS [Std RRP],"
+            GridSql &= " Stock.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
+            GridSql &= " LowerShelfRecord ON Stock.OrderCode = LowerShelfRecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
+            GridSql &= " WHERE (LowershelfRecord.SellstartDate >= #" & YankFormat(DateSelected.Text) & "#) ORDER BY"
+            GridSql &= " LowerShelfRecord.SellstartDate, SubDepartmentRecord.SubDepartmentName, stock.Description"
         End If
         ' Column indexes: 0 Start, 1 End, 2 Order Code, 3 No Special, 4 Long Desc, 5 Ctn Qty, 6
         ' Std Ctn Cost, 7 Price Sell, 8 Std RRP, 9 Barcode, 10 In Obnevel.
-        Grid.DataSource = GetData(DsDeals)
+        Grid.DataSource = GetData(GridSql)
         Grid.Columns(0).Width = 75
         Grid.Columns(1).Width = 75
         Grid.Columns(2).Width = 45

@@ -1,5 +1,5 @@
 Partial Public Class FrmPriceChange
-    Private DsDeals As String
+    Private GridSql As String
     ''' <summary>
     ''' Row 0 holds department IDs and row 1 department names. Entries start at column 1, so at most
     ''' 500 groups fit.
@@ -53,25 +53,25 @@ Partial Public Class FrmPriceChange
         ' The two queries differ only in the extra InObnevel = 1 filter.
         If ObnevelOnly = True Then
 
-            DsDeals = "SELECT PriceChange.ChangeType AS Type, [Stock].[Description] & ' ' & [Stock].[packsize] AS [Desc], PriceChange.OrderCode AS [Order Code] "
-            DsDeals = DsDeals & ", PriceChange.CtnCost AS [Ctn Cost], PriceChange.RRP, PriceChange.OldCtnCost AS [Old Ctn Cost], PriceChange.OldRRP AS [Old RRP],"
-            DsDeals = DsDeals & " [Stock].[NoSpecial] As [No Special], [Stock].[NoPriceDecrease] AS [No Price Decrease],"
-            DsDeals = DsDeals & " PriceChange.FreightFee AS [Freight Fee], PriceChange.OldFreightFee AS [Old Freight Fee], PriceChange.CtnQty AS [Ctn Qty], PriceChange.OldCtnQty AS [Old Ctn Qty], PriceChange.RRPMultiple As [RRP Mult], Stock.InObnevel AS [In obneVel], [Stock].[plu] AS [Barcode] "
-            DsDeals = DsDeals & "FROM PriceChange INNER JOIN Stock ON PriceChange.OrderCode = Stock.OrderCode"
-            DsDeals = DsDeals & " WHERE ((PriceChange.DateEdited = #" & YankFormat(DateSelected.Text) & "#) AND (stock.InObnevel = 1)) "
-            DsDeals = DsDeals & "ORDER BY [Stock].[Description] & ' ' & [Stock].[packsize];"
+            GridSql = "SELECT PriceChange.ChangeType AS Type, [Stock].[Description] & ' ' & [Stock].[packsize] AS [Desc], PriceChange.OrderCode AS [Order Code] "
+            GridSql = GridSql & ", PriceChange.CtnCost AS [Ctn Cost], PriceChange.RRP, PriceChange.OldCtnCost AS [Old Ctn Cost], PriceChange.OldRRP AS [Old RRP],"
+            GridSql = GridSql & " [Stock].[NoSpecial] As [No Special], [Stock].[NoPriceDecrease] AS [No Price Decrease],"
+            GridSql = GridSql & " PriceChange.FreightFee AS [Freight Fee], PriceChange.OldFreightFee AS [Old Freight Fee], PriceChange.CtnQty AS [Ctn Qty], PriceChange.OldCtnQty AS [Old Ctn Qty], PriceChange.RRPMultiple As [RRP Mult], Stock.InObnevel AS [In obneVel], [Stock].[plu] AS [Barcode] "
+            GridSql = GridSql & "FROM PriceChange INNER JOIN Stock ON PriceChange.OrderCode = Stock.OrderCode"
+            GridSql = GridSql & " WHERE ((PriceChange.DateEdited = #" & YankFormat(DateSelected.Text) & "#) AND (stock.InObnevel = 1)) "
+            GridSql = GridSql & "ORDER BY [Stock].[Description] & ' ' & [Stock].[packsize];"
 
         Else
 
-            DsDeals = "SELECT PriceChange.ChangeType AS Type, [Stock].[Description] & ' ' & [Stock].[packsize] AS [Desc], PriceChange.OrderCode AS [Order Code] "
-            DsDeals = DsDeals & ", PriceChange.CtnCost AS [Ctn Cost], PriceChange.RRP, PriceChange.OldCtnCost AS [Old Ctn Cost], PriceChange.OldRRP AS [Old RRP],"
-            DsDeals = DsDeals & " [Stock].[NoSpecial] As [No Special], [Stock].[NoPriceDecrease] AS [No Price Decrease],"
-            DsDeals = DsDeals & " PriceChange.FreightFee AS [Freight Fee], PriceChange.OldFreightFee AS [Old Freight Fee], PriceChange.CtnQty AS [Ctn Qty], PriceChange.OldCtnQty AS [Old Ctn Qty], PriceChange.RRPMultiple As [RRP Mult], Stock.InObnevel AS [In obneVel], [stock].[plu] AS [Barcode] "
-            DsDeals = DsDeals & "FROM PriceChange INNER JOIN Stock ON PriceChange.OrderCode = Stock.OrderCode"
-            DsDeals = DsDeals & " WHERE (PriceChange.DateEdited = #" & YankFormat(DateSelected.Text) & "#) "
-            DsDeals = DsDeals & "ORDER BY [Stock].[Description] & ' ' & [Stock].[packsize];"
+            GridSql = "SELECT PriceChange.ChangeType AS Type, [Stock].[Description] & ' ' & [Stock].[packsize] AS [Desc], PriceChange.OrderCode AS [Order Code] "
+            GridSql = GridSql & ", PriceChange.CtnCost AS [Ctn Cost], PriceChange.RRP, PriceChange.OldCtnCost AS [Old Ctn Cost], PriceChange.OldRRP AS [Old RRP],"
+            GridSql = GridSql & " [Stock].[NoSpecial] As [No Special], [Stock].[NoPriceDecrease] AS [No Price Decrease],"
+            GridSql = GridSql & " PriceChange.FreightFee AS [Freight Fee], PriceChange.OldFreightFee AS [Old Freight Fee], PriceChange.CtnQty AS [Ctn Qty], PriceChange.OldCtnQty AS [Old Ctn Qty], PriceChange.RRPMultiple As [RRP Mult], Stock.InObnevel AS [In obneVel], [stock].[plu] AS [Barcode] "
+            GridSql = GridSql & "FROM PriceChange INNER JOIN Stock ON PriceChange.OrderCode = Stock.OrderCode"
+            GridSql = GridSql & " WHERE (PriceChange.DateEdited = #" & YankFormat(DateSelected.Text) & "#) "
+            GridSql = GridSql & "ORDER BY [Stock].[Description] & ' ' & [Stock].[packsize];"
         End If
-        Grid.DataSource = GetData(DsDeals)
+        Grid.DataSource = GetData(GridSql)
 
         Grid.Columns(0).Width = 50
         Grid.Columns(1).Width = 160

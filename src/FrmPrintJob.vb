@@ -1,6 +1,6 @@
 Public Class FrmPrintJob
 
-    Dim DsDeals As String
+    Dim GridSql As String
 
     Private Sub FrmPrintJob_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         With Grid
@@ -26,14 +26,14 @@ Public Class FrmPrintJob
         ' Lets the wait label paint before the query blocks the UI thread.
         Application.DoEvents()
         Cursor = Cursors.WaitCursor
-        DsDeals = "SELECT PrintJobs.Type, PrintJobs.OrderCode, PrintJobs.Description, PrintJobs.Barcode,"
-        DsDeals &= " PrintJobs.Price, PrintJobs.Exported FROM(PrintJobs)"
+        GridSql = "SELECT PrintJobs.Type, PrintJobs.OrderCode, PrintJobs.Description, PrintJobs.Barcode,"
+        GridSql &= " PrintJobs.Price, PrintJobs.Exported FROM(PrintJobs)"
         ' The date goes into the Jet SQL as a #-delimited literal, so the check above must reject
         ' anything CDate cannot convert.
-        DsDeals &= " WHERE PrintJobs.RecordDate = #" & YankFormat(CDate(DateSelected.Text)) & "# "
-        If ObnevelOnly = True Then DsDeals &= " AND PrintJobs.OrderCode IN (SELECT Stock.OrderCode FROM Stock WHERE Stock.InObnevel = 1)"
-        DsDeals &= " ORDER BY PrintJobs.RecordDate DESC , PrintJobs.Type, PrintJobs.Description "
-        Grid.DataSource = GetData(DsDeals)
+        GridSql &= " WHERE PrintJobs.RecordDate = #" & YankFormat(CDate(DateSelected.Text)) & "# "
+        If ObnevelOnly = True Then GridSql &= " AND PrintJobs.OrderCode IN (SELECT Stock.OrderCode FROM Stock WHERE Stock.InObnevel = 1)"
+        GridSql &= " ORDER BY PrintJobs.RecordDate DESC , PrintJobs.Type, PrintJobs.Description "
+        Grid.DataSource = GetData(GridSql)
         ' Column indexes follow the SELECT order: Type, OrderCode, Description, Barcode, Price,
         ' Exported.
         Grid.Columns(0).Width = 55

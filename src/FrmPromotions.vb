@@ -3,7 +3,7 @@
 ''' Green rows are items already in ObneVel, gold date cells are items queued in ObneVel Specials.
 ''' </summary>
 Public Class FrmPromotions
-    Dim DsDeals As String
+    Dim GridSql As String
     Dim GroupCount As Long
     ''' <summary>
     ''' Row 0 holds DeptId and row 1 holds the Dept name. It is filled from index 1, so index 0 is
@@ -26,43 +26,43 @@ Public Class FrmPromotions
         ' The two queries differ only in the WHERE clause. ObneVel-only matches the exact start
         ' date and InObnevel = 1, the other takes every promotion starting on or after the date.
         If ObnevelOnly Then
-            DsDeals = "SELECT Promotionrecord.PromotionSellstart AS [Promo Start], Promotionrecord.PromotionSellEnd AS"
-            DsDeals = DsDeals & " [Promo End], Stock.OrderCode as [Order Code], Stock.NoSpecial as [No Special], [Stock].[Description] & ' '"
-            DsDeals = DsDeals & " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Promotionrecord.PromotionCartonCost AS"
-            DsDeals = DsDeals & " [Promo Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
+            GridSql = "SELECT Promotionrecord.PromotionSellstart AS [Promo Start], Promotionrecord.PromotionSellEnd AS"
+            GridSql = GridSql & " [Promo End], Stock.OrderCode as [Order Code], Stock.NoSpecial as [No Special], [Stock].[Description] & ' '"
+            GridSql = GridSql & " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Promotionrecord.PromotionCartonCost AS"
+            GridSql = GridSql & " [Promo Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
             ' Example: standard carton 20.00 and promo carton 15.00 give (5.00*100)/20.00 = 25.
-            DsDeals = DsDeals & " (([stock].[cartoncost]-[promotioncartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
-            DsDeals = DsDeals & " Promotionrecord.PromotionSellPrice AS [Promo RRP], Stock.RRP AS [Std RRP],"
-            DsDeals = DsDeals & " (([stock].[RRP]-[promotionsellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
+            GridSql = GridSql & " (([stock].[cartoncost]-[promotioncartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
+            GridSql = GridSql & " Promotionrecord.PromotionSellPrice AS [Promo RRP], Stock.RRP AS [Std RRP],"
+            GridSql = GridSql & " (([stock].[RRP]-[promotionsellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
             ' This is markup on unit cost, not margin on sell price. Example: promo carton 24.00
             ' over 12 units is 2.00 each, and a sell price of 3.00 gives (1.00*100)/2.00 = 50.
-            DsDeals = DsDeals & " (([Promotionsellprice]-([promotioncartoncost]/[stock].[cartonqty]))*100)/"
-            DsDeals = DsDeals & "([promotioncartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Promotionrecord.CoststartDate"
-            DsDeals = DsDeals & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
-            DsDeals = DsDeals & " Promotionrecord ON Stock.OrderCode = Promotionrecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
+            GridSql = GridSql & " (([Promotionsellprice]-([promotioncartoncost]/[stock].[cartonqty]))*100)/"
+            GridSql = GridSql & "([promotioncartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Promotionrecord.CoststartDate"
+            GridSql = GridSql & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
+            GridSql = GridSql & " Promotionrecord ON Stock.OrderCode = Promotionrecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
             ' Jet reads dates between # signs month-first, so the selected date goes through
             ' YankFormat before being inserted.
-            DsDeals = DsDeals & " WHERE (Promotionrecord.PromotionSellstart = #" & YankFormat(CDate(DateSelected.Text)) & "# AND stock.InObnevel = 1) ORDER BY"
-            DsDeals = DsDeals & " Promotionrecord.PromotionSellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
+            GridSql = GridSql & " WHERE (Promotionrecord.PromotionSellstart = #" & YankFormat(CDate(DateSelected.Text)) & "# AND stock.InObnevel = 1) ORDER BY"
+            GridSql = GridSql & " Promotionrecord.PromotionSellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
         Else
-            DsDeals = "SELECT Promotionrecord.PromotionSellstart AS [Promo Start], Promotionrecord.PromotionSellEnd AS"
-            DsDeals = DsDeals & " [Promo End], Stock.OrderCode as [Order Code], Stock.NoSpecial AS [No Special], [Stock].[Description] & ' '"
-            DsDeals = DsDeals & " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Promotionrecord.PromotionCartonCost AS"
-            DsDeals = DsDeals & " [Promo Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
-            DsDeals = DsDeals & " (([stock].[cartoncost]-[promotioncartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
-            DsDeals = DsDeals & " Promotionrecord.PromotionSellPrice AS [Promo RRP], Stock.RRP AS [Std RRP],"
-            DsDeals = DsDeals & " (([stock].[RRP]-[promotionsellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
-            DsDeals = DsDeals & " (([Promotionsellprice]-([promotioncartoncost]/[stock].[cartonqty]))*100)/"
-            DsDeals = DsDeals & "([promotioncartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Promotionrecord.CoststartDate"
-            DsDeals = DsDeals & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
-            DsDeals = DsDeals & " Promotionrecord ON Stock.OrderCode = Promotionrecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
-            DsDeals = DsDeals & " WHERE Promotionrecord.PromotionSellstart >= #" & YankFormat(CDate(DateSelected.Text)) & "# ORDER BY"
-            DsDeals = DsDeals & " Promotionrecord.PromotionSellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
+            GridSql = "SELECT Promotionrecord.PromotionSellstart AS [Promo Start], Promotionrecord.PromotionSellEnd AS"
+            GridSql = GridSql & " [Promo End], Stock.OrderCode as [Order Code], Stock.NoSpecial AS [No Special], [Stock].[Description] & ' '"
+            GridSql = GridSql & " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Promotionrecord.PromotionCartonCost AS"
+            GridSql = GridSql & " [Promo Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
+            GridSql = GridSql & " (([stock].[cartoncost]-[promotioncartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
+            GridSql = GridSql & " Promotionrecord.PromotionSellPrice AS [Promo RRP], Stock.RRP AS [Std RRP],"
+            GridSql = GridSql & " (([stock].[RRP]-[promotionsellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
+            GridSql = GridSql & " (([Promotionsellprice]-([promotioncartoncost]/[stock].[cartonqty]))*100)/"
+            GridSql = GridSql & "([promotioncartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Promotionrecord.CoststartDate"
+            GridSql = GridSql & " AS [Cost Start], Promotionrecord.CostEndDate AS [Cost End], Promotionrecord.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
+            GridSql = GridSql & " Promotionrecord ON Stock.OrderCode = Promotionrecord.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
+            GridSql = GridSql & " WHERE Promotionrecord.PromotionSellstart >= #" & YankFormat(CDate(DateSelected.Text)) & "# ORDER BY"
+            GridSql = GridSql & " Promotionrecord.PromotionSellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
         End If
         ' All column indexes below and elsewhere in this form follow the SELECT order. 0 Promo
         ' Start, 1 Promo End, 2 Order Code, 3 No Special, 6/7 carton costs, 9 Promo RRP, 15
         ' Barcode, 16 In Obnevel. Reordering the query shifts every one of them.
-        Grid.DataSource = GetData(DsDeals)
+        Grid.DataSource = GetData(GridSql)
         Grid.Columns(0).Width = 75
         Grid.Columns(1).Width = 75
         Grid.Columns(2).Width = 45

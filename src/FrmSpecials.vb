@@ -1,6 +1,6 @@
 Public Class FrmSpecials
 
-    Private DsDeals As String
+    Private GridSql As String
     Private GroupCount As Long
     ''' <summary>
     ''' Row 0 holds the group code and row 1 the description. Indices run from 1 to 500, matching
@@ -98,45 +98,45 @@ Public Class FrmSpecials
 
         If ObnevelOnly = True Then
             'do not show items not already in ObneVel
-            DsDeals = "SELECT Special2record.Special2Sellstart AS [Special Start], Special2record.Special2SellEnd AS"
-            DsDeals += " [Special End], Stock.OrderCode as [Order Code], Stock.Nospecial as [No special], [Stock].[Description] & ' '"
-            DsDeals += " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Special2record.Special2CartonCost AS"
-            DsDeals += " [Special Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
+            GridSql = "SELECT Special2record.Special2Sellstart AS [Special Start], Special2record.Special2SellEnd AS"
+            GridSql += " [Special End], Stock.OrderCode as [Order Code], Stock.Nospecial as [No special], [Stock].[Description] & ' '"
+            GridSql += " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Special2record.Special2CartonCost AS"
+            GridSql += " [Special Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
             ' For example, a standard carton cost of 20 and a special cost of 15 give
             ' (20-15)*100/20 = 25 %.
-            DsDeals += " (([stock].[cartoncost]-[Special2cartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
-            DsDeals += " Special2record.Special2SellPrice AS [Special RRP], Stock.RRP AS [Std RRP],"
-            DsDeals += " (([stock].[RRP]-[Special2sellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
+            GridSql += " (([stock].[cartoncost]-[Special2cartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
+            GridSql += " Special2record.Special2SellPrice AS [Special RRP], Stock.RRP AS [Std RRP],"
+            GridSql += " (([stock].[RRP]-[Special2sellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
             ' Margin is taken on the special unit cost. A carton at 24 with 12 units gives 2 each,
             ' so a sell price of 3 gives (3-2)*100/2 = 50 %.
-            DsDeals += " (([Special2sellprice]-([Special2cartoncost]/[stock].[cartonqty]))*100)/"
-            DsDeals += "([Special2cartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Special2record.CoststartDate"
-            DsDeals += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
-            DsDeals += " Special2record ON Stock.OrderCode = Special2record.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
+            GridSql += " (([Special2sellprice]-([Special2cartoncost]/[stock].[cartonqty]))*100)/"
+            GridSql += "([Special2cartoncost]/[stock].[cartonqty]) AS [Promo Margin %], Special2record.CoststartDate"
+            GridSql += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
+            GridSql += " Special2record ON Stock.OrderCode = Special2record.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
             ' The date goes between # delimiters, which is Jet's date literal syntax. This WHERE
             ' clause and the margin column alias are the only differences from the all-items
             ' query.
-            DsDeals += " WHERE (Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "# AND stock.InObnevel = 1) ORDER BY"
-            DsDeals += " Special2record.Special2Sellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
+            GridSql += " WHERE (Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "# AND stock.InObnevel = 1) ORDER BY"
+            GridSql += " Special2record.Special2Sellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
         Else
             'all specials
-            DsDeals = "SELECT Special2record.Special2Sellstart AS [Special Start], Special2record.Special2SellEnd AS"
-            DsDeals += " [Special End], Stock.OrderCode as [Order Code], Stock.Nospecial as [No special], [Stock].[Description] & ' '"
-            DsDeals += " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Special2record.Special2CartonCost AS"
-            DsDeals += " [Special Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
-            DsDeals += " (([stock].[cartoncost]-[Special2cartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
-            DsDeals += " Special2record.Special2SellPrice AS [Special RRP], Stock.RRP AS [Std RRP],"
-            DsDeals += " (([stock].[RRP]-[Special2sellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
-            DsDeals += " (([Special2sellprice]-([Special2cartoncost]/[stock].[cartonqty]))*100)/"
-            DsDeals += "([Special2cartoncost]/[stock].[cartonqty]) AS [Special Margin %], Special2record.CoststartDate"
-            DsDeals += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
-            DsDeals += " Special2record ON Stock.OrderCode = Special2record.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
-            DsDeals += " WHERE ( Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "#) ORDER BY"
-            DsDeals += " Special2record.Special2Sellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
+            GridSql = "SELECT Special2record.Special2Sellstart AS [Special Start], Special2record.Special2SellEnd AS"
+            GridSql += " [Special End], Stock.OrderCode as [Order Code], Stock.Nospecial as [No special], [Stock].[Description] & ' '"
+            GridSql += " & [stock].[packsize] AS [Long Desc], Stock.CartonQty AS [Ctn Qty], Special2record.Special2CartonCost AS"
+            GridSql += " [Special Ctn Cost], Stock.Cartoncost AS [Std Ctn Cost],"
+            GridSql += " (([stock].[cartoncost]-[Special2cartoncost])*100)/[stock].[cartoncost] AS [Cost Cut %],"
+            GridSql += " Special2record.Special2SellPrice AS [Special RRP], Stock.RRP AS [Std RRP],"
+            GridSql += " (([stock].[RRP]-[Special2sellprice])*100)/[stock].[rrp] AS [RRP Cut %],"
+            GridSql += " (([Special2sellprice]-([Special2cartoncost]/[stock].[cartonqty]))*100)/"
+            GridSql += "([Special2cartoncost]/[stock].[cartonqty]) AS [Special Margin %], Special2record.CoststartDate"
+            GridSql += " AS [Cost Start], Special2record.CostEndDate AS [Cost End], Special2Record.PLU AS Barcode, Stock.InObnevel as [In Obnevel] FROM (Stock INNER JOIN"
+            GridSql += " Special2record ON Stock.OrderCode = Special2record.OrderCode) INNER JOIN SubDepartmentRecord ON Stock.[Sub-Dept] = SubDepartmentRecord.SubDepartmentcode"
+            GridSql += " WHERE ( Special2record.Special2Sellstart = #" & VsExt.YankFormat(DateSelected.Text) & "#) ORDER BY"
+            GridSql += " Special2record.Special2Sellstart, SubDepartmentRecord.SubDepartmentName, stock.Description"
         End If
 
 
-        Grid.DataSource = GetData(DsDeals)
+        Grid.DataSource = GetData(GridSql)
 
         ' Widths, formats and cell reads throughout the form index columns by position. Both
         ' queries must keep these 17 columns in this order: 0/1 special dates, 2 order code, 3 no
