@@ -8,11 +8,11 @@ Public Class FrmMain
         APPPATH = Application.StartupPath
         MYDOCS = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
         ObneVelExportFileLocation = MYDOCS & "\labels.txt"
-        Dim x As String
-        x = Application.ExecutablePath.ToString
-        x = x.Substring(x.Length - 6, 6)
+        Dim ExeName As String
+        ExeName = Application.ExecutablePath
+        ExeName = ExeName.Substring(ExeName.Length - 6, 6)
         '
-        If x = "GI.EXE" Then
+        If ExeName = "GI.EXE" Then
             UpdateProduct()
         Else
             Me.Cursor = Cursors.WaitCursor
@@ -101,7 +101,7 @@ Public Class FrmMain
 
     Private Sub ProcessFile()
         Dim ObnevelOk As Boolean
-        Dim d As String = ""
+        Dim FileLine As String = ""
         Dim FileLength As Long = 0
         Dim PercentProg As Long = 0
 
@@ -113,20 +113,19 @@ Public Class FrmMain
         'Have to create and open adoConnection here as creating and opening piecemeal when using the openfiledialog causes crashes
 
         Dim work As Long = 0
-        Dim l As Long
-        Dim i As String = ""
-        Dim SI As String = ""
+        Dim StockCode As String = ""
+        Dim Barcode As String = ""
         Dim RecordType As String = ""
 
         Try
 
             ' This first pass only counts lines, to size the progress steps.
-            Dim x As StreamReader = File.OpenText(FILETOPROCESS)
-            Do While x.EndOfStream = False
-                d = x.ReadLine
+            Dim CountReader As StreamReader = File.OpenText(FILETOPROCESS)
+            Do While CountReader.EndOfStream = False
+                CountReader.ReadLine()
                 FileLength = FileLength + 1
             Loop
-            x.Close()
+            CountReader.Close()
             ' The number of lines per progress step. For example, 250 lines gives 3, so the bar
             ' moves about 83 times; 1000 lines gives 11, so it moves about 90 times. The value is
             ' kept at or below 100.
@@ -136,27 +135,26 @@ Public Class FrmMain
             Dim JEDB As New JetDbExt(SAMPOSDATALOCATION, "Admin", "DB_PASSWORD", "Mode=Share Deny None", ObnevelOk)
             conn.Open()
 
-            Dim x1 As OleDbCommand
-            Dim q As String
+            Dim MainCommand As OleDbCommand
+            Dim Query As String
             Dim AddQuery As String
             Dim CheckDupe As Boolean = False
             Dim lastplu As Double
-            Dim irst As String
+            Dim AbortReason As String
 
             'precede with file operations then push the import details into our database
-            irst = ""
+            AbortReason = ""
             'set dupecheck to false, the function will set it TRUE if a dupe is found
             CheckDupe = False
             lastplu = 0
             ImportFirstLine = True
             'open the file
-            Dim aat As StreamReader = File.OpenText(FILETOPROCESS)
+            Dim FileReader As StreamReader = File.OpenText(FILETOPROCESS)
             ' The loop stops at the first line flagged as a duplicate. Queries from lines read
             ' before that point have already been committed.
-            Do While aat.EndOfStream = False And CheckDupe = False
-                d = aat.ReadLine
-                d = VsExt.CleanString(d, True)
-                FileLength = FileLength + 1
+            Do While FileReader.EndOfStream = False And CheckDupe = False
+                FileLine = FileReader.ReadLine
+                FileLine = VsExt.CleanString(FileLine, True)
                 work = work + 1
                 If work >= PercentProg Then
                     If ProgressBar.Value < 100 Then
@@ -170,14 +168,15 @@ Public Class FrmMain
 
                 AddQuery = ""
                 RecordType = ""
-                i = ""
-                SI = ""
+                StockCode = ""
+                Barcode = ""
 
-                ' The code after this call reads AddQuery, CheckDupe, RecordType, i and SI. They
-                ' are reset before each line so values from the previous line cannot carry over.
-                q = ImportData.ProcessLine(d, AddQuery, CheckDupe, irst, RecordType, i, SI)
+                ' The code after this call reads AddQuery, CheckDupe, RecordType, StockCode and
+                ' Barcode. They are reset before each line so values from the previous line cannot
+                ' carry over.
+                Query = ImportData.ProcessLine(FileLine, AddQuery, CheckDupe, AbortReason, RecordType, StockCode, Barcode)
                 If Not CheckDupe Then
-                    If q.Length > 0 Then
+                    If Query.Length > 0 Then
                         'dont bother if the querty is empty
                         Try
                             ' The additional query runs before the main one, in its own
@@ -186,18 +185,18 @@ Public Class FrmMain
                             If AddQuery.Length > 0 Then
                                 'if there is an additional query then load it and run it
                                 'move our import into a transaction to prevent corruption
-                                Dim x11 As OleDbTransaction = Nothing
+                                Dim AddTrans As OleDbTransaction = Nothing
                                 Try
-                                    x11 = conn.BeginTransaction
-                                    Dim xt As New OleDbCommand(AddQuery, conn, x11)
-                                    xt.CommandTimeout = 500
-                                    l = xt.ExecuteNonQuery()
-                                    x11.Commit()
-                                    xt.Dispose()
-                                    x11.Dispose()
+                                    AddTrans = conn.BeginTransaction
+                                    Dim AddCommand As New OleDbCommand(AddQuery, conn, AddTrans)
+                                    AddCommand.CommandTimeout = 500
+                                    AddCommand.ExecuteNonQuery()
+                                    AddTrans.Commit()
+                                    AddCommand.Dispose()
+                                    AddTrans.Dispose()
                                 Catch ex As Exception
                                     ' Disposing the transaction rolls it back, so the main query can start its own.
-                                    If x11 IsNot Nothing Then x11.Dispose()
+                                    If AddTrans IsNot Nothing Then AddTrans.Dispose()
                                     Me.Cursor = Cursors.Default
                                     Dim s As String
                                     s = ex.Message & " (" & ex.Source.ToString & ")"
@@ -207,21 +206,21 @@ Public Class FrmMain
                                 End Try
                             End If
                             'load the stock items
-                            Dim x2 As OleDbTransaction
-                            x2 = conn.BeginTransaction
-                            x1 = New OleDbCommand(q, conn, x2)
-                            x1.CommandTimeout = 500
-                            l = x1.ExecuteNonQuery()
-                            x2.Commit()
-                            x1.Dispose()
-                            x2.Dispose()
+                            Dim MainTrans As OleDbTransaction
+                            MainTrans = conn.BeginTransaction
+                            MainCommand = New OleDbCommand(Query, conn, MainTrans)
+                            MainCommand.CommandTimeout = 500
+                            MainCommand.ExecuteNonQuery()
+                            MainTrans.Commit()
+                            MainCommand.Dispose()
+                            MainTrans.Dispose()
                             ' Handle stock lookup here and if it matches add the plu/gtin matches
                             If RecordType = "H" Then
                                 If ObnevelOk Then
                                     'ADD THE PLU/GTIN MATCH TO THE P0S DATABASE -ASSUME AREA 1
-                                    lastplu = JEDB.Dlookup("PLUID", "PLU", , , "[SupplierCode] = '" & Replace(i, "'", "''") & "'")
+                                    lastplu = JEDB.Dlookup("PLUID", "PLU", , , "[SupplierCode] = '" & Replace(StockCode, "'", "''") & "'")
                                     If lastplu > 0 Then
-                                        JEDB.RunSql("Insert into [Plu Barcode] (Barcode, PluID) VALUES ('" & Replace(SI, "'", "''") & "'," & lastplu & ")")
+                                        JEDB.RunSql("Insert into [Plu Barcode] (Barcode, PluID) VALUES ('" & Replace(Barcode, "'", "''") & "'," & lastplu & ")")
                                     End If
                                 End If
 
@@ -233,8 +232,8 @@ Public Class FrmMain
                             Dim s As String
                             s = ex.Message & " (" & ex.Source.ToString & ")"
                             VsExt.Log("Query Error: " & s)
-                            VsExt.Log(q)
-                            MsgBox("error:" & s & "|" & q)
+                            VsExt.Log(Query)
+                            MsgBox("error:" & s & "|" & Query)
                             End
 
                         End Try
@@ -243,7 +242,7 @@ Public Class FrmMain
                 End If
 
             Loop
-            aat.Close()
+            FileReader.Close()
             conn.Close()
             conn.Dispose()
             VsExt.Log("Query returned OK")
@@ -301,7 +300,7 @@ Public Class FrmMain
         db.RunSql("Update [system] Set [Value] = 'N' WHERE [Property] = 'alignGroups'")
         db.RunSql("Delete * from samPOSplu")
         ChkGrp.Checked = False
-        GroupsAligned = False
+        GROUPSALIGNED = False
         db = Nothing
         BtnDeals.Enabled = False
         BtnKillAll.Enabled = False
@@ -359,10 +358,8 @@ Public Class FrmMain
         ' Do a quick 'n dirty sample door approach that will give us what we need from the obneVel database
 
         Dim IsObnevelThere As Boolean = False
-        Dim xs As JetDbExt
-        Dim x As DataRow
-        Dim Linenumber As Long = 0
-        Dim NumberOfLines As Long
+        Dim SamDB As JetDbExt
+        Dim PluRow As DataRow
         Dim ObneVelCost As Double = 0.0
         Dim ObneVelPrice As Double = 0.0
         Dim SamPOSorderCode As String = ""
@@ -377,11 +374,10 @@ Public Class FrmMain
         lblwait.Visible = True
         Application.DoEvents()
         Dim cn As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None") 'we dont look for a password in stock
-        Dim tt As OleDbCommand
+        Dim InsertCommand As OleDbCommand
         Dim myTrans As OleDbTransaction
 
-        Dim dtz As New DataTable
-        Dim ld As New DataTable
+        Dim PluTable As New DataTable
         ' An empty Stock table disables the data buttons. Otherwise only some are enabled here;
         ' RefreshStats decides the price change, deals and clear-old buttons.
         If cn.Dcount("Stock", "") = 0 Then
@@ -402,17 +398,16 @@ Public Class FrmMain
         ' Only "Y" counts as aligned.
         If cn.Dlookup("Value", "System", True, False, "[Property] = 'AlignGroups'") = "Y" Then
             ChkGrp.Checked = True
-            GroupsAligned = True
+            GROUPSALIGNED = True
         Else
             ChkGrp.Checked = False
-            GroupsAligned = False
+            GROUPSALIGNED = False
 
         End If
 
-        x = Nothing
         ' The database is opened read-only. If it is missing, labels go to labels.txt in My
         ' Documents and the Stock match flags are left as they were.
-        xs = New JetDbExt(SAMPOSDATALOCATION, "Admin", "DB_PASSWORD", "Mode=Read", IsObnevelThere)
+        SamDB = New JetDbExt(SAMPOSDATALOCATION, "Admin", "DB_PASSWORD", "Mode=Read", IsObnevelThere)
         If Not IsObnevelThere Then
             ' Make the report read from donkeys 
             ObneVelExportFileLocation = MYDOCS & "\labels.txt"
@@ -424,59 +419,54 @@ Public Class FrmMain
 
 
         ' Set all the obnevel export file locations here for use in the outside world
-        ObneVelExportFileLocation = xs.Dlookup("Property", "Globals", True, False, "[Item] = 'LabelExport'")
-        Start.AreaDataset = xs.GetDataset("Select AreaID From Area")
+        ObneVelExportFileLocation = SamDB.Dlookup("Property", "Globals", True, False, "[Item] = 'LabelExport'")
+        Start.AreaDataset = SamDB.GetDataset("Select AreaID From Area")
         ' Tills with TillTypeID 0 are left out.
-        Start.TillDataSet = xs.GetDataset("Select TillId From Till Where TillTypeID <> 0")
+        Start.TillDataSet = SamDB.GetDataset("Select TillId From Till Where TillTypeID <> 0")
         ' first create a recordset object
-        dtz = xs.GetDataTable(strSql)
+        PluTable = SamDB.GetDataTable(strSql)
         ' With no PLU rows the sub returns before samposplu is cleared, so the match flags from
         ' the previous run stay on Stock.
-        If dtz.Rows.Count = 0 Then
+        If PluTable.Rows.Count = 0 Then
             lblwait.Visible = False
             cn = Nothing
-            xs = Nothing
+            SamDB = Nothing
             Exit Sub
         End If
-        NumberOfLines = dtz.Rows.Count
-        NumberOfLines = NumberOfLines - 1
         cn.RunSql("Delete * from samposplu")
         ' All match flags are reset here, and the updates below only ever set them to 1. A row
         ' matched by barcode or by order code keeps the flag.
         cn.RunSql("Update Stock set InObnevel = 0, Pricematch = 0, CostMatch = 0")
-        Dim sample As String
+        Dim BarcodeText As String
         Dim conn As OleDbConnection
         conn = New OleDbConnection(SQLCONN)
         conn.Open()
-        For Each x In dtz.Rows
+        For Each PluRow In PluTable.Rows
 
-            Dim bc As Double
-            bc = VsExt.Numberate(x!Barcode.ToString)
-            sample = bc.ToString
+            BarcodeText = VsExt.Numberate(PluRow!Barcode.ToString).ToString
             ' PLUs without a barcode come through the LEFT JOIN as null and number to 0. They are
             ' stored as -1 rather than 0, so the barcode join below does not pair them with a
             ' stock PLU of 0.
-            If sample = "0" Then
-                sample = "-1"
+            If BarcodeText = "0" Then
+                BarcodeText = "-1"
             End If
-            ObneVelCost = x!Cost
-            ObneVelPrice = x!Price1
-            SamPOSorderCode = x!SupplierCode.ToString
+            ObneVelCost = PluRow!Cost
+            ObneVelPrice = PluRow!Price1
+            SamPOSorderCode = PluRow!SupplierCode.ToString
             myTrans = conn.BeginTransaction()
             ' The order code goes in as a parameter, so quotes in supplier codes need no escaping.
             ' Cost and price are numbers placed straight into the text.
-            tt = New OleDbCommand("Insert into samposplu (Barcode, Cost, Price, OrderCode) Values (" & sample & ", " & ObneVelCost & "," & ObneVelPrice & ",?)", conn, myTrans)
-            tt.Parameters.AddWithValue("@OrderCode", SamPOSorderCode)
-            tt.CommandTimeout = 500
+            InsertCommand = New OleDbCommand("Insert into samposplu (Barcode, Cost, Price, OrderCode) Values (" & BarcodeText & ", " & ObneVelCost & "," & ObneVelPrice & ",?)", conn, myTrans)
+            InsertCommand.Parameters.AddWithValue("@OrderCode", SamPOSorderCode)
+            InsertCommand.CommandTimeout = 500
 
-            tt.ExecuteNonQuery()
+            InsertCommand.ExecuteNonQuery()
 
 
             myTrans.Commit()
             'All done.
-            tt.Dispose()
+            InsertCommand.Dispose()
             myTrans.Dispose()
-            Linenumber = Linenumber + 1
         Next
         conn.Close()
         conn.Dispose()
@@ -492,11 +482,11 @@ Public Class FrmMain
         cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode SET Stock.InObnevel = 1;")
         cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode SET Stock.CostMatch = 1 WHERE ((( int(Int([Cost])/10) )=int(Int([cartoncost]/[cartonqty])/10)));")
         cn.RunSql("UPDATE Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode SET Stock.PriceMatch = 1 WHERE (((Stock.RRP)=[samposplu].[price]));")
-        xs = Nothing
+        SamDB = Nothing
         cn = Nothing
-        dtz = Nothing
+        PluTable = Nothing
         lblwait.Visible = False
-        x = Nothing
+        PluRow = Nothing
 
     End Sub
 
@@ -512,18 +502,12 @@ Public Class FrmMain
     Private Sub RefreshStats()
         Me.Cursor = Cursors.WaitCursor
         Dim db As New JetDbExt(DATABASE, "Admin", "", "Mode=Read")
-        Dim xs As JetDbExt, ipxs As Boolean
+        Dim SamDB As JetDbExt, ObnevelFound As Boolean
 
         LbLastFileProcessed.Text = db.Dlookup("[Value]", "[System]", True, False, "[Property] = 'LastFile'")
         Dim LastImport As Long
         Dim PriceChangesDate As Date, PromotionsDate As Date, DealsDate As Date, SpecialDate As Date
 
-        PriceChangesDate = Now()
-        SpecialDate = Now()
-        PromotionsDate = Now()
-        DealsDate = Now()
-        Dim currentdate As Date
-        currentdate = Now()
         BtnDelOld.Enabled = False
         ' While any HeaderTrailer row is unprocessed, importing is blocked and PROCESS UPDATE is
         ' offered instead. Pending data must be processed before another file is loaded.
@@ -537,10 +521,10 @@ Public Class FrmMain
             BtnGO.Enabled = False
             BtnImportfile.Enabled = True
         End If
-        ' This is opened only to learn whether the point-of-sale database can be reached; ipxs
-        ' drives the status text.
-        xs = New JetDbExt(SAMPOSDATALOCATION, "Admin", "DB_PASSWORD", "Mode=Read", ipxs)
-        xs = Nothing
+        ' This is opened only to learn whether the point-of-sale database can be reached;
+        ' ObnevelFound drives the status text.
+        SamDB = New JetDbExt(SAMPOSDATALOCATION, "Admin", "DB_PASSWORD", "Mode=Read", ObnevelFound)
+        SamDB = Nothing
         If db.Dcount("headertrailer") > 0 Then
             ' The latest import is the highest HeaderTrailer ID. With no rows, ID 0 finds nothing
             ' and the date label is left empty.
@@ -551,7 +535,7 @@ Public Class FrmMain
         DtLastImport.Text = db.Dlookup("HostDate", "HeaderTrailer", True, , "[ID] = " & LastImport)
         If db.Dcount("Pricechange") > 0 Then
             PriceChangesDate = db.DMax("Dateedited", "PriceChange")
-            DtPriceChanges.Text = Format(PriceChangesDate, "dd/MM/yyyy").ToString
+            DtPriceChanges.Text = Format(PriceChangesDate, "dd/MM/yyyy")
             BtnPriceChange.Enabled = True
             BtnDelOld.Enabled = True
         Else
@@ -560,7 +544,7 @@ Public Class FrmMain
         End If
         If db.Dcount("PromotionRecord") > 0 Then
             PromotionsDate = db.DMax("PromotionSellStart", "PromotionRecord")
-            DtPromotions.Text = Format(PromotionsDate, "dd/MM/yyyy").ToString
+            DtPromotions.Text = Format(PromotionsDate, "dd/MM/yyyy")
             BtnPromotions.Enabled = True
             BtnDelOld.Enabled = True
         Else
@@ -568,7 +552,7 @@ Public Class FrmMain
         End If
         If db.Dcount("Special2record") > 0 Then
             SpecialDate = db.DMax("Special2Sellstart", "Special2Record")
-            DtSpecials.Text = Format(SpecialDate, "dd/MM/yyyy").ToString
+            DtSpecials.Text = Format(SpecialDate, "dd/MM/yyyy")
             BtnSpecials.Enabled = True
             BtnDelOld.Enabled = True
         Else
@@ -576,7 +560,7 @@ Public Class FrmMain
         End If
         If db.Dcount("Deals") > 0 Then
             DealsDate = db.DMax("DealStartDate", "Deals")
-            DtDeals.Text = Format(DealsDate, "dd/MM/yyyy").ToString
+            DtDeals.Text = Format(DealsDate, "dd/MM/yyyy")
             BtnDeals.Enabled = True
             BtnDelOld.Enabled = True
         Else
@@ -584,7 +568,7 @@ Public Class FrmMain
             BtnDeals.Enabled = False
         End If
 
-        If ipxs = True Then
+        If ObnevelFound = True Then
             DtObnevel.Text = "FOUND - OK"
         Else
             DtObnevel.Text = "NOT FOUND"
@@ -804,7 +788,7 @@ Public Class FrmMain
         Dim db As New JetDbExt(Start.DATABASE)
         If ChkGrp.Checked = False Then
             If MsgBox("Are you sure you wish to no longer align host file Departments and obneVel groups?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                GroupsAligned = False
+                GROUPSALIGNED = False
                 db.RunSql("Update [system] set [Value] = 'N' where [Property] = 'AlignGroups'")
                 ChkGrp.Checked = False
             Else
@@ -816,7 +800,7 @@ Public Class FrmMain
             If ObneVel.AlignGroups() Then
                 ChkGrp.Checked = True
                 db.RunSql("Update [system] set [Value] = 'Y' where [Property] = 'AlignGroups'")
-                GroupsAligned = True
+                GROUPSALIGNED = True
                 MsgBox("Operation successful", MsgBoxStyle.Information)
             Else
                 ChkGrp.Checked = False
