@@ -20,19 +20,16 @@ Public Class FrmGo
     Private Sub Go()
         'This sub processes updates and exports labels and print jobs etc.
 
-        Dim db1 As String = DATABASE
-        Dim db2 As String = "Admin"
-        Dim db3 As String = ""
-        Dim dobj1 As New JetDbExt(db1, db2, db3, "Mode=Share Deny None", True, True)
+        Dim StockDb As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
 
         Dim ObneVelConnected As Boolean
-        Dim ObneVel As New JetDbExt(SAMPOSDATALOCATION, "Admin", "YOUR_OBNEVEL_PASSWORD", "Mode=Share Deny None", ObneVelConnected, True)
+        Dim ObneVelDb As New JetDbExt(SAMPOSDATALOCATION, "Admin", "YOUR_OBNEVEL_PASSWORD", "Mode=Share Deny None", ObneVelConnected, True)
         ' This exits before any change is written. The buttons are still enabled, so the user can
         ' retry.
         If Not ObneVelConnected Then
             MsgBox("Unable to connect to ObneVel database", MsgBoxStyle.Critical)
-            dobj1 = Nothing
-            ObneVel = Nothing
+            StockDb = Nothing
+            ObneVelDb = Nothing
             Exit Sub
         End If
 
@@ -42,13 +39,13 @@ Public Class FrmGo
         BtnGo.Enabled = False
         BtnSkip.Enabled = False
         Dim SQL2 As String
-        Dim dTable As New DataTable
+        Dim dTable As DataTable
         Dim i As Long = 0
         Dim ExpCount As Long
         Dim Plu_ID As Long = 0
-        Dim Price2 As Double = 0
-        Dim Barcode1 As String = ""
-        Dim OrderCode1 As String = ""
+        Dim NewPrice As Double = 0
+        Dim Barcode As String = ""
+        Dim OrderCode As String = ""
         Dim itemcost As Double = 0.0
         Dim newcost1 As Double = 0.0
         Dim cartonqty As Double = 0.0
@@ -59,9 +56,6 @@ Public Class FrmGo
         Pbar1.Visible = True
 
 
-        dTable = Nothing
-
-
         Dim dRow As DataRow = Nothing
 
         ' Each repair row copies the current Stock values as both old and new, typed 'INC'. It
@@ -69,7 +63,7 @@ Public Class FrmGo
         ' steps pick it up and reset the ObneVel price to RRP.
         If ChkRepair.Checked = True Then
             'Adjust pricing where samposplu.price < stock.rrp (AutoFix )
-            dobj1.RunSql("INSERT INTO PriceChange ( OrderCode, ChangeType, OldCtnQty, OldCtnCost, OldMinOrderQty, OldRRP, OldRRPMultiple, FreightFee, CtnQty, CtnCost, RRP, RRPMultiple )SELECT Stock.OrderCode, 'INC' AS Expr1, Stock.CartonQty, Stock.Cartoncost, Stock.MinOrderQty, Stock.RRP, Stock.RRPMultiple, Stock.FreightFeeValue, Stock.CartonQty, Stock.Cartoncost, Stock.RRP, Stock.RRPMultiple FROM Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode WHERE (((samposplu.Price)<[stock].[rrp]));")
+            StockDb.RunSql("INSERT INTO PriceChange ( OrderCode, ChangeType, OldCtnQty, OldCtnCost, OldMinOrderQty, OldRRP, OldRRPMultiple, FreightFee, CtnQty, CtnCost, RRP, RRPMultiple )SELECT Stock.OrderCode, 'INC' AS Expr1, Stock.CartonQty, Stock.Cartoncost, Stock.MinOrderQty, Stock.RRP, Stock.RRPMultiple, Stock.FreightFeeValue, Stock.CartonQty, Stock.Cartoncost, Stock.RRP, Stock.RRPMultiple FROM Stock INNER JOIN samposplu ON Stock.OrderCode = samposplu.OrderCode WHERE (((samposplu.Price)<[stock].[rrp]));")
         End If
 
         SQL2 = "INSERT INTO PrintJobs ( Type, OrderCode, Description, Price, Barcode, Exported, RecordDate ) "
@@ -79,32 +73,32 @@ Public Class FrmGo
         ' A decrease on an item marked NoPriceDecrease gets no label. Only items flagged InObnevel
         ' = 1 are queued.
         SQL2 = SQL2 & "WHERE (((PriceChange.Processed)=False) AND ([Stock].[InObnevel] = 1) AND (NOT(([PriceChange].[ChangeType]='DEC') ANd ([Stock].[NoPriceDecrease]=True))));"
-        dobj1.RunSql(SQL2)
+        StockDb.RunSql(SQL2)
         Pbar1.Value = 10
 
-        Dim Cnt1 As Long = dobj1.Dcount("PriceChangeToProcess", "")
+        Dim PriceChangeCount As Long = StockDb.Dcount("PriceChangeToProcess", "")
 
         Pbar1.Value = 15
 
-        If Cnt1 > 0 Then
-            dTable = dobj1.GetDataTable("Select * from PriceChangeToProcess")
+        If PriceChangeCount > 0 Then
+            dTable = StockDb.GetDataTable("Select * from PriceChangeToProcess")
             i = 0
             For Each dRow In dTable.Rows
                 i = i + 1
-                ' The bar runs from 15 toward 95. With Cnt1 = 4 and i = 4, Int(320 / 5) + 15 = 79,
-                ' so the +1 keeps the last row under 95.
-                Pbar1.Value = (Int(i * 80 / (Cnt1 + 1)) + 15)
+                ' The bar runs from 15 toward 95. With PriceChangeCount = 4 and i = 4,
+                ' Int(320 / 5) + 15 = 79, so the +1 keeps the last row under 95.
+                Pbar1.Value = (Int(i * 80 / (PriceChangeCount + 1)) + 15)
 
-                Barcode1 = dRow.Item("Barcode").ToString
-                OrderCode1 = dRow.Item("OrderCode").ToString
-                Price2 = CDbl(dRow.Item("RRP"))
+                Barcode = dRow.Item("Barcode").ToString
+                OrderCode = dRow.Item("OrderCode").ToString
+                NewPrice = CDbl(dRow.Item("RRP"))
 
                 'GET PLUID FROM OBNEVEL
-                Plu_ID = ObneVel.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Barcode1, "'", "''") & "'")
+                Plu_ID = ObneVelDb.Dlookup("Pluid", "Plu Barcode", False, False, "Barcode = '" & Replace(Barcode, "'", "''") & "'")
                 ' If the barcode lookup gives 0, the PLU is looked up by supplier code instead.
-                If Plu_ID = 0 Then Plu_ID = ObneVel.Dlookup("PluID", "Plu", False, False, "SupplierCode = '" & Replace(OrderCode1, "'", "''") & "'")
-                newcost1 = dobj1.Dlookup("Cartoncost", "Stock", False, False, "OrderCode  = '" & Replace(OrderCode1, "'", "''") & "'")
-                cartonqty = dobj1.Dlookup("CartonQty", "Stock", False, False, "OrderCode  = '" & Replace(OrderCode1, "'", "''") & "'")
+                If Plu_ID = 0 Then Plu_ID = ObneVelDb.Dlookup("PluID", "Plu", False, False, "SupplierCode = '" & Replace(OrderCode, "'", "''") & "'")
+                newcost1 = StockDb.Dlookup("Cartoncost", "Stock", False, False, "OrderCode  = '" & Replace(OrderCode, "'", "''") & "'")
+                cartonqty = StockDb.Dlookup("CartonQty", "Stock", False, False, "OrderCode  = '" & Replace(OrderCode, "'", "''") & "'")
 
                 ' Val turns empty or non-numeric ItemCost text into 0.
                 itemcost = RInt(Val(dRow.Item("ItemCost").ToString), 2)
@@ -113,17 +107,17 @@ Public Class FrmGo
                 ' current ObneVel Price1; the cost is always written. The first and last branches
                 ' run the same updates.
                 If dRow.Item("NoPriceDecrease") = False Then
-                    ObneVel.RunSql("Update [Price List Areas] set Cost = " & itemcost & ", [Price1] = " & Price2 & " Where PLUID = " & Plu_ID)
-                    dobj1.RunSql("Update samposplu set cost = " & itemcost & ", Price = " & Price2 & " WHERE barcode = " & Barcode1)
-                    dobj1.RunSql("Update Stock set Costmatch = 1, PriceMatch = 1 Where OrderCode = '" & Replace(OrderCode1, "'", "''") & "'")
-                ElseIf Price2 < ObneVel.Dlookup("Price1", "Price List Areas", False, False, "[PLUID] = " & Plu_ID) Then
-                    ObneVel.RunSql("Update [Price List Areas] set Cost = " & itemcost & " Where PLUID = " & Plu_ID)
-                    dobj1.RunSql("Update samposplu set cost = " & itemcost & " WHERE barcode = " & Barcode1)
-                    dobj1.RunSql("Update Stock set Costmatch = 1 Where OrderCode = '" & Replace(OrderCode1, "'", "''") & "'")
+                    ObneVelDb.RunSql("Update [Price List Areas] set Cost = " & itemcost & ", [Price1] = " & NewPrice & " Where PLUID = " & Plu_ID)
+                    StockDb.RunSql("Update samposplu set cost = " & itemcost & ", Price = " & NewPrice & " WHERE barcode = " & Barcode)
+                    StockDb.RunSql("Update Stock set Costmatch = 1, PriceMatch = 1 Where OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
+                ElseIf NewPrice < ObneVelDb.Dlookup("Price1", "Price List Areas", False, False, "[PLUID] = " & Plu_ID) Then
+                    ObneVelDb.RunSql("Update [Price List Areas] set Cost = " & itemcost & " Where PLUID = " & Plu_ID)
+                    StockDb.RunSql("Update samposplu set cost = " & itemcost & " WHERE barcode = " & Barcode)
+                    StockDb.RunSql("Update Stock set Costmatch = 1 Where OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
                 Else
-                    ObneVel.RunSql("Update [Price List Areas] set Cost = " & itemcost & ", [Price1] = " & Price2 & " Where PLUID = " & Plu_ID)
-                    dobj1.RunSql("Update samposplu set cost = " & itemcost & ", Price = " & Price2 & " WHERE barcode = " & Barcode1)
-                    dobj1.RunSql("Update Stock set Costmatch = 1, PriceMatch = 1 Where OrderCode = '" & Replace(OrderCode1, "'", "''") & "'")
+                    ObneVelDb.RunSql("Update [Price List Areas] set Cost = " & itemcost & ", [Price1] = " & NewPrice & " Where PLUID = " & Plu_ID)
+                    StockDb.RunSql("Update samposplu set cost = " & itemcost & ", Price = " & NewPrice & " WHERE barcode = " & Barcode)
+                    StockDb.RunSql("Update Stock set Costmatch = 1, PriceMatch = 1 Where OrderCode = '" & Replace(OrderCode, "'", "''") & "'")
                 End If
 
             Next
@@ -131,7 +125,7 @@ Public Class FrmGo
 
         ' This must run after the PrintJobs insert, which reads Processed = False rows. Every
         ' pending change is closed here, including rows the loop did not touch.
-        dobj1.RunSql("Update PriceChange SET Processed = true WHERE Processed = false ")
+        StockDb.RunSql("Update PriceChange SET Processed = true WHERE Processed = false ")
         Pbar1.Visible = False
         Lbl1.Text = "ALL DONE......"
         ' The work runs on the UI thread, so DoEvents lets the label repaint between stages.
@@ -151,33 +145,33 @@ Public Class FrmGo
         ' Promotions whose sell end has passed get no label, but they are still marked processed
         ' at the end of this stage.
         SQL2 = SQL2 & " WHERE (((Promotionrecord.Processed)=False) AND ([Stock].[InObneVel] = 1) AND ((Stock.NoSpecial)=False) AND ([PromotionRecord].PromotionSellend > Now()) );"
-        dobj1.RunSql(SQL2)
+        StockDb.RunSql(SQL2)
         Pbar2.Value = 10
 
-        ExpCount = dobj1.Dcount("PrintJobs", "[Type] = 'Promotion' AND [Exported] = false")
+        ExpCount = StockDb.Dcount("PrintJobs", "[Type] = 'Promotion' AND [Exported] = false")
         Pbar2.Value = 15
 
         ' This gate counts unexported promotion print jobs, including those just inserted. The
         ' rows come from PromotionToProcess.
         If ExpCount > 0 Then
-            dTable = dobj1.GetDataTable("Select * from PromotionToProcess")
+            dTable = StockDb.GetDataTable("Select * from PromotionToProcess")
             i = 0
             For Each dRow In dTable.Rows
                 i = i + 1
                 Pbar2.Value = (Int(i * 80 / (ExpCount + 1)) + 15)
-                Barcode1 = dRow.Item("Barcode").ToString
-                OrderCode1 = dRow.Item("OrderCode").ToString
+                Barcode = dRow.Item("Barcode").ToString
+                OrderCode = dRow.Item("OrderCode").ToString
 
                 StartD = CDate(dRow.Item("PromotionSellStart"))
                 EndD = CDate(dRow.Item("PromotionSellEnd"))
-                Price2 = CDbl(dRow.Item("PromotionSellPrice"))
+                NewPrice = CDbl(dRow.Item("PromotionSellPrice"))
 
-                AddToSpecials(OrderCode1, Barcode1, StartD, EndD, Price2, False)
+                AddToSpecials(OrderCode, Barcode, StartD, EndD, NewPrice, False)
             Next
 
         End If
 
-        dobj1.RunSql("Update PromotionRecord SET Processed = true WHERE Processed = false ")
+        StockDb.RunSql("Update PromotionRecord SET Processed = true WHERE Processed = false ")
         Pbar2.Visible = False
         Lbl2.Text = "ALL DONE......"
         Application.DoEvents()
@@ -195,12 +189,12 @@ Public Class FrmGo
         SQL2 = SQL2 & " [Stock].[Description] & ' ' & [Stock].[PackSize] AS [Descr], Special2Record.Special2SellPrice, 'Special' AS [Type] "
         SQL2 = SQL2 & " FROM HostDate, Special2Record INNER JOIN Stock ON Special2Record.OrderCode = Stock.OrderCode "
         SQL2 = SQL2 & " WHERE (((Special2Record.Processed)=False) AND ([Stock].[InObneVel] = 1) AND ((Stock.NoSpecial)=False) ANd ([Special2Record].Special2SellEnd > now() ));"
-        dobj1.RunSql(SQL2)
+        StockDb.RunSql(SQL2)
         Pbar3.Value = 10
-        ExpCount = dobj1.Dcount("PrintJobs", "[Type] = 'Promotion' AND [Exported] = false")
+        ExpCount = StockDb.Dcount("PrintJobs", "[Type] = 'Promotion' AND [Exported] = false")
         Pbar3.Value = 15
 
-        dTable = dobj1.GetDataTable("Select * from SpecialsToProcess")
+        dTable = StockDb.GetDataTable("Select * from SpecialsToProcess")
         i = 0
         ' For specials the row count of the table itself drives the progress bar.
         ExpCount = dTable.Rows.Count
@@ -209,46 +203,42 @@ Public Class FrmGo
                 i = i + 1
 
                 Pbar3.Value = (Int(i * 80 / (ExpCount + 1)) + 15)
-                Barcode1 = dRow.Item("Barcode").ToString
-                OrderCode1 = dRow.Item("OrderCode").ToString
+                Barcode = dRow.Item("Barcode").ToString
+                OrderCode = dRow.Item("OrderCode").ToString
 
                 StartD = CDate(dRow.Item("Special2SellStart"))
                 EndD = CDate(dRow.Item("Special2SellEnd"))
-                Price2 = CDbl(dRow.Item("Special2SellPrice"))
+                NewPrice = CDbl(dRow.Item("Special2SellPrice"))
 
-                AddToSpecials(OrderCode1, Barcode1, StartD, EndD, Price2, False)
+                AddToSpecials(OrderCode, Barcode, StartD, EndD, NewPrice, False)
 
             Next
 
         End If
 
-        dobj1.RunSql("Update Special2Record SET Processed = true WHERE Processed = false ")
+        StockDb.RunSql("Update Special2Record SET Processed = true WHERE Processed = false ")
         Pbar3.Visible = False
         Lbl3.Text = "ALL DONE......"
         Application.DoEvents()
         ' The header is closed only after all three stages have run.
-        dobj1.RunSql("Update headerTrailer Set Processed = true where Processed = false ")
+        StockDb.RunSql("Update headerTrailer Set Processed = true where Processed = false ")
 
 
         ' Work out where the label file is exported to
         Dim ReadOK As Boolean
-        Dim dobj As New JetDbExt(SAMPOSDATALOCATION, "Admin", "YOUR_OBNEVEL_PASSWORD", "Mode=Read", ReadOK, True)
+        Dim ObneVelReadDb As New JetDbExt(SAMPOSDATALOCATION, "Admin", "YOUR_OBNEVEL_PASSWORD", "Mode=Read", ReadOK, True)
         If Not ReadOK Then
             ' If ObneVel cannot be opened read-only, labels go to labels.txt in My Documents.
             ObneVelExportFileLocation = MYDOCS & "\labels.txt"
         Else
-            ObneVelExportFileLocation = dobj.Dlookup("Property", "Globals", True, False, "[Item] = 'LabelExport'")
+            ObneVelExportFileLocation = ObneVelReadDb.Dlookup("Property", "Globals", True, False, "[Item] = 'LabelExport'")
         End If
-        dobj = Nothing
+        ObneVelReadDb = Nothing
 
         ' now export the actual price change labels
 
-        Dim StockFile As String = ""
-
-        Dim PrintJobFilename As String = MYDOCS & "\PrintJob.Csv"
-        Dim PrintJobsDir As String = MYDOCS
-        If dobj1.Dcount("PrintJob", "") > 0 Then
-            dTable = dobj1.GetDataTable("Select * From [PrintJob]")
+        If StockDb.Dcount("PrintJob", "") > 0 Then
+            dTable = StockDb.GetDataTable("Select * From [PrintJob]")
 
             ExpCount = dTable.Rows.Count
             If ExpCount > 0 Then
@@ -258,13 +248,13 @@ Public Class FrmGo
             End If
             ' Everything still unexported is flagged here, so jobs from an earlier run are not
             ' exported again.
-            dobj1.RunSql("Update PrintJobs Set Exported = true WHERE exported = false")
+            StockDb.RunSql("Update PrintJobs Set Exported = true WHERE exported = false")
         Else
             ExpCount = 0
         End If
 
-        dobj1 = Nothing
-        ObneVel = Nothing
+        StockDb = Nothing
+        ObneVelDb = Nothing
 
         dTable = Nothing
         dRow = Nothing
@@ -292,21 +282,21 @@ Public Class FrmGo
     ''' </summary>
     Private Sub Skip()
         Me.Cursor = Cursors.WaitCursor
-        Dim dobj As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
+        Dim StockDb As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, True)
 
-        dobj.RunSql("Update PriceChange SET Processed = true WHERE Processed = false ")
+        StockDb.RunSql("Update PriceChange SET Processed = true WHERE Processed = false ")
         Lbl1.Text = "Cancelled.."
         Me.Cursor = Cursors.Default
-        dobj.RunSql("Update PromotionRecord SET Processed = true WHERE Processed = false ")
+        StockDb.RunSql("Update PromotionRecord SET Processed = true WHERE Processed = false ")
         Lbl2.Text = "Cancelled.."
-        dobj.RunSql("Update Special2Record SET Processed = true WHERE Processed = false ")
+        StockDb.RunSql("Update Special2Record SET Processed = true WHERE Processed = false ")
         Lbl3.Text = "Cancelled.."
-        dobj.RunSql("Update headerTrailer Set Processed = true where Processed = false ")
+        StockDb.RunSql("Update headerTrailer Set Processed = true where Processed = false ")
 
         BtnGo.Visible = False
         BtnSkip.Visible = False
         ' Ensure user cannot process something twice by clicking on this button twice or clicking skip before go
-        dobj = Nothing
+        StockDb = Nothing
         Me.Cursor = Cursors.Default
 
     End Sub

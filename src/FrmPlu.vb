@@ -1,6 +1,5 @@
 Public Class FrmPlu
     Dim PLUID, Lbarcode As Long
-    Dim OrderCode As String
 
     ''' <summary>
     ''' Doubles single quotes so a value stays one literal inside a quoted SQL string; for example,
@@ -32,11 +31,8 @@ Public Class FrmPlu
         Dim LPRICE As Double
         Dim Lcost1 As Double
         Dim LPlu As Long
-        Dim TotalLoaded As Integer
-        Dim ItemCount As Long
         Dim Con2 As JetDbExt
-        Dim AreaCount As Long
-        Dim ObneVel As Boolean
+        Dim ObneVelFound As Boolean
         Dim supplier As String
         Me.Cursor = Cursors.WaitCursor
         ' The timer is enabled at design time with a 20 ms interval. Switching it off first makes
@@ -47,19 +43,16 @@ Public Class FrmPlu
             Exit Sub
         End If
 
-        ' ObneVel is only ever assigned by this call. If it stays False, the till tab is hidden
-        ' below.
-        Con2 = New JetDbExt(SAMPOSDATALOCATION, "Admin", "PASSWORD", "Mode=Read", ObneVel, True)
+        ' ObneVelFound is only ever assigned by this call. If it stays False, the till tab is
+        ' hidden below.
+        Con2 = New JetDbExt(SAMPOSDATALOCATION, "Admin", "PASSWORD", "Mode=Read", ObneVelFound, True)
         Con1 = New JetDbExt(DATABASE, "Admin", "", "Mode=Read", True, True)
 
-        DTable = New DataTable
         DTable = Con1.GetDataTable("Select DepartmentName FROM DepartmentRecord ORDER BY DepartmentName")
-        AreaCount = DTable.Rows.Count
         For Each Row In DTable.Rows
             TlDepartment.Items.Add(Row.Item("DepartmentName").ToString)
         Next
 
-        ItemCount = 0
         LPlu = 0
         PDesc = ""
         PUnit = ""
@@ -69,13 +62,11 @@ Public Class FrmPlu
         LFamily = ""
         Gst = ""
         EqDesc = ""
-        TotalLoaded = 0
         LmargIN = 0
         LDepartment = ""
         PLUID = 0
         DTable = Nothing
         Row = Nothing
-        SQL = ""
         SQL = "Select PLU, OrderCode, [Description], packSize, MinOrderQty, CartonQty AS CtnQty, CartonCost as CtnCost, RRPMultiple, RRP, Family, GstCode, FreightFeeValue, Department, [Sub-Dept] AS SubDept, supplier From Stock" _
         & " WHERE Ordercode = '" & SqlText(LastOrderCode) & "';"
 
@@ -123,7 +114,7 @@ Public Class FrmPlu
 
 
 
-        If ObneVel = True Then
+        If ObneVelFound = True Then
             ' Only barcodes longer than 6 digits are tried against Plu Barcode. Anything else, or
             ' no match, falls back to the supplier code lookup below. An item with no Stock row
             ' leaves Lbarcode at 0, so it always falls back.
@@ -267,16 +258,14 @@ Public Class FrmPlu
     ''' </summary>
     Private Sub TlDepartment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlDepartment.SelectedIndexChanged
         Dim LgroupCode As String
-        Dim DTable As New DataTable
+        Dim DTable As DataTable
         Dim CONN As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
-        Dim ord As DataRow
+        Dim Row As DataRow
         Dim ItemCount As Long
         Dim SubGroupCode As String = ""
         Dim SubLoaded As Boolean
         'Load Sub Groups that Match Group
         LgroupCode = CONN.Dlookup("DepartmentCode", "Departmentrecord", True, False, "Departmentname = '" & SqlText(TlDepartment.Text) & "'")
-        DTable = Nothing
-        ord = Nothing
         SubLoaded = False
 
         DTable = CONN.GetDataTable("Select SubDepartmentCode, SubDepartmentName FROM SubDepartmentRecord WHERE DepartmentCode = '" & SqlText(LgroupCode) & "' ORDER BY SubDepartmentName")
@@ -285,17 +274,17 @@ Public Class FrmPlu
         TlSubDepartment.Items.Clear()
         If ItemCount > 0 Then
 
-            For Each ord In DTable.Rows
-                TlSubDepartment.Items.Add(ord.Item("SubDepartmentName").ToString)
+            For Each Row In DTable.Rows
+                TlSubDepartment.Items.Add(Row.Item("SubDepartmentName").ToString)
                 ' The first sub-department in name order becomes the default. If the department
                 ' has none, SubGroupCode stays "" and Stock gets an empty Sub-Dept.
                 If SubLoaded = False Then
                     SubLoaded = True
 
-                    SubGroupCode = ord.Item("SubDepartmentcode").ToString
+                    SubGroupCode = Row.Item("SubDepartmentcode").ToString
                     ' Setting Text here raises TlSubDepartment's handler too, which writes the
                     ' same sub-department code again.
-                    TlSubDepartment.Text = ord.Item("SubDepartmentName").ToString
+                    TlSubDepartment.Text = Row.Item("SubDepartmentName").ToString
 
 
                 End If
@@ -304,7 +293,7 @@ Public Class FrmPlu
         CONN.RunSql("Update Stock Set Department = '" & SqlText(LgroupCode) & "',[Sub-Dept] = '" & SqlText(SubGroupCode) & "'  Where OrderCode = '" & SqlText(TlOrderCode.Text) & "'")
         CONN = Nothing
         DTable = Nothing
-        ord = Nothing
+        Row = Nothing
     End Sub
 
     Private Sub TlSubDepartment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlSubDepartment.SelectedIndexChanged

@@ -2,11 +2,9 @@ Imports System.Net
 
 Public Class FrmWebUpdate
 
-    Private bShow As Boolean
-
     Private Sub FrmWebUpdate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        CVersion.Text = (Application.ProductVersion)
+        cVersion.Text = (Application.ProductVersion)
 
     End Sub 'FORM LOAD
 
@@ -18,17 +16,17 @@ Public Class FrmWebUpdate
 
         Timer.Enabled = False
 
-        AVersion.Text = GetVersion("http://pos-vendor.example/updates/GI.TXT")
+        aVersion.Text = GetVersion("http://pos-vendor.example/updates/GI.TXT")
 
-        If AVersion.Text.ToString = cVersion.Text.ToString() Then
+        If aVersion.Text = cVersion.Text Then
             BtnUpdate.Enabled = False
         Else
             BtnUpdate.Enabled = True
         End If
 
-        If AVersion.Text = "" Then
+        If aVersion.Text = "" Then
             BtnUpdate.Enabled = False
-            webbrowser1.visible = False
+            WebBrowser1.Visible = False
 
         End If
 
@@ -36,7 +34,7 @@ Public Class FrmWebUpdate
 
     Private Function GetVersion(ByVal url As String) As String
 
-        Dim getVerion As String = ""
+        Dim VersionText As String = ""
         Dim eHttp As WebResponse = Nothing
 
         Try
@@ -44,17 +42,16 @@ Public Class FrmWebUpdate
             Dim Request As WebRequest = WebRequest.Create(url)
             eHttp = Request.GetResponse
             Dim _Stream As IO.Stream = eHttp.GetResponseStream
-            Dim Encoding As System.Text.Encoding = System.Text.Encoding.GetEncoding("utf-8")
-            Dim Reader As New IO.StreamReader(_Stream, encoding)
+            Dim Reader As New IO.StreamReader(_Stream, System.Text.Encoding.GetEncoding("utf-8"))
             Dim buffer(256) As [Char]
 
             Dim Count As Integer = Reader.Read(buffer, 0, 256)
             While Not Count = 0
-                getVerion &= New [String](buffer, 0, Count)
+                VersionText &= New [String](buffer, 0, Count)
                 Count = Reader.Read(buffer, 0, 256)
             End While
 
-            getVerion = getVerion.TrimEnd(ChrW(0))
+            VersionText = VersionText.TrimEnd(ChrW(0))
 
 
 
@@ -64,7 +61,7 @@ Public Class FrmWebUpdate
             If eHttp IsNot Nothing Then eHttp.Close()
         End Try
 
-        Return getVerion
+        Return VersionText
 
 
     End Function
@@ -88,7 +85,7 @@ Public Class FrmWebUpdate
             getFile("http://pos-vendor.example/updates/GI.EXE", Start.APPPATH & "\GI.EXE")
             LblWait.Visible = False
             VsExt.WaitSmall()
-            Shell(IO.Path.Combine(START.APPPATH, "GI.EXE"), AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(Start.APPPATH, "GI.EXE"), AppWinStyle.NormalFocus)
             FrmMain.Close()
             Me.Close()
 
