@@ -385,17 +385,17 @@ exitp:
         If e.RowIndex >= 0 And e.ColumnIndex = 3 Then
             Me.Cursor = Cursors.WaitCursor
             Dim dbc As New JetDbExt(DATABASE, "Admin", "", "Mode=Share Deny None", True, False)
-            Dim cv As Boolean
-            Dim fn As String
-            Dim ri As Long
-            Dim stk As String
-            ri = Grid.CurrentCell.RowIndex
-            stk = CStr(Grid.Rows(ri).Cells(2).Value)
-            cv = Not Grid.CurrentCell.Value
-            Grid.CurrentCell.Value = cv
-            fn = "NoSpecial"
+            Dim NewValue As Boolean
+            Dim FieldName As String
+            Dim Row As Long
+            Dim OrderCode As String
+            Row = Grid.CurrentCell.RowIndex
+            OrderCode = CStr(Grid.Rows(Row).Cells(2).Value)
+            NewValue = Not Grid.CurrentCell.Value
+            Grid.CurrentCell.Value = NewValue
+            FieldName = "NoSpecial"
             ' CStr of a Boolean gives True or False, which Jet SQL accepts as literals.
-            dbc.RunSql("Update Stock Set [" & fn & "] = " & CStr(cv) & " Where [OrderCode] = '" & Replace(stk, "'", "''") & "';")
+            dbc.RunSql("Update Stock Set [" & FieldName & "] = " & CStr(NewValue) & " Where [OrderCode] = '" & Replace(OrderCode, "'", "''") & "';")
             dbc = Nothing
             Me.Cursor = Cursors.Default
         End If

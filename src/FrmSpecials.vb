@@ -479,7 +479,7 @@ Public Class FrmSpecials
         ' when clicked
         '========================================================================
         'nospecial
-        Dim Val As Boolean
+        Dim NewValue As Boolean
 
         ' Only clicks on a row's cell in the No special column toggle the flag.
         If Not (e.RowIndex >= 0 And e.ColumnIndex = 3) Then Exit Sub
@@ -492,8 +492,8 @@ Public Class FrmSpecials
         Dim RowIndex As Long = Grid.CurrentCell.RowIndex
         Dim OC As String = Grid.Rows(RowIndex).Cells(2).Value
 
-        Val = Not Grid.CurrentCell.Value
-        Grid.CurrentCell.Value = Val
+        NewValue = Not Grid.CurrentCell.Value
+        Grid.CurrentCell.Value = NewValue
 
         '==========================
 
@@ -503,7 +503,7 @@ Public Class FrmSpecials
         ' A VB Boolean becomes True or False in the text, which Jet reads as boolean literals.
         ' Doubling quotes keeps an order code that contains an apostrophe inside the string
         ' literal.
-        Dbadoconn.RunSql("Update Stock Set [" & FieldName & "] = " & Val & _
+        Dbadoconn.RunSql("Update Stock Set [" & FieldName & "] = " & NewValue & _
                          " Where [OrderCode] = '" & Replace(OC, "'", "''") & "';")
 
         Dbadoconn = Nothing
