@@ -94,7 +94,6 @@ Module ImportData
         Dim NoOfRecords As String = ""
         ID = 0
 
-
         If Line.Length > 9 Then
             HostDate = Line.Substring(8, 6)
             HostDate = HostDate.Substring(0, 2) & "/" & HostDate.Substring(2, 2) & "/20" & HostDate.Substring(4, 2)
